@@ -1,0 +1,465 @@
+Partial Class Frm_repcallanalysis
+    Inherits System.Windows.Forms.Form
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_repcallanalysis))
+        Me.ToolStrip = New System.Windows.Forms.ToolStrip
+        Me.ToolStripPrint = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripDesign = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
+        Me.ToolStripClear = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripExit = New System.Windows.Forms.ToolStripButton
+        Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
+        Me.TxtYears = New System.Windows.Forms.TextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.LabelDes = New System.Windows.Forms.Label
+        Me.Txtdaybegin = New DevExpress.XtraEditors.DateEdit
+        Me.Txtdayend = New DevExpress.XtraEditors.DateEdit
+        Me.TxtCode1 = New System.Windows.Forms.TextBox
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.BtnSeek1 = New System.Windows.Forms.Button
+        Me.GroupBox = New System.Windows.Forms.GroupBox
+        Me.RadioButton15 = New System.Windows.Forms.RadioButton
+        Me.RadioButton14 = New System.Windows.Forms.RadioButton
+        Me.RadioButton13 = New System.Windows.Forms.RadioButton
+        Me.RadioButton12 = New System.Windows.Forms.RadioButton
+        Me.RadioButton11 = New System.Windows.Forms.RadioButton
+        Me.RadioButton10 = New System.Windows.Forms.RadioButton
+        Me.RadioButton9 = New System.Windows.Forms.RadioButton
+        Me.RadioButton8 = New System.Windows.Forms.RadioButton
+        Me.RadioButton7 = New System.Windows.Forms.RadioButton
+        Me.RadioButton6 = New System.Windows.Forms.RadioButton
+        Me.RadioButton5 = New System.Windows.Forms.RadioButton
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton
+        Me.RadioButton3 = New System.Windows.Forms.RadioButton
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton
+        Me.PictureBoxBg = New System.Windows.Forms.PictureBox
+        Me.TabControl = New System.Windows.Forms.TabControl
+        Me.TabPage1 = New System.Windows.Forms.TabPage
+        Me.PictureBox1 = New System.Windows.Forms.PictureBox
+        Me.ToolStrip.SuspendLayout()
+        CType(Me.Txtdaybegin.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Txtdaybegin.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Txtdayend.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.Txtdayend.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox.SuspendLayout()
+        CType(Me.PictureBoxBg, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabControl.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'ToolStrip
+        '
+        Me.ToolStrip.BackgroundImage = CType(resources.GetObject("ToolStrip.BackgroundImage"), System.Drawing.Image)
+        Me.ToolStrip.ImageScalingSize = New System.Drawing.Size(24, 24)
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripPrint, Me.ToolStripDesign, Me.ToolStripSeparator1, Me.ToolStripClear, Me.ToolStripExit})
+        Me.ToolStrip.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip.Name = "ToolStrip"
+        Me.ToolStrip.Size = New System.Drawing.Size(842, 31)
+        Me.ToolStrip.TabIndex = 0
+        Me.ToolStrip.Text = "เพิ่ม"
+        '
+        'ToolStripPrint
+        '
+        Me.ToolStripPrint.Image = CType(resources.GetObject("ToolStripPrint.Image"), System.Drawing.Image)
+        Me.ToolStripPrint.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripPrint.Name = "ToolStripPrint"
+        Me.ToolStripPrint.Size = New System.Drawing.Size(81, 28)
+        Me.ToolStripPrint.Text = "พิมพ์ (F5)"
+        Me.ToolStripPrint.ToolTipText = "พิมพ์ข้อมูล"
+        '
+        'ToolStripDesign
+        '
+        Me.ToolStripDesign.Image = CType(resources.GetObject("ToolStripDesign.Image"), System.Drawing.Image)
+        Me.ToolStripDesign.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripDesign.Name = "ToolStripDesign"
+        Me.ToolStripDesign.Size = New System.Drawing.Size(97, 28)
+        Me.ToolStripDesign.Text = "ออกแบบ (F6)"
+        Me.ToolStripDesign.ToolTipText = "ออกแบบรายงาน"
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 31)
+        '
+        'ToolStripClear
+        '
+        Me.ToolStripClear.Image = CType(resources.GetObject("ToolStripClear.Image"), System.Drawing.Image)
+        Me.ToolStripClear.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripClear.Name = "ToolStripClear"
+        Me.ToolStripClear.Size = New System.Drawing.Size(74, 28)
+        Me.ToolStripClear.Text = "ล้าง (F4)"
+        Me.ToolStripClear.ToolTipText = "ล้างข้อความ"
+        '
+        'ToolStripExit
+        '
+        Me.ToolStripExit.Image = CType(resources.GetObject("ToolStripExit.Image"), System.Drawing.Image)
+        Me.ToolStripExit.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripExit.Name = "ToolStripExit"
+        Me.ToolStripExit.Size = New System.Drawing.Size(77, 28)
+        Me.ToolStripExit.Text = "ออก (F9)"
+        Me.ToolStripExit.ToolTipText = "กลับสู่โปรแกรมหลัก"
+        '
+        'TxtYears
+        '
+        Me.TxtYears.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtYears.Location = New System.Drawing.Point(587, 55)
+        Me.TxtYears.MaxLength = 4
+        Me.TxtYears.Name = "TxtYears"
+        Me.TxtYears.Size = New System.Drawing.Size(180, 20)
+        Me.TxtYears.TabIndex = 439
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label3.Location = New System.Drawing.Point(494, 84)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(54, 13)
+        Me.Label3.TabIndex = 384
+        Me.Label3.Text = "ชนิดข้อมูล"
+        '
+        'LabelDes
+        '
+        Me.LabelDes.AutoSize = True
+        Me.LabelDes.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.LabelDes.Location = New System.Drawing.Point(584, 106)
+        Me.LabelDes.Name = "LabelDes"
+        Me.LabelDes.Size = New System.Drawing.Size(63, 13)
+        Me.LabelDes.TabIndex = 383
+        Me.LabelDes.Text = "XXXXXXXX"
+        Me.LabelDes.Visible = False
+        '
+        'Txtdaybegin
+        '
+        Me.Txtdaybegin.EditValue = New Date(2006, 2, 6, 0, 0, 0, 0)
+        Me.Txtdaybegin.Location = New System.Drawing.Point(587, 29)
+        Me.Txtdaybegin.Name = "Txtdaybegin"
+        Me.Txtdaybegin.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.Txtdaybegin.Properties.CloseUpKey = New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.F12)
+        Me.Txtdaybegin.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.Txtdaybegin.Size = New System.Drawing.Size(180, 20)
+        Me.Txtdaybegin.TabIndex = 0
+        '
+        'Txtdayend
+        '
+        Me.Txtdayend.EditValue = New Date(2006, 2, 6, 0, 0, 0, 0)
+        Me.Txtdayend.Location = New System.Drawing.Point(587, 55)
+        Me.Txtdayend.Name = "Txtdayend"
+        Me.Txtdayend.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.Txtdayend.Properties.CloseUpKey = New DevExpress.Utils.KeyShortcut(System.Windows.Forms.Keys.F12)
+        Me.Txtdayend.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.Txtdayend.Size = New System.Drawing.Size(180, 20)
+        Me.Txtdayend.TabIndex = 1
+        '
+        'TxtCode1
+        '
+        Me.TxtCode1.CharacterCasing = System.Windows.Forms.CharacterCasing.Upper
+        Me.TxtCode1.Location = New System.Drawing.Point(587, 81)
+        Me.TxtCode1.MaxLength = 15
+        Me.TxtCode1.Name = "TxtCode1"
+        Me.TxtCode1.Size = New System.Drawing.Size(180, 20)
+        Me.TxtCode1.TabIndex = 1
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label2.Location = New System.Drawing.Point(494, 58)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(40, 13)
+        Me.Label2.TabIndex = 351
+        Me.Label2.Text = "ถึงวันที่"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label1.Location = New System.Drawing.Point(494, 32)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(55, 13)
+        Me.Label1.TabIndex = 350
+        Me.Label1.Text = "ตั้งแต่วันที่"
+        '
+        'BtnSeek1
+        '
+        Me.BtnSeek1.Image = CType(resources.GetObject("BtnSeek1.Image"), System.Drawing.Image)
+        Me.BtnSeek1.Location = New System.Drawing.Point(773, 79)
+        Me.BtnSeek1.Name = "BtnSeek1"
+        Me.BtnSeek1.Size = New System.Drawing.Size(27, 23)
+        Me.BtnSeek1.TabIndex = 142
+        Me.BtnSeek1.TabStop = False
+        Me.BtnSeek1.UseVisualStyleBackColor = True
+        '
+        'GroupBox
+        '
+        Me.GroupBox.Controls.Add(Me.RadioButton15)
+        Me.GroupBox.Controls.Add(Me.RadioButton14)
+        Me.GroupBox.Controls.Add(Me.RadioButton13)
+        Me.GroupBox.Controls.Add(Me.RadioButton12)
+        Me.GroupBox.Controls.Add(Me.RadioButton11)
+        Me.GroupBox.Controls.Add(Me.RadioButton10)
+        Me.GroupBox.Controls.Add(Me.RadioButton9)
+        Me.GroupBox.Controls.Add(Me.RadioButton8)
+        Me.GroupBox.Controls.Add(Me.RadioButton7)
+        Me.GroupBox.Controls.Add(Me.RadioButton6)
+        Me.GroupBox.Controls.Add(Me.RadioButton5)
+        Me.GroupBox.Controls.Add(Me.RadioButton4)
+        Me.GroupBox.Controls.Add(Me.RadioButton3)
+        Me.GroupBox.Controls.Add(Me.RadioButton2)
+        Me.GroupBox.Controls.Add(Me.RadioButton1)
+        Me.GroupBox.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox.Name = "GroupBox"
+        Me.GroupBox.Size = New System.Drawing.Size(398, 522)
+        Me.GroupBox.TabIndex = 384
+        Me.GroupBox.TabStop = False
+        Me.GroupBox.Text = "เลือกชนิดรายงาน"
+        '
+        'RadioButton15
+        '
+        Me.RadioButton15.AutoSize = True
+        Me.RadioButton15.Location = New System.Drawing.Point(12, 358)
+        Me.RadioButton15.Name = "RadioButton15"
+        Me.RadioButton15.Size = New System.Drawing.Size(313, 17)
+        Me.RadioButton15.TabIndex = 14
+        Me.RadioButton15.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อแยกตามเรื่องที่ติดต่อ"
+        Me.RadioButton15.UseVisualStyleBackColor = True
+        '
+        'RadioButton14
+        '
+        Me.RadioButton14.AutoSize = True
+        Me.RadioButton14.Location = New System.Drawing.Point(12, 335)
+        Me.RadioButton14.Name = "RadioButton14"
+        Me.RadioButton14.Size = New System.Drawing.Size(327, 17)
+        Me.RadioButton14.TabIndex = 13
+        Me.RadioButton14.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อตามเรื่องที่ติดต่อประจำปี"
+        Me.RadioButton14.UseVisualStyleBackColor = True
+        '
+        'RadioButton13
+        '
+        Me.RadioButton13.AutoSize = True
+        Me.RadioButton13.Location = New System.Drawing.Point(12, 312)
+        Me.RadioButton13.Name = "RadioButton13"
+        Me.RadioButton13.Size = New System.Drawing.Size(334, 17)
+        Me.RadioButton13.TabIndex = 12
+        Me.RadioButton13.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อตามเรื่องที่ติดต่อประจำวัน"
+        Me.RadioButton13.UseVisualStyleBackColor = True
+        '
+        'RadioButton12
+        '
+        Me.RadioButton12.AutoSize = True
+        Me.RadioButton12.Location = New System.Drawing.Point(12, 288)
+        Me.RadioButton12.Name = "RadioButton12"
+        Me.RadioButton12.Size = New System.Drawing.Size(285, 17)
+        Me.RadioButton12.TabIndex = 11
+        Me.RadioButton12.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อแยกตามปัญหา"
+        Me.RadioButton12.UseVisualStyleBackColor = True
+        '
+        'RadioButton11
+        '
+        Me.RadioButton11.AutoSize = True
+        Me.RadioButton11.Location = New System.Drawing.Point(12, 264)
+        Me.RadioButton11.Name = "RadioButton11"
+        Me.RadioButton11.Size = New System.Drawing.Size(299, 17)
+        Me.RadioButton11.TabIndex = 10
+        Me.RadioButton11.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อตามปัญหาประจำปี"
+        Me.RadioButton11.UseVisualStyleBackColor = True
+        '
+        'RadioButton10
+        '
+        Me.RadioButton10.AutoSize = True
+        Me.RadioButton10.Location = New System.Drawing.Point(12, 240)
+        Me.RadioButton10.Name = "RadioButton10"
+        Me.RadioButton10.Size = New System.Drawing.Size(306, 17)
+        Me.RadioButton10.TabIndex = 9
+        Me.RadioButton10.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อตามปัญหาประจำวัน"
+        Me.RadioButton10.UseVisualStyleBackColor = True
+        '
+        'RadioButton9
+        '
+        Me.RadioButton9.AutoSize = True
+        Me.RadioButton9.Location = New System.Drawing.Point(12, 216)
+        Me.RadioButton9.Name = "RadioButton9"
+        Me.RadioButton9.Size = New System.Drawing.Size(288, 17)
+        Me.RadioButton9.TabIndex = 8
+        Me.RadioButton9.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อแยกตามจังหวัด"
+        Me.RadioButton9.UseVisualStyleBackColor = True
+        '
+        'RadioButton8
+        '
+        Me.RadioButton8.AutoSize = True
+        Me.RadioButton8.Location = New System.Drawing.Point(12, 192)
+        Me.RadioButton8.Name = "RadioButton8"
+        Me.RadioButton8.Size = New System.Drawing.Size(269, 17)
+        Me.RadioButton8.TabIndex = 7
+        Me.RadioButton8.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อแยกตามสื่อ"
+        Me.RadioButton8.UseVisualStyleBackColor = True
+        '
+        'RadioButton7
+        '
+        Me.RadioButton7.AutoSize = True
+        Me.RadioButton7.Location = New System.Drawing.Point(12, 168)
+        Me.RadioButton7.Name = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(283, 17)
+        Me.RadioButton7.TabIndex = 6
+        Me.RadioButton7.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อตามสื่อประจำปี"
+        Me.RadioButton7.UseVisualStyleBackColor = True
+        '
+        'RadioButton6
+        '
+        Me.RadioButton6.AutoSize = True
+        Me.RadioButton6.Location = New System.Drawing.Point(12, 144)
+        Me.RadioButton6.Name = "RadioButton6"
+        Me.RadioButton6.Size = New System.Drawing.Size(290, 17)
+        Me.RadioButton6.TabIndex = 5
+        Me.RadioButton6.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อตามสื่อประจำวัน"
+        Me.RadioButton6.UseVisualStyleBackColor = True
+        '
+        'RadioButton5
+        '
+        Me.RadioButton5.AutoSize = True
+        Me.RadioButton5.Location = New System.Drawing.Point(12, 120)
+        Me.RadioButton5.Name = "RadioButton5"
+        Me.RadioButton5.Size = New System.Drawing.Size(304, 17)
+        Me.RadioButton5.TabIndex = 4
+        Me.RadioButton5.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อแยกตามชนิดข้อมูล"
+        Me.RadioButton5.UseVisualStyleBackColor = True
+        '
+        'RadioButton4
+        '
+        Me.RadioButton4.AutoSize = True
+        Me.RadioButton4.Location = New System.Drawing.Point(12, 96)
+        Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(318, 17)
+        Me.RadioButton4.TabIndex = 3
+        Me.RadioButton4.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อตามชนิดข้อมูลประจำปี"
+        Me.RadioButton4.UseVisualStyleBackColor = True
+        '
+        'RadioButton3
+        '
+        Me.RadioButton3.AutoSize = True
+        Me.RadioButton3.Location = New System.Drawing.Point(12, 72)
+        Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(325, 17)
+        Me.RadioButton3.TabIndex = 2
+        Me.RadioButton3.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อตามชนิดข้อมูลประจำวัน"
+        Me.RadioButton3.UseVisualStyleBackColor = True
+        '
+        'RadioButton2
+        '
+        Me.RadioButton2.AutoSize = True
+        Me.RadioButton2.Location = New System.Drawing.Point(12, 48)
+        Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(252, 17)
+        Me.RadioButton2.TabIndex = 1
+        Me.RadioButton2.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อประจำปี"
+        Me.RadioButton2.UseVisualStyleBackColor = True
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.AutoSize = True
+        Me.RadioButton1.Checked = True
+        Me.RadioButton1.Location = New System.Drawing.Point(12, 24)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(259, 17)
+        Me.RadioButton1.TabIndex = 0
+        Me.RadioButton1.TabStop = True
+        Me.RadioButton1.Text = "รายงานเชิงวิเคราะห์สรุปจำนวนการติดต่อประจำวัน"
+        Me.RadioButton1.UseVisualStyleBackColor = True
+        '
+        'PictureBoxBg
+        '
+        Me.PictureBoxBg.Image = CType(resources.GetObject("PictureBoxBg.Image"), System.Drawing.Image)
+        Me.PictureBoxBg.Location = New System.Drawing.Point(794, 525)
+        Me.PictureBoxBg.Name = "PictureBoxBg"
+        Me.PictureBoxBg.Size = New System.Drawing.Size(48, 46)
+        Me.PictureBoxBg.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBoxBg.TabIndex = 385
+        Me.PictureBoxBg.TabStop = False
+        '
+        'TabControl
+        '
+        Me.TabControl.Controls.Add(Me.TabPage1)
+        Me.TabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl.Location = New System.Drawing.Point(0, 31)
+        Me.TabControl.Name = "TabControl"
+        Me.TabControl.SelectedIndex = 0
+        Me.TabControl.Size = New System.Drawing.Size(842, 540)
+        Me.TabControl.TabIndex = 440
+        Me.TabControl.TabStop = False
+        '
+        'TabPage1
+        '
+        Me.TabPage1.BackColor = System.Drawing.SystemColors.Control
+        Me.TabPage1.Controls.Add(Me.PictureBox1)
+        Me.TabPage1.Controls.Add(Me.TxtYears)
+        Me.TabPage1.Controls.Add(Me.GroupBox)
+        Me.TabPage1.Controls.Add(Me.Label1)
+        Me.TabPage1.Controls.Add(Me.Label3)
+        Me.TabPage1.Controls.Add(Me.Label2)
+        Me.TabPage1.Controls.Add(Me.BtnSeek1)
+        Me.TabPage1.Controls.Add(Me.LabelDes)
+        Me.TabPage1.Controls.Add(Me.TxtCode1)
+        Me.TabPage1.Controls.Add(Me.Txtdayend)
+        Me.TabPage1.Controls.Add(Me.Txtdaybegin)
+        Me.TabPage1.ImageIndex = 0
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(834, 514)
+        Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = "เลือกรายงาน"
+        '
+        'PictureBox1
+        '
+        Me.PictureBox1.Image = CType(resources.GetObject("PictureBox1.Image"), System.Drawing.Image)
+        Me.PictureBox1.Location = New System.Drawing.Point(790, 472)
+        Me.PictureBox1.Name = "PictureBox1"
+        Me.PictureBox1.Size = New System.Drawing.Size(48, 46)
+        Me.PictureBox1.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox1.TabIndex = 51
+        Me.PictureBox1.TabStop = False
+        '
+        'Frm_repcallanalysis
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.ClientSize = New System.Drawing.Size(842, 571)
+        Me.Controls.Add(Me.TabControl)
+        Me.Controls.Add(Me.PictureBoxBg)
+        Me.Controls.Add(Me.ToolStrip)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.Name = "Frm_repcallanalysis"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "รายงานสรุปการติดต่อเชิงวิเคราะห์"
+        Me.ToolStrip.ResumeLayout(False)
+        Me.ToolStrip.PerformLayout()
+        CType(Me.Txtdaybegin.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Txtdaybegin.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Txtdayend.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Txtdayend.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox.ResumeLayout(False)
+        Me.GroupBox.PerformLayout()
+        CType(Me.PictureBoxBg, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabControl.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        Me.TabPage1.PerformLayout()
+        CType(Me.PictureBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripPrint As System.Windows.Forms.ToolStripButton
+
+End Class

@@ -1,0 +1,632 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_seekarappoint
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Frm_seekarappoint))
+        Me.ToolStrip = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripClear = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripExit = New System.Windows.Forms.ToolStripButton()
+        Me.GroupBox = New System.Windows.Forms.GroupBox()
+        Me.RadioButton8 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton9 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton7 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton6 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton5 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton4 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton3 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton()
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton()
+        Me.GridControl = New DevExpress.XtraGrid.GridControl()
+        Me.GridView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me.Docno = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Days = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Arcode = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Arname = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Arprovince = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Artel = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.Armobile = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me.BtnSeek = New System.Windows.Forms.Button()
+        Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox()
+        Me.ComboAppointlevel = New System.Windows.Forms.ComboBox()
+        Me.ComboAppointstatus = New System.Windows.Forms.ComboBox()
+        Me.ComboArprovince = New System.Windows.Forms.ComboBox()
+        Me.TxtEndday = New DevExpress.XtraEditors.DateEdit()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.TxtBeginday = New DevExpress.XtraEditors.DateEdit()
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.TxtSeek = New System.Windows.Forms.TextBox()
+        Me.TabControl = New System.Windows.Forms.TabControl()
+        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.ToolStrip.SuspendLayout()
+        Me.GroupBox.SuspendLayout()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        CType(Me.TxtEndday.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TxtEndday.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TxtBeginday.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.TxtBeginday.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TabControl.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'ToolStrip
+        '
+        Me.ToolStrip.BackgroundImage = CType(resources.GetObject("ToolStrip.BackgroundImage"), System.Drawing.Image)
+        Me.ToolStrip.ImageScalingSize = New System.Drawing.Size(24, 24)
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripClear, Me.ToolStripExit})
+        Me.ToolStrip.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip.Name = "ToolStrip"
+        Me.ToolStrip.Size = New System.Drawing.Size(842, 31)
+        Me.ToolStrip.TabIndex = 1
+        Me.ToolStrip.Text = "เพิ่ม"
+        '
+        'ToolStripClear
+        '
+        Me.ToolStripClear.Image = CType(resources.GetObject("ToolStripClear.Image"), System.Drawing.Image)
+        Me.ToolStripClear.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripClear.Name = "ToolStripClear"
+        Me.ToolStripClear.Size = New System.Drawing.Size(80, 28)
+        Me.ToolStripClear.Text = "ล้าง (F4)  "
+        Me.ToolStripClear.ToolTipText = "ล้างข้อความ"
+        '
+        'ToolStripExit
+        '
+        Me.ToolStripExit.Image = CType(resources.GetObject("ToolStripExit.Image"), System.Drawing.Image)
+        Me.ToolStripExit.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripExit.Name = "ToolStripExit"
+        Me.ToolStripExit.Size = New System.Drawing.Size(80, 28)
+        Me.ToolStripExit.Text = "ออก (F9) "
+        Me.ToolStripExit.ToolTipText = "กลับสู่โปรแกรมหลัก"
+        '
+        'GroupBox
+        '
+        Me.GroupBox.Controls.Add(Me.RadioButton8)
+        Me.GroupBox.Controls.Add(Me.RadioButton9)
+        Me.GroupBox.Controls.Add(Me.RadioButton7)
+        Me.GroupBox.Controls.Add(Me.RadioButton6)
+        Me.GroupBox.Controls.Add(Me.RadioButton5)
+        Me.GroupBox.Controls.Add(Me.RadioButton4)
+        Me.GroupBox.Controls.Add(Me.RadioButton3)
+        Me.GroupBox.Controls.Add(Me.RadioButton2)
+        Me.GroupBox.Controls.Add(Me.RadioButton1)
+        Me.GroupBox.Location = New System.Drawing.Point(8, 6)
+        Me.GroupBox.Name = "GroupBox"
+        Me.GroupBox.Size = New System.Drawing.Size(820, 82)
+        Me.GroupBox.TabIndex = 2
+        Me.GroupBox.TabStop = False
+        '
+        'RadioButton8
+        '
+        Me.RadioButton8.AutoSize = True
+        Me.RadioButton8.Location = New System.Drawing.Point(492, 43)
+        Me.RadioButton8.Name = "RadioButton8"
+        Me.RadioButton8.Size = New System.Drawing.Size(91, 17)
+        Me.RadioButton8.TabIndex = 12
+        Me.RadioButton8.Text = "ค้นจากสถานที่"
+        Me.RadioButton8.UseVisualStyleBackColor = True
+        '
+        'RadioButton9
+        '
+        Me.RadioButton9.AutoSize = True
+        Me.RadioButton9.Location = New System.Drawing.Point(645, 19)
+        Me.RadioButton9.Name = "RadioButton9"
+        Me.RadioButton9.Size = New System.Drawing.Size(117, 17)
+        Me.RadioButton9.TabIndex = 11
+        Me.RadioButton9.Text = "ค้นจากเลขที่เอกสาร"
+        Me.RadioButton9.UseVisualStyleBackColor = True
+        '
+        'RadioButton7
+        '
+        Me.RadioButton7.AutoSize = True
+        Me.RadioButton7.Location = New System.Drawing.Point(492, 19)
+        Me.RadioButton7.Name = "RadioButton7"
+        Me.RadioButton7.Size = New System.Drawing.Size(89, 17)
+        Me.RadioButton7.TabIndex = 10
+        Me.RadioButton7.Text = "ค้นจากสถานะ"
+        Me.RadioButton7.UseVisualStyleBackColor = True
+        '
+        'RadioButton6
+        '
+        Me.RadioButton6.AutoSize = True
+        Me.RadioButton6.Location = New System.Drawing.Point(322, 43)
+        Me.RadioButton6.Name = "RadioButton6"
+        Me.RadioButton6.Size = New System.Drawing.Size(116, 17)
+        Me.RadioButton6.TabIndex = 6
+        Me.RadioButton6.Text = "ค้นจากระดับการนัด"
+        Me.RadioButton6.UseVisualStyleBackColor = True
+        '
+        'RadioButton5
+        '
+        Me.RadioButton5.AutoSize = True
+        Me.RadioButton5.Location = New System.Drawing.Point(322, 19)
+        Me.RadioButton5.Name = "RadioButton5"
+        Me.RadioButton5.Size = New System.Drawing.Size(116, 17)
+        Me.RadioButton5.TabIndex = 5
+        Me.RadioButton5.Text = "ค้นจากหัวข้อการนัด"
+        Me.RadioButton5.UseVisualStyleBackColor = True
+        '
+        'RadioButton4
+        '
+        Me.RadioButton4.AutoSize = True
+        Me.RadioButton4.Location = New System.Drawing.Point(159, 43)
+        Me.RadioButton4.Name = "RadioButton4"
+        Me.RadioButton4.Size = New System.Drawing.Size(123, 17)
+        Me.RadioButton4.TabIndex = 4
+        Me.RadioButton4.Text = "ค้นจากเบอร์โทรศัพท์"
+        Me.RadioButton4.UseVisualStyleBackColor = True
+        '
+        'RadioButton3
+        '
+        Me.RadioButton3.AutoSize = True
+        Me.RadioButton3.Location = New System.Drawing.Point(159, 19)
+        Me.RadioButton3.Name = "RadioButton3"
+        Me.RadioButton3.Size = New System.Drawing.Size(89, 17)
+        Me.RadioButton3.TabIndex = 3
+        Me.RadioButton3.Text = "ค้นจากจังหวัด"
+        Me.RadioButton3.UseVisualStyleBackColor = True
+        '
+        'RadioButton2
+        '
+        Me.RadioButton2.AutoSize = True
+        Me.RadioButton2.Location = New System.Drawing.Point(13, 43)
+        Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.Size = New System.Drawing.Size(124, 17)
+        Me.RadioButton2.TabIndex = 1
+        Me.RadioButton2.Text = "ค้นจากรหัสชนิดข้อมูล"
+        Me.RadioButton2.UseVisualStyleBackColor = True
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.AutoSize = True
+        Me.RadioButton1.Checked = True
+        Me.RadioButton1.Location = New System.Drawing.Point(13, 19)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.Size = New System.Drawing.Size(96, 17)
+        Me.RadioButton1.TabIndex = 0
+        Me.RadioButton1.TabStop = True
+        Me.RadioButton1.Text = "ค้นจากชื่อลูกค้า"
+        Me.RadioButton1.UseVisualStyleBackColor = True
+        '
+        'GridControl
+        '
+        Me.GridControl.Location = New System.Drawing.Point(8, 183)
+        Me.GridControl.LookAndFeel.Style = DevExpress.LookAndFeel.LookAndFeelStyle.Office2003
+        Me.GridControl.MainView = Me.GridView
+        Me.GridControl.Name = "GridControl"
+        Me.GridControl.Size = New System.Drawing.Size(818, 323)
+        Me.GridControl.TabIndex = 21
+        Me.GridControl.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView})
+        '
+        'GridView
+        '
+        Me.GridView.Appearance.ColumnFilterButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.ColumnFilterButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView.Appearance.ColumnFilterButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.ColumnFilterButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.ColumnFilterButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView.Appearance.ColumnFilterButton.Options.UseBackColor = True
+        Me.GridView.Appearance.ColumnFilterButton.Options.UseBorderColor = True
+        Me.GridView.Appearance.ColumnFilterButton.Options.UseForeColor = True
+        Me.GridView.Appearance.ColumnFilterButtonActive.BackColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView.Appearance.ColumnFilterButtonActive.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(154, Byte), Integer), CType(CType(190, Byte), Integer), CType(CType(243, Byte), Integer))
+        Me.GridView.Appearance.ColumnFilterButtonActive.BorderColor = System.Drawing.Color.FromArgb(CType(CType(247, Byte), Integer), CType(CType(251, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView.Appearance.ColumnFilterButtonActive.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.ColumnFilterButtonActive.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView.Appearance.ColumnFilterButtonActive.Options.UseBackColor = True
+        Me.GridView.Appearance.ColumnFilterButtonActive.Options.UseBorderColor = True
+        Me.GridView.Appearance.ColumnFilterButtonActive.Options.UseForeColor = True
+        Me.GridView.Appearance.Empty.BackColor = System.Drawing.Color.Azure
+        Me.GridView.Appearance.Empty.Options.UseBackColor = True
+        Me.GridView.Appearance.EvenRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(215, Byte), Integer))
+        Me.GridView.Appearance.EvenRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.EvenRow.Options.UseBackColor = True
+        Me.GridView.Appearance.EvenRow.Options.UseForeColor = True
+        Me.GridView.Appearance.FilterCloseButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.FilterCloseButton.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView.Appearance.FilterCloseButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.FilterCloseButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.FilterCloseButton.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView.Appearance.FilterCloseButton.Options.UseBackColor = True
+        Me.GridView.Appearance.FilterCloseButton.Options.UseBorderColor = True
+        Me.GridView.Appearance.FilterCloseButton.Options.UseForeColor = True
+        Me.GridView.Appearance.FilterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView.Appearance.FilterPanel.ForeColor = System.Drawing.Color.White
+        Me.GridView.Appearance.FilterPanel.Options.UseBackColor = True
+        Me.GridView.Appearance.FilterPanel.Options.UseForeColor = True
+        Me.GridView.Appearance.FixedLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(59, Byte), Integer), CType(CType(97, Byte), Integer), CType(CType(156, Byte), Integer))
+        Me.GridView.Appearance.FixedLine.Options.UseBackColor = True
+        Me.GridView.Appearance.FocusedCell.BackColor = System.Drawing.Color.White
+        Me.GridView.Appearance.FocusedCell.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.FocusedCell.Options.UseBackColor = True
+        Me.GridView.Appearance.FocusedCell.Options.UseForeColor = True
+        Me.GridView.Appearance.FocusedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
+        Me.GridView.Appearance.FocusedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView.Appearance.FocusedRow.Options.UseBackColor = True
+        Me.GridView.Appearance.FocusedRow.Options.UseForeColor = True
+        Me.GridView.Appearance.FooterPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.FooterPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView.Appearance.FooterPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.FooterPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.FooterPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView.Appearance.FooterPanel.Options.UseBackColor = True
+        Me.GridView.Appearance.FooterPanel.Options.UseBorderColor = True
+        Me.GridView.Appearance.FooterPanel.Options.UseForeColor = True
+        Me.GridView.Appearance.GroupButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView.Appearance.GroupButton.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView.Appearance.GroupButton.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.GroupButton.Options.UseBackColor = True
+        Me.GridView.Appearance.GroupButton.Options.UseBorderColor = True
+        Me.GridView.Appearance.GroupButton.Options.UseForeColor = True
+        Me.GridView.Appearance.GroupFooter.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView.Appearance.GroupFooter.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView.Appearance.GroupFooter.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.GroupFooter.Options.UseBackColor = True
+        Me.GridView.Appearance.GroupFooter.Options.UseBorderColor = True
+        Me.GridView.Appearance.GroupFooter.Options.UseForeColor = True
+        Me.GridView.Appearance.GroupPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(62, Byte), Integer), CType(CType(109, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView.Appearance.GroupPanel.ForeColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.GroupPanel.Options.UseBackColor = True
+        Me.GridView.Appearance.GroupPanel.Options.UseForeColor = True
+        Me.GridView.Appearance.GroupRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView.Appearance.GroupRow.BorderColor = System.Drawing.Color.FromArgb(CType(CType(193, Byte), Integer), CType(CType(216, Byte), Integer), CType(CType(247, Byte), Integer))
+        Me.GridView.Appearance.GroupRow.Font = New System.Drawing.Font("Tahoma", 8.0!, System.Drawing.FontStyle.Bold)
+        Me.GridView.Appearance.GroupRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.GroupRow.Options.UseBackColor = True
+        Me.GridView.Appearance.GroupRow.Options.UseBorderColor = True
+        Me.GridView.Appearance.GroupRow.Options.UseFont = True
+        Me.GridView.Appearance.GroupRow.Options.UseForeColor = True
+        Me.GridView.Appearance.HeaderPanel.BackColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.HeaderPanel.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(132, Byte), Integer), CType(CType(171, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView.Appearance.HeaderPanel.BorderColor = System.Drawing.Color.FromArgb(CType(CType(221, Byte), Integer), CType(CType(236, Byte), Integer), CType(CType(254, Byte), Integer))
+        Me.GridView.Appearance.HeaderPanel.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.GridView.Appearance.HeaderPanel.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.HeaderPanel.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.GridView.Appearance.HeaderPanel.Options.UseBackColor = True
+        Me.GridView.Appearance.HeaderPanel.Options.UseBorderColor = True
+        Me.GridView.Appearance.HeaderPanel.Options.UseFont = True
+        Me.GridView.Appearance.HeaderPanel.Options.UseForeColor = True
+        Me.GridView.Appearance.HideSelectionRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(106, Byte), Integer), CType(CType(153, Byte), Integer), CType(CType(228, Byte), Integer))
+        Me.GridView.Appearance.HideSelectionRow.ForeColor = System.Drawing.Color.White
+        Me.GridView.Appearance.HideSelectionRow.Options.UseBackColor = True
+        Me.GridView.Appearance.HideSelectionRow.Options.UseForeColor = True
+        Me.GridView.Appearance.HorzLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView.Appearance.HorzLine.Options.UseBackColor = True
+        Me.GridView.Appearance.OddRow.BackColor = System.Drawing.Color.White
+        Me.GridView.Appearance.OddRow.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.OddRow.Options.UseBackColor = True
+        Me.GridView.Appearance.OddRow.Options.UseForeColor = True
+        Me.GridView.Appearance.Preview.BackColor = System.Drawing.Color.FromArgb(CType(CType(249, Byte), Integer), CType(CType(252, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.GridView.Appearance.Preview.ForeColor = System.Drawing.Color.FromArgb(CType(CType(88, Byte), Integer), CType(CType(129, Byte), Integer), CType(CType(185, Byte), Integer))
+        Me.GridView.Appearance.Preview.Options.UseBackColor = True
+        Me.GridView.Appearance.Preview.Options.UseForeColor = True
+        Me.GridView.Appearance.Row.BackColor = System.Drawing.Color.White
+        Me.GridView.Appearance.Row.ForeColor = System.Drawing.Color.Black
+        Me.GridView.Appearance.Row.Options.UseBackColor = True
+        Me.GridView.Appearance.Row.Options.UseForeColor = True
+        Me.GridView.Appearance.RowSeparator.BackColor = System.Drawing.Color.White
+        Me.GridView.Appearance.RowSeparator.Options.UseBackColor = True
+        Me.GridView.Appearance.SelectedRow.BackColor = System.Drawing.Color.FromArgb(CType(CType(69, Byte), Integer), CType(CType(126, Byte), Integer), CType(CType(217, Byte), Integer))
+        Me.GridView.Appearance.SelectedRow.ForeColor = System.Drawing.Color.White
+        Me.GridView.Appearance.SelectedRow.Options.UseBackColor = True
+        Me.GridView.Appearance.SelectedRow.Options.UseForeColor = True
+        Me.GridView.Appearance.VertLine.BackColor = System.Drawing.Color.FromArgb(CType(CType(99, Byte), Integer), CType(CType(127, Byte), Integer), CType(CType(196, Byte), Integer))
+        Me.GridView.Appearance.VertLine.Options.UseBackColor = True
+        Me.GridView.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.Docno, Me.Days, Me.Arcode, Me.Arname, Me.Arprovince, Me.Artel, Me.Armobile})
+        Me.GridView.GridControl = Me.GridControl
+        Me.GridView.Name = "GridView"
+        Me.GridView.OptionsBehavior.AutoPopulateColumns = False
+        Me.GridView.OptionsCustomization.AllowColumnMoving = False
+        Me.GridView.OptionsCustomization.AllowColumnResizing = False
+        Me.GridView.OptionsCustomization.AllowGroup = False
+        Me.GridView.OptionsView.EnableAppearanceEvenRow = True
+        Me.GridView.OptionsView.EnableAppearanceOddRow = True
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        Me.GridView.PaintStyleName = "Office2003"
+        '
+        'Docno
+        '
+        Me.Docno.Caption = "เลขที่เอกสาร"
+        Me.Docno.FieldName = "Docno"
+        Me.Docno.Name = "Docno"
+        Me.Docno.OptionsColumn.AllowEdit = False
+        Me.Docno.OptionsColumn.AllowFocus = False
+        Me.Docno.Visible = True
+        Me.Docno.VisibleIndex = 0
+        Me.Docno.Width = 83
+        '
+        'Days
+        '
+        Me.Days.Caption = "วันที่บันทึก"
+        Me.Days.FieldName = "Days"
+        Me.Days.Name = "Days"
+        Me.Days.OptionsColumn.AllowEdit = False
+        Me.Days.OptionsColumn.AllowFocus = False
+        Me.Days.Visible = True
+        Me.Days.VisibleIndex = 1
+        Me.Days.Width = 70
+        '
+        'Arcode
+        '
+        Me.Arcode.Caption = "รหัสลูกค้า"
+        Me.Arcode.FieldName = "Arcode"
+        Me.Arcode.Name = "Arcode"
+        Me.Arcode.OptionsColumn.AllowEdit = False
+        Me.Arcode.OptionsColumn.AllowFocus = False
+        Me.Arcode.Visible = True
+        Me.Arcode.VisibleIndex = 2
+        Me.Arcode.Width = 77
+        '
+        'Arname
+        '
+        Me.Arname.Caption = "ชื่อ"
+        Me.Arname.FieldName = "Arname"
+        Me.Arname.Name = "Arname"
+        Me.Arname.OptionsColumn.AllowEdit = False
+        Me.Arname.OptionsColumn.AllowFocus = False
+        Me.Arname.Visible = True
+        Me.Arname.VisibleIndex = 3
+        Me.Arname.Width = 160
+        '
+        'Arprovince
+        '
+        Me.Arprovince.Caption = "จังหวัด"
+        Me.Arprovince.FieldName = "Arprovince"
+        Me.Arprovince.Name = "Arprovince"
+        Me.Arprovince.OptionsColumn.AllowEdit = False
+        Me.Arprovince.OptionsColumn.AllowFocus = False
+        Me.Arprovince.Visible = True
+        Me.Arprovince.VisibleIndex = 4
+        Me.Arprovince.Width = 120
+        '
+        'Artel
+        '
+        Me.Artel.Caption = "เบอร์โทรศัพท์"
+        Me.Artel.FieldName = "Artel"
+        Me.Artel.Name = "Artel"
+        Me.Artel.OptionsColumn.AllowEdit = False
+        Me.Artel.OptionsColumn.AllowFocus = False
+        Me.Artel.Visible = True
+        Me.Artel.VisibleIndex = 5
+        Me.Artel.Width = 150
+        '
+        'Armobile
+        '
+        Me.Armobile.Caption = "มือถือ"
+        Me.Armobile.FieldName = "Armobile"
+        Me.Armobile.Name = "Armobile"
+        Me.Armobile.OptionsColumn.AllowEdit = False
+        Me.Armobile.OptionsColumn.AllowFocus = False
+        Me.Armobile.Visible = True
+        Me.Armobile.VisibleIndex = 6
+        Me.Armobile.Width = 141
+        '
+        'BtnSeek
+        '
+        Me.BtnSeek.Image = CType(resources.GetObject("BtnSeek.Image"), System.Drawing.Image)
+        Me.BtnSeek.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.BtnSeek.Location = New System.Drawing.Point(733, 33)
+        Me.BtnSeek.Name = "BtnSeek"
+        Me.BtnSeek.Size = New System.Drawing.Size(79, 43)
+        Me.BtnSeek.TabIndex = 20
+        Me.BtnSeek.Text = "ค้น (F7)"
+        Me.BtnSeek.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.BtnSeek.UseVisualStyleBackColor = True
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.ComboAppointlevel)
+        Me.GroupBox1.Controls.Add(Me.ComboAppointstatus)
+        Me.GroupBox1.Controls.Add(Me.BtnSeek)
+        Me.GroupBox1.Controls.Add(Me.ComboArprovince)
+        Me.GroupBox1.Controls.Add(Me.TxtEndday)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.TxtBeginday)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.TxtSeek)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 91)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(818, 83)
+        Me.GroupBox1.TabIndex = 63
+        Me.GroupBox1.TabStop = False
+        '
+        'ComboAppointlevel
+        '
+        Me.ComboAppointlevel.FormattingEnabled = True
+        Me.ComboAppointlevel.Items.AddRange(New Object() {"1 = สำคัญ", "2 = ปานกลาง", "3 = ไม่สำคัญ"})
+        Me.ComboAppointlevel.Location = New System.Drawing.Point(111, 45)
+        Me.ComboAppointlevel.Name = "ComboAppointlevel"
+        Me.ComboAppointlevel.Size = New System.Drawing.Size(318, 21)
+        Me.ComboAppointlevel.TabIndex = 71
+        '
+        'ComboAppointstatus
+        '
+        Me.ComboAppointstatus.FormattingEnabled = True
+        Me.ComboAppointstatus.Items.AddRange(New Object() {"Appoint", "Outoffice", "Metting", "Busy"})
+        Me.ComboAppointstatus.Location = New System.Drawing.Point(111, 45)
+        Me.ComboAppointstatus.Name = "ComboAppointstatus"
+        Me.ComboAppointstatus.Size = New System.Drawing.Size(318, 21)
+        Me.ComboAppointstatus.TabIndex = 70
+        '
+        'ComboArprovince
+        '
+        Me.ComboArprovince.FormattingEnabled = True
+        Me.ComboArprovince.Location = New System.Drawing.Point(111, 45)
+        Me.ComboArprovince.Name = "ComboArprovince"
+        Me.ComboArprovince.Size = New System.Drawing.Size(318, 21)
+        Me.ComboArprovince.TabIndex = 69
+        '
+        'TxtEndday
+        '
+        Me.TxtEndday.EditValue = Nothing
+        Me.TxtEndday.Location = New System.Drawing.Point(296, 19)
+        Me.TxtEndday.Name = "TxtEndday"
+        Me.TxtEndday.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.TxtEndday.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.TxtEndday.Size = New System.Drawing.Size(133, 20)
+        Me.TxtEndday.TabIndex = 67
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label3.Location = New System.Drawing.Point(250, 22)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(40, 13)
+        Me.Label3.TabIndex = 68
+        Me.Label3.Text = "ถึงวันที่"
+        '
+        'TxtBeginday
+        '
+        Me.TxtBeginday.EditValue = Nothing
+        Me.TxtBeginday.Location = New System.Drawing.Point(111, 19)
+        Me.TxtBeginday.Name = "TxtBeginday"
+        Me.TxtBeginday.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.TxtBeginday.Properties.VistaTimeProperties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.TxtBeginday.Size = New System.Drawing.Size(133, 20)
+        Me.TxtBeginday.TabIndex = 65
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(222, Byte))
+        Me.Label2.Location = New System.Drawing.Point(10, 22)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(55, 13)
+        Me.Label2.TabIndex = 66
+        Me.Label2.Text = "ตั้งแต่วันที่"
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(10, 50)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(43, 13)
+        Me.Label1.TabIndex = 64
+        Me.Label1.Text = "เงื่อนไข"
+        '
+        'TxtSeek
+        '
+        Me.TxtSeek.Location = New System.Drawing.Point(111, 45)
+        Me.TxtSeek.Name = "TxtSeek"
+        Me.TxtSeek.Size = New System.Drawing.Size(616, 20)
+        Me.TxtSeek.TabIndex = 63
+        '
+        'TabControl
+        '
+        Me.TabControl.Controls.Add(Me.TabPage1)
+        Me.TabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl.Location = New System.Drawing.Point(0, 31)
+        Me.TabControl.Name = "TabControl"
+        Me.TabControl.SelectedIndex = 0
+        Me.TabControl.Size = New System.Drawing.Size(842, 540)
+        Me.TabControl.TabIndex = 64
+        Me.TabControl.TabStop = False
+        '
+        'TabPage1
+        '
+        Me.TabPage1.BackColor = System.Drawing.SystemColors.Control
+        Me.TabPage1.Controls.Add(Me.GroupBox)
+        Me.TabPage1.Controls.Add(Me.GroupBox1)
+        Me.TabPage1.Controls.Add(Me.GridControl)
+        Me.TabPage1.ImageIndex = 0
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(834, 514)
+        Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = "เงื่อนไขการค้นหา"
+        '
+        'Frm_seekarappoint
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(842, 571)
+        Me.Controls.Add(Me.TabControl)
+        Me.Controls.Add(Me.ToolStrip)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.Name = "Frm_seekarappoint"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "ค้นหาข้อมูการนัดหมาย"
+        Me.ToolStrip.ResumeLayout(False)
+        Me.ToolStrip.PerformLayout()
+        Me.GroupBox.ResumeLayout(False)
+        Me.GroupBox.PerformLayout()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        CType(Me.TxtEndday.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TxtEndday.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TxtBeginday.Properties.VistaTimeProperties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.TxtBeginday.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TabControl.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents GridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Docno As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Days As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BtnSeek As System.Windows.Forms.Button
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents RadioButton9 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton7 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton6 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton5 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton4 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton3 As System.Windows.Forms.RadioButton
+    Friend WithEvents Arprovince As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Artel As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Arname As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Arcode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Armobile As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RadioButton8 As System.Windows.Forms.RadioButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents ComboAppointlevel As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboAppointstatus As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboArprovince As System.Windows.Forms.ComboBox
+    Friend WithEvents TxtEndday As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents TxtBeginday As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents TxtSeek As System.Windows.Forms.TextBox
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+End Class

@@ -1,0 +1,57 @@
+Partial Class Frm_task
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripDel As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripPrint As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripDesign As System.Windows.Forms.ToolStripButton
+    Friend WithEvents OpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TxtDocno As System.Windows.Forms.TextBox
+    Friend WithEvents BtmAdj As System.Windows.Forms.Button
+    Friend WithEvents TxtArsectorcode As System.Windows.Forms.TextBox
+    Friend WithEvents BtnRemoveItem As System.Windows.Forms.Button
+    Friend WithEvents BtnAddItem As System.Windows.Forms.Button
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents GridControlDetail As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewDetail As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Taskitem As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Taskdes As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BtnAutorun As System.Windows.Forms.Button
+    Friend WithEvents BtnSeekCallcenter As System.Windows.Forms.Button
+    Friend WithEvents TxtDays As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents BtnDeleteitemperson As System.Windows.Forms.Button
+    Friend WithEvents BtnAdditemperson As System.Windows.Forms.Button
+    Friend WithEvents GridControlPolicy As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewPolicy As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Personcode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemButtonEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents Personname As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents BtnAdjitemfile As System.Windows.Forms.Button
+    Friend WithEvents BtnDeleteitemfile As System.Windows.Forms.Button
+    Friend WithEvents BtnAdditemfile As System.Windows.Forms.Button
+    Friend WithEvents GridControlFile As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewFile As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Taskfileitem As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Taskfiledes As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Taskfilepath As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemButtonEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents ComboUrgent As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboPolicylevel As System.Windows.Forms.ComboBox
+    Friend WithEvents RepositoryItemButtonEdit4 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+End Class
