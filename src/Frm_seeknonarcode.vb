@@ -136,7 +136,7 @@ Public Class Frm_seeknonarcode
     End Sub
 
 
-    Private Sub BtnSeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnSeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSeek.Click
         Call SeekData()
     End Sub
 

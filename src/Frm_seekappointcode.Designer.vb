@@ -1,0 +1,228 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Frm_seekappointcode
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.ToolStrip = New System.Windows.Forms.ToolStrip
+        Me.ToolStripClear = New System.Windows.Forms.ToolStripButton
+        Me.ToolStripExit = New System.Windows.Forms.ToolStripButton
+        Me.ToolTip = New System.Windows.Forms.ToolTip(Me.components)
+        Me.TabControl = New System.Windows.Forms.TabControl
+        Me.TabPage1 = New System.Windows.Forms.TabPage
+        Me.GroupBox = New System.Windows.Forms.GroupBox
+        Me.RadioButton1 = New System.Windows.Forms.RadioButton
+        Me.RadioButton2 = New System.Windows.Forms.RadioButton
+        Me.LbSeektopic = New System.Windows.Forms.Label
+        Me.TxtSeek = New System.Windows.Forms.TextBox
+        Me.BtnSeek = New System.Windows.Forms.Button
+        Me.GridControl = New DevExpress.XtraGrid.GridControl
+        Me.GridView = New DevExpress.XtraGrid.Views.Grid.GridView
+        Me.Appointcode = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.Appointdes = New DevExpress.XtraGrid.Columns.GridColumn
+        Me.ToolStrip.SuspendLayout()
+        Me.TabControl.SuspendLayout()
+        Me.TabPage1.SuspendLayout()
+        Me.GroupBox.SuspendLayout()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'ToolStrip
+        '
+        Me.ToolStrip.ImageScalingSize = New System.Drawing.Size(24, 24)
+        Me.ToolStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripClear, Me.ToolStripExit})
+        Me.ToolStrip.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip.Name = "ToolStrip"
+        Me.ToolStrip.Size = New System.Drawing.Size(842, 31)
+        Me.ToolStrip.TabIndex = 1
+        '
+        'ToolStripClear
+        '
+        Me.ToolStripClear.Name = "ToolStripClear"
+        Me.ToolStripClear.Text = "ล้าง (F4)  "
+        Me.ToolStripClear.ToolTipText = "ล้างข้อความ"
+        '
+        'ToolStripExit
+        '
+        Me.ToolStripExit.Name = "ToolStripExit"
+        Me.ToolStripExit.Text = "ออก (F9) "
+        Me.ToolStripExit.ToolTipText = "กลับสู่โปรแกรมหลัก"
+        '
+        'TabControl
+        '
+        Me.TabControl.Controls.Add(Me.TabPage1)
+        Me.TabControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl.Location = New System.Drawing.Point(0, 31)
+        Me.TabControl.Name = "TabControl"
+        Me.TabControl.SelectedIndex = 0
+        Me.TabControl.Size = New System.Drawing.Size(842, 540)
+        Me.TabControl.TabIndex = 0
+        Me.TabControl.TabStop = False
+        '
+        'TabPage1
+        '
+        Me.TabPage1.BackColor = System.Drawing.SystemColors.Control
+        Me.TabPage1.Controls.Add(Me.GroupBox)
+        Me.TabPage1.Controls.Add(Me.LbSeektopic)
+        Me.TabPage1.Controls.Add(Me.TxtSeek)
+        Me.TabPage1.Controls.Add(Me.BtnSeek)
+        Me.TabPage1.Controls.Add(Me.GridControl)
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
+        Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Padding = New System.Windows.Forms.Padding(3)
+        Me.TabPage1.Size = New System.Drawing.Size(834, 514)
+        Me.TabPage1.TabIndex = 0
+        Me.TabPage1.Text = "เงื่อนไขการค้นหา"
+        '
+        'GroupBox
+        '
+        Me.GroupBox.Controls.Add(Me.RadioButton1)
+        Me.GroupBox.Controls.Add(Me.RadioButton2)
+        Me.GroupBox.Location = New System.Drawing.Point(8, 6)
+        Me.GroupBox.Name = "GroupBox"
+        Me.GroupBox.Size = New System.Drawing.Size(193, 76)
+        Me.GroupBox.TabIndex = 1
+        Me.GroupBox.TabStop = False
+        '
+        'RadioButton1
+        '
+        Me.RadioButton1.AutoSize = True
+        Me.RadioButton1.Checked = True
+        Me.RadioButton1.Location = New System.Drawing.Point(15, 19)
+        Me.RadioButton1.Name = "RadioButton1"
+        Me.RadioButton1.TabIndex = 0
+        Me.RadioButton1.Text = "ค้นจากรายละเอียด"
+        '
+        'RadioButton2
+        '
+        Me.RadioButton2.AutoSize = True
+        Me.RadioButton2.Location = New System.Drawing.Point(15, 42)
+        Me.RadioButton2.Name = "RadioButton2"
+        Me.RadioButton2.TabIndex = 1
+        Me.RadioButton2.Text = "ค้นจากรหัส"
+        '
+        'LbSeektopic
+        '
+        Me.LbSeektopic.AutoSize = True
+        Me.LbSeektopic.Location = New System.Drawing.Point(204, 45)
+        Me.LbSeektopic.Name = "LbSeektopic"
+        Me.LbSeektopic.TabIndex = 2
+        Me.LbSeektopic.Text = "รายละเอียดที่ต้องการค้นหา"
+        '
+        'TxtSeek
+        '
+        Me.TxtSeek.Location = New System.Drawing.Point(207, 61)
+        Me.TxtSeek.Name = "TxtSeek"
+        Me.TxtSeek.Size = New System.Drawing.Size(536, 20)
+        Me.TxtSeek.TabIndex = 3
+        '
+        'BtnSeek
+        '
+        Me.BtnSeek.Location = New System.Drawing.Point(749, 48)
+        Me.BtnSeek.Name = "BtnSeek"
+        Me.BtnSeek.Size = New System.Drawing.Size(75, 35)
+        Me.BtnSeek.TabIndex = 6
+        Me.BtnSeek.Text = "ค้น (F7)"
+        Me.BtnSeek.UseVisualStyleBackColor = True
+        '
+        'GridControl
+        '
+        Me.GridControl.Location = New System.Drawing.Point(8, 87)
+        Me.GridControl.MainView = Me.GridView
+        Me.GridControl.Name = "GridControl"
+        Me.GridControl.Size = New System.Drawing.Size(816, 419)
+        Me.GridControl.TabIndex = 7
+        Me.GridControl.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me.GridView})
+        '
+        'GridView
+        '
+        Me.GridView.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me.Appointcode, Me.Appointdes})
+        Me.GridView.GridControl = Me.GridControl
+        Me.GridView.Name = "GridView"
+        Me.GridView.OptionsBehavior.AutoPopulateColumns = False
+        Me.GridView.OptionsCustomization.AllowGroup = False
+        Me.GridView.OptionsView.ShowGroupPanel = False
+        '
+        'Appointcode
+        '
+        Me.Appointcode.Caption = "รหัสประเภทการนัดหมาย"
+        Me.Appointcode.FieldName = "Appointcode"
+        Me.Appointcode.Name = "Appointcode"
+        Me.Appointcode.OptionsColumn.AllowEdit = False
+        Me.Appointcode.OptionsColumn.AllowFocus = False
+        Me.Appointcode.Visible = True
+        Me.Appointcode.VisibleIndex = 0
+        Me.Appointcode.Width = 150
+        '
+        'Appointdes
+        '
+        Me.Appointdes.Caption = "รายละเอียด"
+        Me.Appointdes.FieldName = "Appointdes"
+        Me.Appointdes.Name = "Appointdes"
+        Me.Appointdes.OptionsColumn.AllowEdit = False
+        Me.Appointdes.OptionsColumn.AllowFocus = False
+        Me.Appointdes.Visible = True
+        Me.Appointdes.VisibleIndex = 1
+        Me.Appointdes.Width = 651
+        '
+        'Frm_seekappointcode
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(842, 571)
+        Me.Controls.Add(Me.TabControl)
+        Me.Controls.Add(Me.ToolStrip)
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.Name = "Frm_seekappointcode"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "ค้นหารหัสประเภทการนัดหมาย"
+        Me.ToolStrip.ResumeLayout(False)
+        Me.ToolStrip.PerformLayout()
+        Me.TabControl.ResumeLayout(False)
+        Me.TabPage1.ResumeLayout(False)
+        Me.TabPage1.PerformLayout()
+        Me.GroupBox.ResumeLayout(False)
+        Me.GroupBox.PerformLayout()
+        CType(Me.GridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.GridView, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripClear As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripExit As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents TabControl As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents GroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
+    Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
+    Friend WithEvents LbSeektopic As System.Windows.Forms.Label
+    Friend WithEvents TxtSeek As System.Windows.Forms.TextBox
+    Friend WithEvents BtnSeek As System.Windows.Forms.Button
+    Friend WithEvents GridControl As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridView As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents Appointcode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents Appointdes As DevExpress.XtraGrid.Columns.GridColumn
+End Class
