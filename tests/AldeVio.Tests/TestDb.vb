@@ -107,6 +107,12 @@ Public Module TestDb
         End While
     End Sub
 
+    ''' <summary>Presses a key on a form or control as the user does (SendKeys doesn't reach
+    ''' the windows under Xvfb): its KeyDown handlers run.</summary>
+    Public Sub Press(ByVal xControl As Control, ByVal xKey As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(xControl, {New KeyEventArgs(xKey)})
+    End Sub
+
     Private Sub mTimer_Tick(sender As Object, e As EventArgs) Handles mTimer.Tick
         For Each xForm As Form In Application.OpenForms.Cast(Of Form).ToList()
             If xForm.GetType().Name <> "MessageBoxForm" Then Continue For
