@@ -6,7 +6,6 @@ Partial Public Class Frm_arappoint
     Private Sub EditData()
         Dim SqlStr As String
         Dim mydr As OleDb.OleDbDataReader
-        Dim mytr As OleDb.OleDbTransaction
         Dim myuSqldr As SqlClient.SqlDataReader
         Dim myuSqltr As SqlClient.SqlTransaction
         Dim mymySqldr As MySqlDataReader

@@ -267,6 +267,50 @@ Partial Public Class Frm_arcode
         TabControl.SelectedTab = TabPage1
         TxtArcode.Focus()
     End Sub
+
+    ''' <summary>
+    ''' Lists the Province table in the three province combos (address, delivery address,
+    ''' contact). They stay editable, so ClearText leaves them blank.
+    ''' </summary>
+    Private Sub ShowProvince()
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDb.OleDbConnection
+                myCmd = New OleDb.OleDbCommand
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
+        Try
+            With myConn
+                If .State = ConnectionState.Open Then .Close()
+                .ConnectionString = myStrConn
+                .Open()
+            End With
+            With myCmd
+                .CommandType = CommandType.Text
+                .CommandText = "Select * From Province Order by Province "
+                .Connection = myConn
+                mySqldr = .ExecuteReader
+            End With
+            ComboArprovince.Items.Clear()
+            ComboArmailprovince.Items.Clear()
+            ComboArcontactprovince.Items.Clear()
+            While mySqldr.Read
+                ComboArprovince.Items.Add(mySqldr.Item("Province"))
+                ComboArmailprovince.Items.Add(mySqldr.Item("Province"))
+                ComboArcontactprovince.Items.Add(mySqldr.Item("Province"))
+            End While
+            mySqldr.Close()
+            myConn.Close()
+        Catch ex As Exception
+            MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            myConn.Close()
+        End Try
+    End Sub
 #End Region
 
 End Class

@@ -308,6 +308,52 @@ Partial Public Class Frm_arcode
         Me.KeyPreview = True
     End Sub
 
+    Private Sub GridViewDoclink_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridViewDoclink.GotFocus
+        Me.KeyPreview = False
+    End Sub
+
+    Private Sub GridViewDoclink_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridViewDoclink.LostFocus
+        Me.KeyPreview = True
+    End Sub
+
+    Private Sub GridViewPolicy_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridViewPolicy.GotFocus
+        Me.KeyPreview = False
+    End Sub
+
+    Private Sub GridViewPolicy_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles GridViewPolicy.LostFocus
+        Me.KeyPreview = True
+    End Sub
+
+    ''' <summary>
+    ''' The button on the Doclinkdes column opens the linked file.
+    ''' </summary>
+    Private Sub RepositoryItemButtonEdit4_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit4.ButtonClick
+        Try
+            If Len(GridViewDoclink.GetFocusedRowCellValue("Doclinkfilepath")) > 0 Then
+                Process.Start(GridViewDoclink.GetFocusedRowCellValue("Doclinkfilepath"))
+            End If
+        Catch ex As Exception
+            MessageBox.Show(mNotOpenMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' The button on the Doclinkfilepath column picks the file; an empty description takes the
+    ''' file name.
+    ''' </summary>
+    Private Sub RepositoryItemButtonEdit5_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit5.ButtonClick
+        OpenFileDialog.Filter = "All files (*.*)|*.*"
+        OpenFileDialog.FilterIndex = 1
+        OpenFileDialog.ShowDialog()
+        If OpenFileDialog.FileName.Length > 0 Then
+            If Len(GridViewDoclink.GetFocusedRowCellValue("Doclinkdes")) = 0 Then
+                GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Doclinkdes"), OpenFileDialog.FileName)
+            End If
+            GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Doclinkfilepath"), OpenFileDialog.FileName)
+        End If
+        Me.KeyPreview = False
+    End Sub
+
     Private Sub BtnAdditemunlike_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditemunlike.Click
         GridViewUnlike.AddNewRow()
         GridViewUnlike.SetFocusedRowCellValue(GridViewUnlike.Columns("Unlikecode"), "")

@@ -231,6 +231,84 @@ Partial Public Class Frm_calendar
     End Try
   End Sub
 
+  ''' <summary>
+  ''' Shows the clicked slot's appointment in the labels beside the day grid; an empty slot
+  ''' clears them.
+  ''' </summary>
+  Private Sub GridViewCurrday_Click(sender As Object, e As EventArgs) Handles GridViewCurrday.Click
+    Dim mDocno As String = ""
+    For Each mLabel As Label In New Label() {LabelDocno, LabelDate, LabelSubject, LabelLocation, LabelArname, LabelTel, LabelMobile, LabelFax, LabelApportstatus}
+      mLabel.Text = ""
+    Next
+    If GridViewCurrday.RowCount = 0 Then Exit Sub
+    mDocno = Trim(GridViewCurrday.GetFocusedRowCellValue("Docno") & "")
+    If mDocno.Length = 0 Then Exit Sub
+    Select Case myDatabasetype
+      Case 0
+        myConn = New OleDbConnection
+        myCmd = New OleDbCommand
+      Case 1
+        myConn = New SqlConnection
+        myCmd = New SqlCommand
+      Case 2
+        myConn = New MySqlConnection
+        myCmd = New MySqlCommand
+    End Select
+    Try
+      With myConn
+        If .State = ConnectionState.Open Then .Close()
+        .ConnectionString = myStrConn
+        .Open()
+      End With
+      With myCmd
+        .CommandType = CommandType.Text
+        .CommandText = "Select * From Arappointhead Where Docno=" & If(myDatabasetype = 0, "?", "@Docno")
+        .Connection = myConn
+        .Parameters.Clear()
+        .Parameters.AddWithValue("@Docno", mDocno)
+        mySqldr = .ExecuteReader
+      End With
+      mySqldr.Read()
+      If mySqldr.HasRows = True Then
+        LabelDocno.Text = mySqldr.Item("Docno").ToString
+        LabelDate.Text = Format(mySqldr.Item("Days"), "dd/MM/yyyy") & " - " & mySqldr.Item("Times").ToString
+        LabelSubject.Text = mySqldr.Item("Subject").ToString
+        LabelLocation.Text = mySqldr.Item("Location").ToString
+        LabelArname.Text = mySqldr.Item("Arname").ToString
+        LabelTel.Text = mySqldr.Item("Artel").ToString
+        LabelMobile.Text = mySqldr.Item("Armobile").ToString
+        LabelFax.Text = mySqldr.Item("Arfax").ToString
+        ' The same words as Frm_arappoint's status list, whose first letters are the codes.
+        Select Case mySqldr.Item("Appointstatus").ToString
+          Case "A" : LabelApportstatus.Text = "Appoint"
+          Case "O" : LabelApportstatus.Text = "Out office"
+          Case "M" : LabelApportstatus.Text = "Metting"
+          Case "B" : LabelApportstatus.Text = "Busy"
+        End Select
+      End If
+      mySqldr.Close()
+      myConn.Close()
+    Catch ex As Exception
+      MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+      myConn.Close()
+    End Try
+  End Sub
+
+  ''' <summary>
+  ''' Opens the slot's appointment through Frm_main.TimerShow, as Frm_arcode's appointment grid
+  ''' does. Empty slots open nothing.
+  ''' </summary>
+  Private Sub GridViewCurrday_DoubleClick(sender As Object, e As EventArgs) Handles GridViewCurrday.DoubleClick
+    Try
+      If Trim(GridViewCurrday.GetFocusedRowCellValue("Docno") & "").Length = 0 Then Exit Sub
+      myFormParameterStrA = GridViewCurrday.GetFocusedRowCellValue("Docno")
+      myFormDataShow = "Frm_arappoint"
+      Frm_main.TimerShow.Interval = 100
+      Frm_main.TimerShow.Enabled = True
+    Catch
+    End Try
+  End Sub
+
   Private Sub GridViewCurrday_CustomUnboundColumnData(sender As Object, e As DevExpress.XtraGrid.Views.Base.CustomColumnDataEventArgs) Handles GridViewCurrday.CustomUnboundColumnData
     Dim mFileName As String
     Dim mIntRow As Integer = 0
@@ -238,23 +316,23 @@ Partial Public Class Frm_calendar
     If e.Column.FieldName = "S" Then
 
       If Trim(GridViewCurrday.GetRowCellValue(e.RowHandle, "Appointstatus")).Length = 0 Then
-        mFileName = Application.StartupPath & "\Blank.gif"
+        mFileName = Application.StartupPath & "/Blank.gif"
         e.Value = Image.FromFile(mFileName)
       Else
         If Trim(GridViewCurrday.GetRowCellValue(e.RowHandle, "Appointstatus")) = "A" Then
-          mFileName = Application.StartupPath & "\Appoint.bmp"
+          mFileName = Application.StartupPath & "/Appoint.bmp"
           e.Value = Image.FromFile(mFileName)
         End If
         If Trim(GridViewCurrday.GetRowCellValue(e.RowHandle, "Appointstatus")) = "O" Then
-          mFileName = Application.StartupPath & "\Outoffice.bmp"
+          mFileName = Application.StartupPath & "/Outoffice.bmp"
           e.Value = Image.FromFile(mFileName)
         End If
         If Trim(GridViewCurrday.GetRowCellValue(e.RowHandle, "Appointstatus")) = "M" Then
-          mFileName = Application.StartupPath & "\Metting.bmp"
+          mFileName = Application.StartupPath & "/Metting.bmp"
           e.Value = Image.FromFile(mFileName)
         End If
         If Trim(GridViewCurrday.GetRowCellValue(e.RowHandle, "Appointstatus")) = "B" Then
-          mFileName = Application.StartupPath & "\Busy.bmp"
+          mFileName = Application.StartupPath & "/Busy.bmp"
           e.Value = Image.FromFile(mFileName)
         End If
       End If

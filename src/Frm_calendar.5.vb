@@ -167,6 +167,25 @@ Partial Public Class Frm_calendar
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A day button of the month view shows that day in the day view, as a click on the month
+    ''' grid does. The day is read from the label of the same number, without its "." mark.
+    ''' </summary>
+    Private Sub BtnDay_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Btn01.Click, Btn02.Click, Btn03.Click, Btn04.Click, Btn05.Click, Btn06.Click, Btn07.Click, Btn08.Click, Btn09.Click, Btn10.Click, Btn11.Click, Btn12.Click, Btn13.Click, Btn14.Click, Btn15.Click, Btn16.Click, Btn17.Click, Btn18.Click, Btn19.Click, Btn20.Click, Btn21.Click, Btn22.Click, Btn23.Click, Btn24.Click, Btn25.Click, Btn26.Click, Btn27.Click, Btn28.Click, Btn29.Click, Btn30.Click, Btn31.Click, Btn32.Click, Btn33.Click, Btn34.Click, Btn35.Click, Btn36.Click, Btn37.Click
+        Dim myStr As String
+        Try
+            myStr = Trim(Me.Controls.Find("Lb" & Mid(sender.Name, 4), True)(0).Text)
+            If Mid(myStr, myStr.Length, 1) = "." Then myStr = Mid(myStr, 1, myStr.Length - 1)
+            If Trim(myStr).Length = 0 Then Exit Sub
+            TxtCurrday.DateTime = CDate(myStr & "/" & ComboCurrmonth.Text & "/" & TxtCurryear.Text)
+            GridViewCurrday.GroupPanelText = CDate(TxtCurrday.DateTime).Day & " " & ThaiMonth(ComboCurrmonth.Text) & " " & TxtCurryear.Text
+            ShowDay(TxtCurrday.DateTime)
+            TabControl.SelectedTab = TabPage1
+        Catch ex As Exception
+
+        End Try
+    End Sub
+
     Private Sub ComboCurrmonth_SelectedValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboCurrmonth.SelectedValueChanged
         ' Rebuilds the grid only when both month and year are filled in, since ShowMonth needs
         ' both.
@@ -325,7 +344,7 @@ Partial Public Class Frm_calendar
         mButton.Text = ""
         ' Blank.gif must exist in the application's startup folder. Image.FromFile throws
         ' otherwise, and InitMonthView has no handler around these calls.
-        mButton.Image = Image.FromFile(Application.StartupPath & "\Blank.gif")
+        mButton.Image = Image.FromFile(Application.StartupPath & "/Blank.gif")
         mButton.BackColor = Color.LightYellow
     End Sub
 
@@ -347,6 +366,51 @@ Partial Public Class Frm_calendar
             mLb.Visible = True
             mBtn.Visible = True
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Marks a day button that has appointments: coral, like the month grid, with the user's
+    ''' appointment times and subjects of that day as its text.
+    ''' </summary>
+    Private Sub ShowBtnEvent(ByVal mBtn As System.Windows.Forms.Button, ByVal mLb As System.Windows.Forms.Label)
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDb.OleDbConnection
+                myCmd = New OleDb.OleDbCommand
+            Case 1
+                myConn = New SqlConnection
+                myCmd = New SqlCommand
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+        End Select
+        Dim mCurrdate As Date
+        Try
+            mCurrdate = Mid(mLb.Text, 1, mLb.Text.Length - 1) & "/" & ComboCurrmonth.Text & "/" & TxtCurryear.Text
+            With myConn
+                If .State = ConnectionState.Open Then .Close()
+                .ConnectionString = myStrConn
+                .Open()
+            End With
+            With myCmd
+                .CommandType = CommandType.Text
+                .CommandText = "Select Times,Subject From Arappointhead Where Days=" & SeekDate(mCurrdate) & " And Usercode=@Usercode Order By Times"
+                .Connection = myConn
+                .Parameters.Clear()
+                .Parameters.AddWithValue("@Usercode", myUserCode)
+                mySqldr = .ExecuteReader
+            End With
+            mBtn.Text = ""
+            While mySqldr.Read
+                mBtn.Text = mBtn.Text & mySqldr.Item("Times") & " " & mySqldr.Item("Subject") & vbCrLf
+            End While
+            mySqldr.Close()
+            mBtn.BackColor = Color.Coral
+            myConn.Close()
+        Catch ex As Exception
+            MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+            myConn.Close()
+        End Try
     End Sub
 
     Private Sub TabControl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl.SelectedIndexChanged

@@ -5,11 +5,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class Frm_callcenter
     Inherits System.Windows.Forms.Form
 
-    Private mFormtext, mErrorMsg, mAddMsg, mEditMsg, mDeleteMsg, mWarningMsg, _
-        mNotFoundMsg, mDupMsg, mNotDocnoMsg, mNotStatusMsg, mNotRemoteMsg, mNotPolicyaddMsg, _
-        mNotPolicyeditMsg, mNotPolicydelMsg, mNotPolicyprintMsg, _
-        mNotOpenMsg, mNotnameMsg, mNotnamepresentMsg, mNotcontactMsg As String
-
     Private Sub Frm_callcenter_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendKeys.SendWait("{Tab}")
@@ -146,7 +141,7 @@ Partial Public Class Frm_callcenter
 
         ' The combos are emptied first so that reloading the file, for example after the language
         ' form closes, does not add duplicate items. If the file is missing, the designer items
-        ' stay and every message field stays Nothing.
+        ' stay and every message keeps its Thai default from Frm_callcenter.vb.
         ComboArprovince.Items.Clear()
         ComboCallstatus.Items.Clear()
         ComboContactdepartment.Items.Clear()

@@ -218,37 +218,7 @@ Public Class Frm_company
             End With
 
             myTr.Commit()
-
-            myModule.myCompanyName = TxtCompanyname.Text
-            myModule.myCompanySName = TxtCompanySname.Text
-            myModule.myCompanyAddr1 = TxtCompanyaddr1.Text
-            myModule.myCompanyAddr2 = TxtCompanyaddr2.Text
-            myModule.myCompanyTel = TxtCompanytel.Text
-            myModule.myCompanyFax = TxtCompanyfax.Text
-            myModule.myCompanyTax = TxtCompanytax.Text
-            myModule.myCompanyReg = TxtCompanyreg.Text
-            myModule.myCompanyMail = TxtCompanymail.Text
-            myModule.myCompanyWeb = TxtCompanyweb.Text
-
-            myModule.mySetTax = Mid(ComboSettax.Text, 1, 1)
-            myModule.myTaxrate = TxtTaxrate.Value
-            myModule.myRunDoc = Mid(ComboRunningdoc.Text, 1, 1)
-            myModule.myRunDigit = Mid(ComboRunningdigit.Text, 1, 1)
-            myModule.myClearText = Mid(ComboClearText.Text, 1, 1)
-            myModule.myFormcolor = Mid(ComboFormcolor.Text, 1, 1)
-            myModule.mySeekauto = Mid(ComboSeekauto.Text, 1, 1)
-            myModule.myLogclear = CInt(TxtLogclear.Value)
-            myModule.myShowtoday = Mid(ComboShowtoday.Text, 1, 1)
-
-            If myModule.myFormcolor = "1" Then
-                Frm_main.MainRibbonControl.Office2007ColorTable = DevComponents.DotNetBar.Rendering.eOffice2007ColorScheme.Black
-            End If
-            If myModule.myFormcolor = "2" Then
-                Frm_main.MainRibbonControl.Office2007ColorTable = DevComponents.DotNetBar.Rendering.eOffice2007ColorScheme.Silver
-            End If
-            If myModule.myFormcolor = "3" Then
-                Frm_main.MainRibbonControl.Office2007ColorTable = DevComponents.DotNetBar.Rendering.eOffice2007ColorScheme.Blue
-            End If
+            SetCompany()
 
             myConn.Close()
             Close()
@@ -262,6 +232,52 @@ Public Class Frm_company
             myConn.Close()
         End Try
     End Sub
+
+    ''' <summary>
+    ''' Puts the settings on the screen into the shared values the other screens read.
+    ''' </summary>
+    Private Sub SetCompany()
+        myModule.myCompanyName = TxtCompanyname.Text
+        myModule.myCompanySName = TxtCompanySname.Text
+        myModule.myCompanyAddr1 = TxtCompanyaddr1.Text
+        myModule.myCompanyAddr2 = TxtCompanyaddr2.Text
+        myModule.myCompanyTel = TxtCompanytel.Text
+        myModule.myCompanyFax = TxtCompanyfax.Text
+        myModule.myCompanyTax = TxtCompanytax.Text
+        myModule.myCompanyReg = TxtCompanyreg.Text
+        myModule.myCompanyMail = TxtCompanymail.Text
+        myModule.myCompanyWeb = TxtCompanyweb.Text
+
+        myModule.mySetTax = Mid(ComboSettax.Text, 1, 1)
+        myModule.myTaxrate = TxtTaxrate.Value
+        myModule.myRunDoc = Mid(ComboRunningdoc.Text, 1, 1)
+        myModule.myRunDigit = Mid(ComboRunningdigit.Text, 1, 1)
+        myModule.myClearText = Mid(ComboClearText.Text, 1, 1)
+        myModule.myFormcolor = Mid(ComboFormcolor.Text, 1, 1)
+        myModule.mySeekauto = Mid(ComboSeekauto.Text, 1, 1)
+        myModule.myLogclear = CInt(TxtLogclear.Value)
+        myModule.myShowtoday = Mid(ComboShowtoday.Text, 1, 1)
+
+        If myModule.myFormcolor = "1" Then
+            Frm_main.MainRibbonControl.Office2007ColorTable = DevComponents.DotNetBar.Rendering.eOffice2007ColorScheme.Black
+        End If
+        If myModule.myFormcolor = "2" Then
+            Frm_main.MainRibbonControl.Office2007ColorTable = DevComponents.DotNetBar.Rendering.eOffice2007ColorScheme.Silver
+        End If
+        If myModule.myFormcolor = "3" Then
+            Frm_main.MainRibbonControl.Office2007ColorTable = DevComponents.DotNetBar.Rendering.eOffice2007ColorScheme.Blue
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The start reads the saved settings through this screen, unshown, once it is connected. With
+    ''' no Company row the start's defaults stay.
+    ''' </summary>
+    Public Sub ReadCompany()
+        ShowCompany()
+        If ComboRunningdigit.Text.Length > 0 Then SetCompany()
+    End Sub
+
     Private Sub ShowCompany()
         Select Case myDatabasetype
             Case 0

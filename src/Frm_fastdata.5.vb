@@ -8,18 +8,6 @@ Partial Public Class Frm_fastdata
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Escapes a value so it can sit inside a single-quoted SQL literal. Doubling quotes turns
-    ''' O'Brien into O''Brien. MySQL also treats a backslash as an escape character, so only there
-    ''' is C:\temp written as C:\\temp. Nothing and DBNull become an empty string.
-    ''' </summary>
-    Private Function SqlText(ByVal value As Object) As String
-        Dim text As String = Convert.ToString(value)
-        text = text.Replace("'", "''")
-        If myDatabasetype = DatabaseType.mysql Then text = text.Replace("\", "\\")
-        Return text
-    End Function
-
-    ''' <summary>
     ''' Runs the quick search against the customer grid, the contact grid, or both, as chosen by
     ''' CheckBox8 and CheckBox9. Any database error is shown in a message box and the connection is
     ''' closed.

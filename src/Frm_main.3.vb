@@ -62,7 +62,6 @@ Partial Public Class Frm_main
         ' The login timer fires 2000 ms (2 seconds) after the form loads.
         TimerLogin.Interval = 2000
         TimerLogin.Enabled = True
-        TimerClose.Enabled = False
         ButtonItemUnregis.Visible = False
 
         MainRibbonControl.Focus()
@@ -120,15 +119,15 @@ Partial Public Class Frm_main
         ' unchanged.
         If myModule.myLanguage = "TH" Then
             myModule.myReportPath = Application.StartupPath & "\ReportsTH"
-            ControlBtnLang.Image = Bitmap.FromFile(Application.StartupPath & "\Language\th.png")
+            ControlBtnLang.Image = Bitmap.FromFile(Application.StartupPath & "/Language/th.png")
         End If
         If myModule.myLanguage = "EN" Then
             myModule.myReportPath = Application.StartupPath & "\ReportsEN"
-            ControlBtnLang.Image = Bitmap.FromFile(Application.StartupPath & "\Language\us.png")
+            ControlBtnLang.Image = Bitmap.FromFile(Application.StartupPath & "/Language/us.png")
         End If
         If myModule.myLanguage = "OT" Then
             myModule.myReportPath = Application.StartupPath & "\ReportsOT"
-            ControlBtnLang.Image = Bitmap.FromFile(Application.StartupPath & "\Language\ot.png")
+            ControlBtnLang.Image = Bitmap.FromFile(Application.StartupPath & "/Language/ot.png")
         End If
         ' Runs for every language value, after the report path has been set.
         ReadLanguageFile()

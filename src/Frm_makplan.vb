@@ -59,6 +59,7 @@ Partial Public Class Frm_makplan
     ''' </summary>
     Dim mChkLoop As Boolean = True
     Dim mChkPolicy As Boolean = True
+    Dim myDs As DataSet
 
 #Region "Message"
     ''' <summary>

@@ -13,6 +13,7 @@ Public Class Frm_personcode
     Dim mFormtext As String = ""
     Dim mChkrundoc As String = "N"
     Dim mPathfile As String = ""
+    Dim myDbType As Object
     Dim mErrorMsg As String = "ไม่สามารถจัดการข้อมูล เนื่องจาก "
     Dim mAddMsg As String = "ต้องการบันทึกข้อมูลนี้หรือไม่ ? "
     Dim mEditMsg As String = "ต้องการแก้ไขข้อมูลนี้หรือไม่ ? "
@@ -358,7 +359,7 @@ Public Class Frm_personcode
             Case 1
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-                myDbType = New SqlClient.SqlDbType
+                myDbType = New SqlDbType
             Case 2
                 myConn = New MySqlConnection
                 myCmd = New MySqlCommand
@@ -537,7 +538,7 @@ Public Class Frm_personcode
             Case 1
                 myConn = New SqlClient.SqlConnection
                 myCmd = New SqlClient.SqlCommand
-                myDbType = New SqlClient.SqlDbType
+                myDbType = New SqlDbType
             Case 2
                 myConn = New MySqlConnection
                 myCmd = New MySqlCommand

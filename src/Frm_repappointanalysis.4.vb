@@ -541,7 +541,7 @@ Partial Public Class Frm_repappointanalysis
                     End If
                 Loop
                 mySqldr.Close()
-                For X = 0 To 9
+                For X As Integer = 0 To 9
                     mySectoricode = myDocnos(X)
                     ' The name comes from the Arsectorcode table, and a code with no entry there
                     ' gets an empty name.
@@ -663,7 +663,7 @@ Partial Public Class Frm_repappointanalysis
                     End If
                 Loop
                 mySqldr.Close()
-                For X = 0 To 9
+                For X As Integer = 0 To 9
                     ' Provinces have no name table, so an empty slot is skipped before any query
                     ' runs.
                     If myDocnos(X) <> "" Then
@@ -983,7 +983,7 @@ Partial Public Class Frm_repappointanalysis
                     End If
                 Loop
                 mySqldr.Close()
-                For X = 0 To 9
+                For X As Integer = 0 To 9
                     mySectoricode = myDocnos(X)
                     ' The name comes from the Appointcode table, and a missing entry gives an
                     ' empty name.

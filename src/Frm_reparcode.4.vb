@@ -255,4 +255,125 @@ Partial Public Class Frm_reparcode
         Call PrintData("P")
     End Sub
 
+    ''' <summary>
+    ''' Prints ("P") or designs the customer list for the checked criterion. Every criterion lists
+    ''' Arcode rows as table "Arcode" in one layout, Rep_arcodelist.mrt; the criterion and its value
+    ''' go to the report variable ShowCondition. An empty value leaves that criterion out, so the
+    ''' whole list prints.
+    ''' </summary>
+    Private Sub PrintData(ByVal mChkprintdata As String)
+        If mChkprintdata = "P" Then
+            If mCanprint = "N" Then Exit Sub
+        Else
+            If mCandesign = "N" Then Exit Sub
+        End If
+        Select Case myDatabasetype
+            Case 0
+                myConn = New OleDb.OleDbConnection
+                myCmd = New OleDb.OleDbCommand
+                myAdapter = New OleDb.OleDbDataAdapter
+            Case 1
+                myConn = New SqlClient.SqlConnection
+                myCmd = New SqlClient.SqlCommand
+                myAdapter = New SqlClient.SqlDataAdapter
+            Case 2
+                myConn = New MySql.Data.MySqlClient.MySqlConnection
+                myCmd = New MySql.Data.MySqlClient.MySqlCommand
+                myAdapter = New MySql.Data.MySqlClient.MySqlDataAdapter
+        End Select
+        Dim report As New Stimulsoft.Report.StiReport()
+        Dim mSQL As String = "Select * From Arcode Where 1=1"
+        Dim mValue As String = ""
+        Dim mShowcondition As String
+        If RadioButton1.Checked = True Then
+            mSQL &= FilterText("Arcode", TxtCodebegin.Text, ">=")
+            If Trim(TxtCodeend.Text).Length > 0 Then
+                AddParameter(myCmd, "@Codeend", TxtCodeend.Text)
+                mSQL &= " And Arcode <= " & If(myDatabasetype = 0, "?", "@Codeend")
+            End If
+        End If
+        If RadioButton2.Checked = True Then mSQL &= FilterText("Artype", Mid(ComboArtype.Text, 1, 1)) : mValue = ComboArtype.Text
+        If RadioButton3.Checked = True Then mSQL &= FilterText("Arlevelcode", TxtCodebegin.Text) : mValue = TxtCodebegin.Text
+        If RadioButton4.Checked = True Then mSQL &= FilterText("Arprovince", ComboArprovince.Text) : mValue = ComboArprovince.Text
+        If RadioButton5.Checked = True Then mSQL &= FilterText("Argroup", TxtCodebegin.Text) : mValue = TxtCodebegin.Text
+        If RadioButton6.Checked = True Then mSQL &= FilterText("Businesscode", TxtCodebegin.Text) : mValue = TxtCodebegin.Text
+        If RadioButton7.Checked = True Then mSQL &= FilterText("Arsectorcode", TxtCodebegin.Text) : mValue = TxtCodebegin.Text
+        If RadioButton8.Checked = True Then mSQL &= FilterText("Likecode", TxtCodebegin.Text, "=", "Arlike") : mValue = TxtCodebegin.Text
+        If RadioButton9.Checked = True Then mSQL &= FilterText("Unlikecode", TxtCodebegin.Text, "=", "Arunlike") : mValue = TxtCodebegin.Text
+        ' Arbirthday is text kept as dd/mm/yyyy, so the month is matched by position.
+        If RadioButton10.Checked = True And Trim(ComboMonth.Text).Length > 0 Then mSQL &= FilterText("Arbirthday", "__/" & Mid(ComboMonth.Text, 1, 2) & "/%", "Like") : mValue = ComboMonth.Text
+        If RadioButton11.Checked = True Then mSQL &= FilterText("Sex", Mid(ComboSex.Text, 1, 1), "=", "Arhistory") : mValue = ComboSex.Text
+        If RadioButton12.Checked = True Then mSQL &= FilterText("Marrystatus", Mid(ComboMarrystatus.Text, 1, 1), "=", "Arhistory") : mValue = ComboMarrystatus.Text
+        If RadioButton13.Checked = True Then mSQL &= FilterText("Education", Mid(ComboEducation.Text, 1, 1), "=", "Arhistory") : mValue = ComboEducation.Text
+        If RadioButton14.Checked = True Then
+            ' Only an operator from the list goes into the SQL text.
+            If Not ComboCondition.Items.Contains(ComboCondition.Text) Then ComboCondition.Text = "="
+            mSQL &= FilterText("Incomepermonth", TxtIncomepermonth.Value, ComboCondition.Text, "Arhistory")
+            mValue = ComboCondition.Text & " " & TxtIncomepermonth.Text
+        End If
+        If RadioButton15.Checked = True Then mSQL &= FilterText("Nationality", ComboNationality.Text, "=", "Arhistory") : mValue = ComboNationality.Text
+        If RadioButton16.Checked = True Then mSQL &= FilterText("Origin", ComboOrigin.Text, "=", "Arhistory") : mValue = ComboOrigin.Text
+        If RadioButton17.Checked = True Then mSQL &= FilterText("Relegation", ComboRelegation.Text, "=", "Arhistory") : mValue = ComboRelegation.Text
+        If RadioButton18.Checked = True Then mSQL &= FilterText("Occupation", ComboOccupation.Text, "=", "Arhistory") : mValue = ComboOccupation.Text
+        If RadioButton19.Checked = True Then mSQL &= FilterText("Hobby", ComboHobby.Text, "=", "Arhistory") : mValue = ComboHobby.Text
+        If RadioButton1.Checked = True Then
+            mShowcondition = mBegin & " : " & TxtCodebegin.Text & " " & mEnd & " : " & TxtCodeend.Text
+        Else
+            mShowcondition = LabelBegin.Text & " : " & mValue
+        End If
+
+        Try
+            Cursor.Current = Cursors.WaitCursor
+            With myConn
+                If .State = ConnectionState.Open Then .Close()
+                .ConnectionString = myStrConn
+                .Open()
+            End With
+            With myCmd
+                .CommandType = CommandType.Text
+                .CommandText = mSQL & " Order By Arcode"
+                .Connection = myConn
+            End With
+            myAdapter.SelectCommand = myCmd
+            Dim mDaTa As New DataSet
+            myAdapter.Fill(mDaTa, "Arcode")
+            ' Only printing stops on an empty list; the designer still opens.
+            If mChkprintdata = "P" And mDaTa.Tables("Arcode").Rows.Count = 0 Then
+                Cursor.Current = Cursors.Default
+                MessageBox.Show(mNotFoundMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                Exit Sub
+            End If
+            report.ScriptLanguage = Stimulsoft.Report.StiReportLanguageType.VB
+            report.Load(myReportPath & "\Rep_arcodelist.mrt")
+            report.Compile()
+            report("Companyname") = myCompanyName
+            report("Printname") = myUserName
+            report("ShowCondition") = mShowcondition
+            report.RegData(mDaTa)
+            If mChkprintdata = "P" Then
+                report.Show()
+            Else
+                report.Design()
+            End If
+        Catch ex As Exception
+            MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+        Finally
+            Cursor.Current = Cursors.Default
+            myConn.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' One criterion of PrintData's query, with its value bound on myCmd. An empty value gives no
+    ''' criterion. With a table the column is looked up there, e.g. customers that have a row of
+    ''' Arhistory with that Sex.
+    ''' </summary>
+    Private Function FilterText(ByVal mColumn As String, ByVal mValue As String, Optional ByVal mOperator As String = "=", Optional ByVal mTable As String = "") As String
+        If Trim(mValue).Length = 0 Then Return ""
+        AddParameter(myCmd, "@" & mColumn, mValue)
+        Dim mCondition As String = mColumn & " " & mOperator & " " & If(myDatabasetype = 0, "?", "@" & mColumn)
+        If mTable.Length = 0 Then Return " And " & mCondition
+        Return " And Arcode In (Select Arcode From " & mTable & " Where " & mCondition & ")"
+    End Function
+
 End Class

@@ -5,17 +5,6 @@ Partial Public Class Frm_reptask
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' These three fields hold the upper-cased Canopen, Canprint and Candesign values from the
-    ''' Permission row.
-    ''' </summary>
-    Private mCanopen$
-    Private mCanprint$
-    Private mCandesign$
-    ''' <summary>
-    ''' This text is put in front of the exception message in the warning boxes.
-    ''' </summary>
-    Private mErrorMsg$
-    ''' <summary>
     ''' Cleck Permission
     ''' </summary>
     Private Sub CleckPermission()

@@ -514,7 +514,7 @@ Public Class Frm_showphonelist
         End Try
     End Sub
 
-    Private Sub BtnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOpen.Click
         If Trim(TxtFilepath.Text).Length > 0 Then
             ' Opens the path with whatever program the shell associates with it. Blank text opens
             ' nothing.

@@ -1,10 +1,6 @@
 Partial Public Class Frm_track
     Inherits System.Windows.Forms.Form
 
-    '///// message 
-    Private mCanadd, mErrorMsg, mAddMsg, mDupMsg _
-            , mNotDocnoMsg, mNotDetailMsg, mNotContactMsg, mNotValueMsg As String
-
     Private Function AddParam(ByVal mValue As Object) As String
         Dim myParam As Object = myCmd.CreateParameter()
         myParam.ParameterName = "@p" & myCmd.Parameters.Count

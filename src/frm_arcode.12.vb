@@ -213,18 +213,6 @@ Partial Public Class Frm_arcode
         ShowCallcenter(TxtArcode.Text)
     End Sub
 
-    ''' <summary>
-    ''' Escapes a value for use inside a single-quoted SQL literal. O'Hara becomes O''Hara. For
-    ''' MySQL, a backslash is doubled as well, so a\b becomes a\\b. A Nothing value yields an empty
-    ''' string.
-    ''' </summary>
-    Private Function SqlText(ByVal value As Object) As String
-        Dim text As String = Convert.ToString(value)
-        text = text.Replace("'", "''")
-        If myDatabasetype = 2 Then text = text.Replace("\", "\\")
-        Return text
-    End Function
-
     Private Sub ShowCallcenter(ByVal SeekCode As String)
         Dim dsGrid As DataSet
         Dim strSqlPolicy As String

@@ -294,7 +294,7 @@ Partial Public Class Frm_quotation
         Call CalTax()
     End Sub
 
-    Private Sub TxtTotalamount_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub TxtTotalamount_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTotalamount.Leave
         Call CalTax()
     End Sub
 

@@ -1,0 +1,224 @@
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+Imports Stimulsoft.Report
+
+''' <summary>Quotations, tasks, tracks and service cards (jobs 94-105), from the main window.</summary>
+Public Class DocumentTests
+
+    Private Sub Exec(ByVal xSql As String)
+        Using xConn As New MySqlConnection(TestDb.ConnStr)
+            xConn.Open()
+            Call New MySqlCommand(xSql, xConn).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>Raises an event the way the control itself does (Leave, DoubleClick, KeyDown).</summary>
+    Private Sub Raise(ByVal xObject As Object, ByVal xMethod As String, ByVal ParamArray xArgs() As Object)
+        xObject.GetType().GetMethod(xMethod, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing,
+                                    xArgs.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(xObject, xArgs)
+    End Sub
+
+    Private Sub Press(ByVal xForm As Form, ByVal xKey As Keys)
+        Raise(xForm, "OnKeyDown", New KeyEventArgs(xKey))
+    End Sub
+
+    ''' <summary>Picks the first row of a seek dialog after its search button, as a double-click does.</summary>
+    Private Sub PickFirst(ByVal xDialog As Form, ByVal xGridView As Object)
+        xDialog.Controls.Find("BtnSeek", True).OfType(Of Button)().Single().PerformClick()
+        xGridView.FocusedRowHandle = 0
+        Raise(xGridView, "OnDoubleClick")
+    End Sub
+
+    ''' <summary>The preview the last print opened (closed here), as its file name and table rows.</summary>
+    Private Function Preview() As StiReport
+        Dim xForm As StiReportForm = Application.OpenForms.OfType(Of StiReportForm)().Single()
+        xForm.Close()
+        Return xForm.Report
+    End Function
+
+    ''' <summary>The one row of a query, its values joined by "|".</summary>
+    Private Function Row(ByVal xSql As String) As String
+        Return String.Join("|", Rows(xSql).Rows.Cast(Of DataRow).Single().ItemArray.Select(Function(v) Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)))
+    End Function
+
+    Private Function TableRows(ByVal xReport As StiReport, ByVal xTable As String) As Integer
+        Return xReport.DataSets.Select(Function(d) d.Tables(xTable)).Single(Function(t) t IsNot Nothing).Rows.Count
+    End Function
+
+    Private Sub Ticket()
+        Exec("Insert Into Callcenterhead(Docno,Days,Arcode,Artitle,Arname,Araddr1,Artel,Callstatus,Remoteservice) " &
+             "Values ('C001',CURDATE(),'C01','Mr','Acme Ltd','1 Main Road','02-123456','1','1')")
+    End Sub
+
+    <Fact>
+    Public Sub QuotationWithTwoLinesSavesItsTotalsAndIsFoundAndPrinted()
+        Ui(Sub()
+               Fresh()
+               Exec("Insert Into Stcode(Stcode,Stdes,Stcount,Commission,Price) Values ('S1','Desk','pc','1',100),('S2','Chair','pc','1',50)")
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.ToolsBtnQuotation.PerformClick()
+                   Dim f As Frm_quotation = xMain.MdiChildren.OfType(Of Frm_quotation)().Single()
+                   f.TxtArname.Text = "Acme Ltd"
+                   Press(f, Keys.F2)
+                   Assert.Equal("ไม่มีเลขที่เอกสาร โปรดตรวจสอบ !", Messages.Last())
+                   Assert.Equal(0, Rows("Select * From Quotationhead").Rows.Count)
+
+                   f.BtnAutorun.PerformClick()
+                   f.ComboTaxtype.SelectedIndex = 1
+                   Dim xLines(,) As Object = {{"S1", 2}, {"S2", 1}}
+                   For i = 0 To 1
+                       f.GridViewDetail.FocusedRowHandle = i
+                       f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Stcode"), xLines(i, 0))
+                       f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Quan"), xLines(i, 1))
+                   Next
+                   Assert.Equal({250D, 17.5D, 267.5D}, {f.TxtTotalamount.Value, f.TxtTotaltax.Value, f.TxtTotalall.Value})
+                   Press(f, Keys.F2)
+                   Assert.Equal("00001|Acme Ltd|2|250.00|17.50|267.50|1", Row("Select h.Docno,Arname,Taxtype,Totalamount,Totaltax,Totalall,Quotationdocrun From Quotationhead h,Docno"))
+                   Assert.Equal("S1|200.00|S2|50.00", Row("Select GROUP_CONCAT(Stcode,'|',Amount Order By Item Separator '|') From Quotationdetail"))
+
+                   OnForm(Of Frm_seekquotation)(Sub(s)
+                                                     s.RadioButton2.Checked = True
+                                                     s.TxtSeek.Text = "00001"
+                                                     PickFirst(s, s.GridView)
+                                                 End Sub)
+                   f.BtnSeek.PerformClick()
+                   Assert.Equal({"00001", "Acme Ltd"}, {f.TxtDocno.Text, f.TxtArname.Text})
+                   Assert.Equal(267.5D, f.TxtTotalall.Value)
+                   Assert.Equal(2, f.GridViewDetail.RowCount)
+
+                   Press(f, Keys.F5)
+                   Dim xReport As StiReport = Preview()
+                   Assert.EndsWith("Rep_quotationtax.mrt", xReport.ReportFile)
+                   Assert.Equal("สองร้อยหกสิบเจ็ดบาทห้าสิบสตางค์", xReport("Thaibaht"))
+                   Assert.Equal({1, 2}, {TableRows(xReport, "Quotationhead"), TableRows(xReport, "Quotationdetail")})
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TaskFromATicketCarriesItsCustomerAndIsFoundAndPrinted()
+        Ui(Sub()
+               Fresh()
+               Ticket()
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.ToolsBtnCellcenter.PerformClick()
+                   Dim c As Frm_callcenter = xMain.MdiChildren.OfType(Of Frm_callcenter)().Single()
+                   c.TxtDocno.Text = "C001"
+                   Raise(c.TxtDocno, "OnLeave", EventArgs.Empty)
+                   Dim xShown As String = Nothing
+                   OnForm(Of Frm_task)(Sub(t)
+                                           Try
+                                               xShown = t.TxtArname.Text & "|" & t.TxtRefdoc.Text
+                                               t.BtnAutorun.PerformClick()
+                                               t.TxtTasksubject.Text = "Deliver the desk"
+                                               t.GridViewDetail.FocusedRowHandle = 0
+                                               t.GridViewDetail.SetFocusedRowCellValue(t.GridViewDetail.Columns("Taskdes"), "Pack it")
+                                               t.ToolStripSave.PerformClick()
+                                           Finally
+                                               t.Close()
+                                           End Try
+                                       End Sub)
+                   c.BtnTask.PerformClick()
+                   WaitFor(Function() xShown IsNot Nothing AndAlso Application.OpenForms.OfType(Of Frm_task)().Count = 0)
+                   Assert.Equal("Acme Ltd|C001", xShown)
+                   Assert.Equal("00001|1|C001|C01|Acme Ltd|1 Main Road|Pack it", Row("Select h.Docno,Refdoctype,Refdoc,Arcode,Arname,Araddr1,d.Taskdes From Taskhead h Join Taskdetail d On d.Docno=h.Docno"))
+
+                   xMain.ToolsBtnTask.PerformClick()
+                   Dim f As Frm_task = xMain.MdiChildren.OfType(Of Frm_task)().Single()
+                   Press(f, Keys.F3)
+                   Assert.Equal("ไม่มีการป้อนข้อมูล โปรดตรวจสอบ !", Messages.Last())
+                   OnForm(Of Frm_seektask)(Sub(s) PickFirst(s, s.GridView))
+                   f.BtnSeekCallcenter.PerformClick()
+                   Assert.Equal({"00001", "Acme Ltd", "Deliver the desk"}, {f.TxtDocno.Text, f.TxtArname.Text, f.TxtTasksubject.Text})
+                   Press(f, Keys.F5)
+                   Dim xReport As StiReport = Preview()
+                   Assert.EndsWith("Rep_task.mrt", xReport.ReportFile)
+                   Assert.Equal(1, TableRows(xReport, "View_task"))
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TrackOfATicketSavesItsDetailAndIsFoundAndPrinted()
+        Ui(Sub()
+               Fresh()
+               Ticket()
+               Exec("Insert Into Trackcode(Trackcode,Trackdes,Opportunities) Values ('01','Offer sent',50)")
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.BtnQ3.PerformClick()
+                   Dim f As Frm_track = xMain.MdiChildren.OfType(Of Frm_track)().Single()
+                   f.TxtRefdoc.Text = "C001"
+                   Raise(f.TxtRefdoc, "OnLeave", EventArgs.Empty)
+                   Assert.Equal({"Acme Ltd", myUserCode}, {f.TxtArname.Text, f.TxtUsercode.Text})
+                   f.TxtTrackcode.Text = "01"
+                   Raise(f.TxtTrackcode, "OnLeave", EventArgs.Empty)
+                   Assert.Equal(50D, f.TxtOpportunities.Value)
+                   f.GridViewDetail.FocusedRowHandle = 0
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Part"), "Called, will order")
+                   Press(f, Keys.F2)
+                   Assert.Equal("ไม่มีการป้อนมูลค่า โปรดตรวจสอบ ! ", Messages.Last())
+                   Assert.Equal(0, Rows("Select * From Trackhead").Rows.Count)
+
+                   f.TxtOppvalue.Value = 90000
+                   Press(f, Keys.F2)
+                   Assert.Equal("C001|Acme Ltd|01|Y|90000.00|2|Called, will order", Row("Select h.Refdoc,Arname,Trackcode,Trackstatus,Oppvalue,DATEDIFF(Lastday,CURDATE()),Part From Trackhead h Join Trackdetail d On d.Refdoc=h.Refdoc"))
+
+                   OnForm(Of Frm_seektrack)(Sub(s)
+                                                 s.RadioButton9.Checked = True
+                                                 s.TxtSeek.Text = "C00"
+                                                 PickFirst(s, s.GridView)
+                                             End Sub)
+                   f.BtnSeekTrack.PerformClick()
+                   Assert.Equal({"C001", "Acme Ltd"}, {f.TxtRefdoc.Text, f.TxtArname.Text})
+                   Assert.Equal(90000D, f.TxtOppvalue.Value)
+                   Press(f, Keys.F5)
+                   Dim xReport As StiReport = Preview()
+                   Assert.EndsWith("Rep_track.mrt", xReport.ReportFile)
+                   Assert.Equal(1, TableRows(xReport, "View_track"))
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ServiceCardSavesItsLinesAndIsFoundAndPrinted()
+        Ui(Sub()
+               Fresh()
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.ToolsBtnServicecard.PerformClick()
+                   Dim f As Frm_servicecard = xMain.MdiChildren.OfType(Of Frm_servicecard)().Single()
+                   f.TxtArname.Text = "Acme Ltd"
+                   f.GridViewDetail.FocusedRowHandle = 0
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Description"), "Clean the printer")
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Servicemoney"), 500)
+                   Press(f, Keys.F2)
+                   Assert.Equal("ไม่มีเลขที่เอกสาร โปรดตรวจสอบ !", Messages.Last())
+                   Assert.Equal(0, Rows("Select * From Servicecardhead").Rows.Count)
+
+                   f.TxtDocno.Text = "SC001"
+                   Press(f, Keys.F2)
+                   Assert.Equal("SC001|Acme Ltd|Clean the printer|500.00", Row("Select h.Docno,Arname,Description,Servicemoney From Servicecardhead h Join Servicecarddetail d On d.Docno=h.Docno"))
+
+                   OnForm(Of Frm_seekservicecard)(Sub(s) PickFirst(s, s.GridView))
+                   f.BtnSeekCallcenter.PerformClick()
+                   Assert.Equal({"SC001", "Acme Ltd"}, {f.TxtDocno.Text, f.TxtArname.Text})
+                   Assert.Equal(1, f.GridViewDetail.RowCount)
+                   Press(f, Keys.F5)
+                   Dim xReport As StiReport = Preview()
+                   Assert.EndsWith("Rep_servicecard.mrt", xReport.ReportFile)
+                   Assert.Equal(1, TableRows(xReport, "View_servicecard"))
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+End Class
