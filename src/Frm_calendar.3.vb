@@ -143,10 +143,9 @@ Partial Public Class Frm_calendar
                 End Try
 
 
-                ' The weekday name follows the current culture. The Thai names compared below only
-                ' match when the culture gives Thai day names. With any other name, no branch runs
-                ' and the loop passes six times without adding a row.
-                mDayofWeek = Format(mDate_Start, "dddd")
+                ' The Thai weekday name, compared below, from the day of the week: Mono's Thai
+                ' culture has no day names for Format(mDate_Start, "dddd") to give.
+                mDayofWeek = Split("อาทิตย์,จันทร์,อังคาร,พุธ,พฤหัสบดี,ศุกร์,เสาร์", ",")(mDate_Start.DayOfWeek)
 
                 Try
                     ' An empty Catch keeps the previous mDate_End, which is the default Date on

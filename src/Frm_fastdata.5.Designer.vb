@@ -360,12 +360,16 @@ Partial Class Frm_fastdata
         '
         Me.ImageList.ImageStream = CType(resources.GetObject("ImageList.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList.TransparentColor = System.Drawing.Color.Transparent
+        ' The tab images of the ImageStream are not in the source (the .resx has none), so the
+        ' list is empty and its keys are named only when it holds them.
+        If Me.ImageList.Images.Count > 0 Then
         Me.ImageList.Images.SetKeyName(0, "agt_family.png")
         Me.ImageList.Images.SetKeyName(1, "advanced.png")
         Me.ImageList.Images.SetKeyName(2, "editpaste.png")
         Me.ImageList.Images.SetKeyName(3, "access.png")
         Me.ImageList.Images.SetKeyName(4, "1day.png")
         Me.ImageList.Images.SetKeyName(5, "konqsidebar_news.png")
+        End If
         '
         'Frm_fastdata
         '

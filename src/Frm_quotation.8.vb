@@ -123,7 +123,7 @@ Partial Public Class Frm_quotation
             ' Only one of Engbaht or Thaibaht is set for a given language, so the template must
             ' read the one that matches.
             If myLanguage <> "TH" Then
-                myReport("Engbaht") = EngBaht(TxtTotalall.Value, "BATH", "SATANG")
+                myReport("Engbaht") = EngBaht(TxtTotalall.Value, myMaincurrency, mySubcurrency)
             Else
                 myReport("Thaibaht") = ThaiBaht(TxtTotalall.Value)
             End If

@@ -377,7 +377,7 @@ Public Class Frm_showphonelist
                         .Transaction = myTr
                         ' Uses the same %text% wrapping as SeekData, so empty text becomes '%%'.
                         .Parameters.AddWithValue("@Seek", "%" & TxtSeek.Text & "%")
-                        mySqldr = .ExecuteReader
+                        .ExecuteNonQuery()
                     End With
                     myTr.Commit()
                     Call ClearText()

@@ -53,7 +53,7 @@ Partial Public Class Frm_task
 
             ' Level "A" users can open any document by number, with no owner or sharing check.
             If myUserLevel = "A" Then
-                strSql = "Select * From Callcenterhead Where Docno=" & pDocno & " "
+                strSql = "Select * From Arappointhead Where Docno=" & pDocno & " "
                 With myCmd
                     .CommandType = CommandType.Text
                     .CommandText = strSql

@@ -62,7 +62,7 @@ Public Class AppointTests
                    f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Appointdetail"), "Bring the price list")
                    f.GridViewPolicy.SetFocusedRowCellValue(f.GridViewPolicy.Columns("Personcode"), "admin")
                    Press(f, Keys.F2)
-                   Assert.Equal({"00001", "Acme Ltd", "09:00", Now.Date.ToString("yyyy-MM-dd"), "admin"},
+                   Assert.Equal({"00001", "Acme Ltd", "09:00", CheckDate(Now), "admin"},
                                 Rows("Select Docno,Arname,Times,Date_Format(Days,'%Y-%m-%d'),Usercode From Arappointhead").Rows(0).ItemArray)
                    Assert.Equal("Bring the price list", Rows("Select Appointdetail From Arappointdetail Where Docno='00001'").Rows(0)(0))
                    Assert.Equal("Administrator", Rows("Select Personname From Arappointpolicy Where Personcode='admin'").Rows(0)(0))
@@ -80,7 +80,10 @@ Public Class AppointTests
                    c.GridViewCurrday.FocusedRowHandle = 6
                    Assert.Equal({"09:00", "00001"}, {c.GridViewCurrday.GetFocusedRowCellValue("Times"), c.GridViewCurrday.GetFocusedRowCellValue("Docno")})
 
-                   ' Double-click opens it through the main window; F12-free edit saves the change.
+                   ' F5 prints the screen (a preview here); a double-click on the slot opens the
+                   ' appointment through the main window, where a change is saved.
+                   Press(c, Keys.F5)
+                   Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Name = "PrintFormPreview").Close()
                    Raise(c.GridViewCurrday, "OnDoubleClick")
                    f = Child(Of Frm_arappoint)(xMain)
                    Assert.Equal("00001", f.TxtDocno.Text)
@@ -88,25 +91,11 @@ Public Class AppointTests
                    Press(f, Keys.F2)
                    Assert.Equal("Demo and contract", Rows("Select Subject From Arappointhead").Rows(0)(0))
                    Assert.Equal(1, Rows("Select * From Arappointdetail").Rows.Count)
-                   Assert.Equal({"A", "E"}, Rows("Select Eventdata From Programlog Order By Item").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+                   Assert.Equal({"A", "E"}, Rows("Select Eventdata From Programlog Where Refdoc='00001' Order By Item").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+               Catch ex As Exception
+                   Throw New Exception("DEBUG " & String.Join("|", Messages), ex)
                Finally
                    Thread.CurrentThread.CurrentCulture = xCulture
-                   xMain.Close()
-               End Try
-           End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub CalendarPrintOpensThePreview()
-        Ui(Sub()
-               Fresh()
-               Dim xMain As Frm_main = StartMain()
-               Try
-                   xMain.ToolsBtnArappoint.PerformClick()
-                   Press(Child(Of Frm_calendar)(xMain), Keys.F5)
-                   Dim xPreview As Form = Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Name = "PrintFormPreview")
-                   xPreview.Close()
-               Finally
                    xMain.Close()
                End Try
            End Sub)
@@ -146,6 +135,7 @@ Public Class AppointTests
         Ui(Sub()
                Fresh()
                Exec("Update Company Set Showtoday='Y'")
+               myShowtoday = "Y"
                Appointment(Now.Date)
                Dim xMain As Frm_main = StartMain()
                Try

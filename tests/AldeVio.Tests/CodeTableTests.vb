@@ -47,7 +47,7 @@ Public Class CodeTableTests
                 Assert.Equal("TV/TV spots", Table("Select * From Mediacode"))
                 f.ToolStripPrint.PerformClick()
                 Assert.Contains("TV spots", Preview())
-                Assert.Equal("A/TV,A/RD,E/TV,D/RD,P/", Table("Select Eventdata, Refdoc From Programlog Order By Item"))
+                Assert.Equal("A/TV,A/RD,E/TV,D/RD,P/", Table("Select Eventdata, Refdoc From Programlog Where Formname='Frm_mediacode' Order By Item"))
                 Messages.Clear()
                 f.ToolStripSave.PerformClick()
                 f.TxtMediacode.Text = "TV" : f.TxtMediades.Text = "Other" : f.ToolStripSave.PerformClick()
@@ -122,7 +122,7 @@ Public Class CodeTableTests
                 Assert.Equal("Marketing,Service", Table("Select * From Department Order By Department"))
                 f.ToolStripPrint.PerformClick()
                 Assert.Contains("Marketing", Preview())
-                Assert.Equal("A,E,P", Table("Select Eventdata From Programlog Order By Item"))
+                Assert.Equal("A,E,P", Table("Select Eventdata From Programlog Where Formname='Frm_department' Order By Item"))
             End Sub)
     End Sub
 
@@ -131,6 +131,9 @@ Public Class CodeTableTests
         Run(Of Frm_personcode)(Function(m) m.mnuPersoncode,
             Sub(f)
                 f.TxtPersoncode.Text = "S2" : f.TxtPersonname.Text = "Somsri" : f.ToolStripSave.PerformClick()
+                Messages.Clear()
+                f.TxtPersoncode.Text = "S2" : f.ToolStripSave.PerformClick()
+                Assert.Contains("ช้อมูลซ้ำ โปรดตรวจสอบ !", Messages)
                 f.BtnAutorun.PerformClick()
                 f.TxtPersonname.Text = "Somchai" : f.TxtPasswords.Text = "pw" : f.ToolStripSave.PerformClick()
                 f.TxtPersoncode.Text = "S2" : Leave(f.TxtPersoncode)
@@ -140,10 +143,6 @@ Public Class CodeTableTests
                 Assert.Equal("1", Table("Select Personcoderun From Docno"))
                 f.TxtPersoncode.Text = "S2" : Leave(f.TxtPersoncode) : f.ToolStripPrint.PerformClick()
                 Assert.Contains("Somsri", Preview())
-                Messages.Clear()
-                f.ToolStripClear.PerformClick()
-                f.TxtPersoncode.Text = "S2" : f.ToolStripSave.PerformClick()
-                Assert.Contains("ช้อมูลซ้ำ โปรดตรวจสอบ !", Messages)
             End Sub)
     End Sub
 

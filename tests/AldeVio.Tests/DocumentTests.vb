@@ -29,7 +29,7 @@ Public Class DocumentTests
         Raise(xGridView, "OnDoubleClick")
     End Sub
 
-    ''' <summary>The preview the last print opened (closed here), as its file name and table rows.</summary>
+    ''' <summary>The report of the preview window the last print opened; the window is closed.</summary>
     Private Function Preview() As StiReport
         Dim xForm As StiReportForm = Application.OpenForms.OfType(Of StiReportForm)().Single()
         xForm.Close()
@@ -99,7 +99,7 @@ Public Class DocumentTests
     End Sub
 
     <Fact>
-    Public Sub TaskFromATicketCarriesItsCustomerAndIsFoundAndPrinted()
+    Public Sub TaskTakesTheCustomerOfATicketOrAppointmentAndIsFoundAndPrinted()
         Ui(Sub()
                Fresh()
                Ticket()
@@ -129,6 +129,11 @@ Public Class DocumentTests
 
                    xMain.ToolsBtnTask.PerformClick()
                    Dim f As Frm_task = xMain.MdiChildren.OfType(Of Frm_task)().Single()
+                   Exec("Insert Into Arappointhead(Docno,Days,Arcode,Arname) Values ('A001',CURDATE(),'C07','Appointed Co')")
+                   f.ComboRefdoctype.SelectedIndex = 1
+                   f.TxtRefdoc.Text = "A001"
+                   Raise(f.TxtRefdoc, "OnLeave", EventArgs.Empty)
+                   Assert.Equal("C07|Appointed Co", f.TxtArcode.Text & "|" & f.TxtArname.Text)
                    Press(f, Keys.F3)
                    Assert.Equal("ไม่มีการป้อนข้อมูล โปรดตรวจสอบ !", Messages.Last())
                    OnForm(Of Frm_seektask)(Sub(s) PickFirst(s, s.GridView))

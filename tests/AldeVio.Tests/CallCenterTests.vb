@@ -1,0 +1,169 @@
+Imports System.Reflection
+Imports Stimulsoft.Report
+
+''' <summary>Call-center tickets, phone list and product/service information (jobs 78-88), from the main window.</summary>
+Public Class CallCenterTests
+
+    ''' <summary>Raises a control's own event method (OnKeyDown, OnDoubleClick, OnLeave).</summary>
+    Private Sub Raise(ByVal xObject As Object, ByVal xMethod As String, ByVal ParamArray xArgs() As Object)
+        xObject.GetType().GetMethod(xMethod, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing,
+                                    xArgs.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(xObject, xArgs)
+    End Sub
+
+    Private Sub Press(ByVal xForm As Form, ByVal xKey As Keys)
+        Raise(xForm, "OnKeyDown", New KeyEventArgs(xKey))
+    End Sub
+
+    ''' <summary>Focuses the first row of a grid view and double-clicks it.</summary>
+    Private Sub Pick(ByVal xGridView As Object)
+        xGridView.FocusedRowHandle = 0
+        Raise(xGridView, "OnDoubleClick")
+    End Sub
+
+    ''' <summary>The rows of a table in the report the last print previewed (closed here).</summary>
+    Private Function Printed(ByVal xTable As String) As Integer
+        Dim xForm As StiReportForm = Application.OpenForms.OfType(Of StiReportForm)().Single()
+        xForm.Close()
+        Return xForm.Report.DataSets.Single().Tables(xTable).Rows.Count
+    End Function
+
+    Private Function Cell(ByVal xSql As String) As String
+        Return Convert.ToString(Rows(xSql).Rows(0)(0))
+    End Function
+
+    <Fact>
+    Public Sub TicketWithTwoItemsTakesItsNumberFromDocnoIsFoundAndPrinted()
+        Ui(Sub()
+               Fresh()
+               Rows("Update Docno Set Callcenterdocref='CC',Callcenterdocrun=41")
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.ToolsBtnCellcenter.PerformClick()
+                   Dim f As Frm_callcenter = xMain.MdiChildren.OfType(Of Frm_callcenter)().Single()
+                   f.BtnAutorun.PerformClick()
+                   Assert.Equal("CC00042", f.TxtDocno.Text)
+                   f.TxtArname.Text = "Acme Ltd"
+                   f.ComboCallstatus.Text = "N"
+                   f.ComboRemote.Text = "Y"
+                   For i = 0 To 1
+                       f.GridViewDetail.FocusedRowHandle = i
+                       f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Calldes"), "Item " & i)
+                   Next
+                   f.GridViewPolicy.FocusedRowHandle = 0
+                   f.GridViewPolicy.SetFocusedRowCellValue(f.GridViewPolicy.Columns("Personcode"), "admin")
+                   Press(f, Keys.F2)
+                   Assert.Equal("Acme Ltd|N|Y|42", Cell("Select Concat_ws('|',Arname,Callstatus,Remoteservice,Callcenterdocrun) From Callcenterhead,Docno Where Docno='CC00042'"))
+                   Assert.Equal("1|Item 0|2|Item 1", Cell("Select Group_concat(CallItem,'|',Calldes Order By CallItem Separator '|') From Callcenterdetail Where Docno='CC00042'"))
+                   Assert.Equal("admin", Cell("Select Personcode From Callcenterpolicy Where Docno='CC00042'"))
+                   Assert.Equal("", f.TxtDocno.Text)
+
+                   OnForm(Of Frm_seekcallcenter)(Sub(s)
+                                                      s.TxtSeek.Text = "Acme"
+                                                      Press(s, Keys.F7)
+                                                      Pick(s.GridView)
+                                                  End Sub)
+                   f.BtnSeekCallcenter.PerformClick()
+                   Assert.Equal({"CC00042", "Acme Ltd", "N"}, {f.TxtDocno.Text, f.TxtArname.Text, f.ComboCallstatus.Text})
+                   Assert.Equal(2, f.GridViewDetail.RowCount)
+                   Press(f, Keys.F5)
+                   Assert.Equal(2, Printed("View_callcenter"))
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HandOnNeedsACustomerNameAndFillsTheQuotation()
+        Ui(Sub()
+               Fresh()
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.BtnQ2.PerformClick()
+                   Dim f As Frm_callcenter = xMain.MdiChildren.OfType(Of Frm_callcenter)().Single()
+                   f.BtnTask.PerformClick()
+                   Wait()
+                   Assert.Equal("ไม่สามารถบันทึกงานได้เนื่องจากไม่มีการป้อนชื่อ โปรดตรวจสอบ !", Messages.Last())
+                   Assert.Empty(Application.OpenForms.OfType(Of Frm_task)())
+
+                   f.TxtArname.Text = "Acme Ltd"
+                   f.TxtArtel.Text = "02-123456"
+                   f.BtnQuotation.PerformClick()
+                   WaitFor(Function() xMain.MdiChildren.OfType(Of Frm_quotation)().Any())
+                   Dim q As Frm_quotation = xMain.MdiChildren.OfType(Of Frm_quotation)().Single()
+                   Assert.Equal({"Acme Ltd", "02-123456"}, {q.TxtArname.Text, q.TxtArtel.Text})
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PhoneListShowsTheCallsAndOpensATicketForOne()
+        Ui(Sub()
+               Fresh()
+               Rows("Insert Into Phonelist(Days,Times,Phoneno,Arname) Values (CURDATE(),'09:00','02-123456','Acme Ltd')")
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.BtnQ5.PerformClick()
+                   Dim p As Frm_showphonelist = xMain.MdiChildren.OfType(Of Frm_showphonelist)().Single()
+                   Assert.Equal(1, p.GridView.RowCount)
+                   Pick(p.GridView)
+                   WaitFor(Function() xMain.MdiChildren.OfType(Of Frm_callcenter)().Any())
+                   Dim f As Frm_callcenter = xMain.MdiChildren.OfType(Of Frm_callcenter)().Single()
+                   Assert.Equal({"Acme Ltd", "02-123456", "Y"}, {f.TxtArname.Text, f.TxtArtel.Text, f.ComboCallstatus.Text})
+                   f.TxtDocno.Text = "C001"
+                   f.ComboRemote.Text = "N"
+                   Press(f, Keys.F2)
+                   Assert.Equal("C001|Y", Cell("Select Concat(Refdoc,'|',Callcenteradd) From Phonelist"))
+
+                   Press(p, Keys.F4)
+                   Assert.Equal("C001", p.GridView.GetRowCellValue(0, "Refdoc"))
+                   Press(p, Keys.F5)
+                   Assert.Equal(1, Printed("Phonelist"))
+                   Press(p, Keys.F3)
+                   Assert.Equal(0, p.GridView.RowCount)
+                   Assert.Empty(Rows("Select * From Phonelist").Rows)
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub InformationIsSavedPrintedAndFound()
+        Ui(Sub()
+               Fresh()
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.ToolsBtnCallcenterinfomation.PerformClick()
+                   Dim f As Frm_callcenterinformation = xMain.MdiChildren.OfType(Of Frm_callcenterinformation)().Single()
+                   f.TxtInfotopic.Text = "Printer setup"
+                   f.TxtInfodes.Text = "Install the driver first"
+                   f.TxtInfofilepath.Text = "/no/such/manual.pdf"
+                   Press(f, Keys.F2)
+                   Assert.Equal("Printer setup|/no/such/manual.pdf", Cell("Select Concat(Infotopic,'|',Infofilepath) From Callcenterinformation"))
+                   Press(f, Keys.F5)
+                   Assert.Equal(1, Printed("Callcenterinformation"))
+                   OnForm(Of Frm_seekcallcenterinformation)(Sub(s)
+                                                                 Press(s, Keys.F7)
+                                                                 Pick(s.GridView)
+                                                             End Sub)
+                   f.BtnSeek.PerformClick()
+                   Assert.Equal({"Printer setup", "Install the driver first"}, {f.TxtInfotopic.Text, f.TxtInfodes.Text})
+
+                   xMain.ToolsBtnShowcallcenter.PerformClick()
+                   Dim s2 As Frm_showcallcenter = xMain.MdiChildren.OfType(Of Frm_showcallcenter)().Single()
+                   s2.TxtSeek.Text = "driver"
+                   Press(s2, Keys.F7)
+                   Assert.Equal(1, s2.GridView.RowCount)
+                   Raise(s2.GridView, "OnClick")
+                   Press(s2, Keys.F2)
+                   Assert.Equal("/no/such/manual.pdf", s2.TxtInfofilepath.Text)
+                   Assert.StartsWith("ไม่สามารถเปิดเอกสารนี้ได้ เนื่องจาก", Messages.Last())
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+End Class
