@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The code-table screens (jobs 24-55), each started from its main-window menu item. The thirteen
 ''' code + description editors share one path, so Frm_mediacode stands for them; Frm_stcode adds its
-''' numbers. Toolbar buttons stand for F2 save, F3 delete and F5 print.
+''' numbers. Frm_mediacode is driven by its keys, the others by their toolbar buttons.
 ''' </summary>
 Public Class CodeTableTests
 
@@ -38,19 +38,19 @@ Public Class CodeTableTests
     Public Sub CodeEditorAddsEditsDeletesPrintsAndRefusesEmptyOrDuplicateCodes()
         Run(Of Frm_mediacode)(Function(m) m.mnuMediacode,
             Sub(f)
-                f.TxtMediacode.Text = "TV" : f.TxtMediades.Text = "Television" : f.ToolStripSave.PerformClick()
-                f.TxtMediacode.Text = "RD" : f.TxtMediades.Text = "Radio" : f.ToolStripSave.PerformClick()
+                f.TxtMediacode.Text = "TV" : f.TxtMediades.Text = "Television" : Press(f, Keys.F2)
+                f.TxtMediacode.Text = "RD" : f.TxtMediades.Text = "Radio" : Press(f, Keys.F2)
                 f.TxtMediacode.Text = "TV" : Leave(f.TxtMediacode)
                 Assert.Equal("Television", f.TxtMediades.Text)
-                f.TxtMediades.Text = "TV spots" : f.ToolStripSave.PerformClick()
-                f.TxtMediacode.Text = "RD" : Leave(f.TxtMediacode) : f.ToolStripDel.PerformClick()
+                f.TxtMediades.Text = "TV spots" : Press(f, Keys.F2)
+                f.TxtMediacode.Text = "RD" : Leave(f.TxtMediacode) : Press(f, Keys.F3)
                 Assert.Equal("TV/TV spots", Table("Select * From Mediacode"))
-                f.ToolStripPrint.PerformClick()
+                Press(f, Keys.F5)
                 Assert.Contains("TV spots", Preview())
                 Assert.Equal("A/TV,A/RD,E/TV,D/RD,P/", Table("Select Eventdata, Refdoc From Programlog Where Formname='Frm_mediacode' Order By Item"))
                 Messages.Clear()
-                f.ToolStripSave.PerformClick()
-                f.TxtMediacode.Text = "TV" : f.TxtMediades.Text = "Other" : f.ToolStripSave.PerformClick()
+                Press(f, Keys.F2)
+                f.TxtMediacode.Text = "TV" : f.TxtMediades.Text = "Other" : Press(f, Keys.F2)
                 Assert.Equal({"ไม่มีการป้อนรหัสโปรดตรวจสอบ ! ", "ต้องการบันทึกข้อมูลนี้หรือไม่ ? ", "ช้อมูลซ้ำ โปรดตรวจสอบ !"}, Messages)
                 Assert.Equal("TV/TV spots", Table("Select * From Mediacode"))
             End Sub)
