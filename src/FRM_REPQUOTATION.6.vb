@@ -11,7 +11,6 @@ Partial Public Class Frm_repquotation
     Private Sub ShowData1(ByVal SeekCode As String)
         Dim a As String
         Dim myoledbDr As OleDbDataReader
-        Dim mysqlDr As SqlDataReader
         Dim mymysqlDr As MySqlDataReader
         Dim mye As Exception
         Dim x As Integer
@@ -107,7 +106,6 @@ Partial Public Class Frm_repquotation
     Private Sub ShowData2(ByVal SeekCode As String)
         Dim a As String
         Dim myoledbDr As OleDbDataReader
-        Dim mysqlDr As SqlDataReader
         Dim mymysqlDr As MySqlDataReader
         Dim mye As Exception
         Dim x As Integer

@@ -1447,7 +1447,11 @@ Partial Public Class Frm_programlog
         '
         Me.ImageList.ImageStream = CType(resources.GetObject("ImageList.ImageStream"), System.Windows.Forms.ImageListStreamer)
         Me.ImageList.TransparentColor = System.Drawing.Color.Transparent
+        ' The tab image of the ImageStream is not in the source (the .resx has none), so the list
+        ' is empty and its key is named only when it holds it.
+        If Me.ImageList.Images.Count > 0 Then
         Me.ImageList.Images.SetKeyName(0, "pin_blue.png")
+        End If
         '
         'Frm_programlog
         '

@@ -229,6 +229,7 @@ Partial Public Class Frm_main
                     .Open()
                 End With
                 myConn.Close()
+                Call New Frm_company().ReadCompany()
                 DataStatus.ForeColor = Color.Green
                 If myDatabasetype = 0 Then ' Access 
                     DataStatus.Text = "C-Database Status : Access Database [ " + xAccessFile & " ]"

@@ -19,8 +19,6 @@ Public Module myModule
     Public myDatabasetype As Integer
     Public myStrConn As String = ""
     Public mySQLServerVersion As String = ""
-    ' Frm_makplan fills and reads this data set.
-    Public myDs As DataSet
 
     ' Hand-over slots between screens: a seek dialog's pick, the caller's Name for Frm_language,
     ' the user name from Frm_login; myFormDataShow names the screen Frm_main.TimerShow opens.

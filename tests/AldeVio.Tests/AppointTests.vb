@@ -43,6 +43,7 @@ Public Class AppointTests
                Exec("Insert Into Arcode(Arcode,Arname,Artel) Values ('C01','Acme Ltd','02-123456')")
                Dim xCulture As CultureInfo = Thread.CurrentThread.CurrentCulture
                Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+               Dim xDay As New Date(Now.Year, Now.Month, 15)
                Dim xMain As Frm_main = StartMain()
                Try
                    ' A blank appointment from the customer's appointment tab.
@@ -57,22 +58,23 @@ Public Class AppointTests
                    f.TxtArcode.Text = "C01"
                    Raise(f.TxtArcode, "OnLeave", EventArgs.Empty)
                    Assert.Equal("Acme Ltd", f.TxtArname.Text)
+                   f.TxtDays.DateTime = xDay
                    f.ComboTimes.Text = "09:00"
                    f.TxtSubject.Text = "Demo"
                    f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Appointdetail"), "Bring the price list")
                    f.GridViewPolicy.SetFocusedRowCellValue(f.GridViewPolicy.Columns("Personcode"), "admin")
                    Press(f, Keys.F2)
-                   Assert.Equal({"00001", "Acme Ltd", "09:00", CheckDate(Now), "admin"},
+                   Assert.Equal({"00001", "Acme Ltd", "09:00", CheckDate(xDay), "admin"},
                                 Rows("Select Docno,Arname,Times,Date_Format(Days,'%Y-%m-%d'),Usercode From Arappointhead").Rows(0).ItemArray)
                    Assert.Equal("Bring the price list", Rows("Select Appointdetail From Arappointdetail Where Docno='00001'").Rows(0)(0))
                    Assert.Equal("Administrator", Rows("Select Personname From Arappointpolicy Where Personcode='admin'").Rows(0)(0))
                    f.Close()
 
-                   ' The calendar marks the day; its button in the month view shows the day's list.
+                   ' The calendar marks the day; its button in the month view lists it and shows the day.
                    xMain.ToolsBtnArappoint.PerformClick()
                    Dim c As Frm_calendar = Child(Of Frm_calendar)(xMain)
                    c.TabControl.SelectedIndex = 1
-                   Dim xLabel As Label = Enumerable.Range(1, 37).Select(Function(i) CType(c.Controls.Find("Lb" & i.ToString("00"), True)(0), Label)).First(Function(l) l.Visible And l.Text = Now.Day & ".")
+                   Dim xLabel As Label = Enumerable.Range(1, 37).Select(Function(i) CType(c.Controls.Find("Lb" & i.ToString("00"), True)(0), Label)).First(Function(l) l.Text = "15.")
                    Dim xButton As Button = c.Controls.Find("Btn" & Mid(xLabel.Name, 3), True)(0)
                    Assert.Equal("09:00 Demo", xButton.Text.Trim())
                    xButton.PerformClick()
@@ -92,8 +94,6 @@ Public Class AppointTests
                    Assert.Equal("Demo and contract", Rows("Select Subject From Arappointhead").Rows(0)(0))
                    Assert.Equal(1, Rows("Select * From Arappointdetail").Rows.Count)
                    Assert.Equal({"A", "E"}, Rows("Select Eventdata From Programlog Where Refdoc='00001' Order By Item").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
-               Catch ex As Exception
-                   Throw New Exception("DEBUG " & String.Join("|", Messages), ex)
                Finally
                    Thread.CurrentThread.CurrentCulture = xCulture
                    xMain.Close()
@@ -135,7 +135,7 @@ Public Class AppointTests
         Ui(Sub()
                Fresh()
                Exec("Update Company Set Showtoday='Y'")
-               myShowtoday = "Y"
+               myShowtoday = "Y" ' as the company screen leaves it (job 17)
                Appointment(Now.Date)
                Dim xMain As Frm_main = StartMain()
                Try
@@ -145,6 +145,7 @@ Public Class AppointTests
                    Child(Of Frm_fastdata)(xMain)
                    Assert.True(t.IsDisposed)
                Finally
+                   myShowtoday = ""
                    xMain.Close()
                End Try
            End Sub)

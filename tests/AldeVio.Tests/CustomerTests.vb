@@ -31,7 +31,7 @@ Public Class CustomerTests
         xMain.BtnQ1.PerformClick()
         Dim f As Frm_arcode = Child(Of Frm_arcode)(xMain)
         f.TxtArcode.Text = "C01"
-        Raise(f.TxtArcode, "OnLeave", EventArgs.Empty)
+        f.TxtArname.Focus()
         Return f
     End Function
 
@@ -181,6 +181,7 @@ Public Class CustomerTests
                    Assert.Equal(1, q.GridViewArcode.RowCount)
                    Press(q, Keys.F2)
                    Assert.Equal("Bolt Co", Child(Of Frm_arcode)(xMain).TxtArname.Text)
+                   Assert.Empty(Messages)
                Finally
                    xMain.Close()
                End Try
@@ -196,15 +197,12 @@ Public Class CustomerTests
                Dim xMain As Frm_main = Nothing
                Try
                    Dim f As Frm_arcode = OpenAcme(xMain)
-                   If False Then OnForm(Of Frm_seekarsectorcode)(Sub(s)
+                   OnForm(Of Frm_seekarsectorcode)(Sub(s)
                                                        Press(s, Keys.F7)
                                                        s.GridView.FocusedRowHandle = 0
                                                        Raise(s.GridView, "OnDoubleClick")
                                                    End Sub)
-                   Dim d As String = ""
-                   OnForm(Of Frm_seekarsectorcode)(Sub(s) d &= "opened" & s.GridView.RowCount)
                    f.BtnArsector.PerformClick()
-                   Assert.True(False, "DBG " & d & "|" & myFormParameterStrA & "|" & String.Join("|", Messages))
                    f.TxtArlevelcode.Text = "V1"
                    Raise(f.TxtArlevelcode, "OnLeave", EventArgs.Empty)
                    Assert.Equal({"S1", "Retail", "Gold"}, {f.TxtArsectorcode.Text, f.TxtArsectordes.Text, f.TxtArleveldes.Text})

@@ -43,8 +43,13 @@ Public Class ReportTests
         End If
         Press(f, xKey)
         f.Close()
+        Return Preview()
+    End Function
+
+    ''' <summary>The report of the preview or design window that is open (closed now), or Nothing.</summary>
+    Private Function Preview() As StiReport
         Dim xView As StiReportForm = Application.OpenForms.OfType(Of StiReportForm)().SingleOrDefault()
-        If xView Is Nothing Then IO.File.AppendAllText("/tmp/reports/dbg.txt", xRadio & " " & f.Name & " " & String.Join("|", Messages) & vbLf) : Return Nothing
+        If xView Is Nothing Then Return Nothing
         xView.Close()
         Return xView.Report
     End Function
@@ -69,6 +74,7 @@ Public Class ReportTests
                Try
                    Assert.Equal("AR1;AR3", Cells(Print(xMain, xMain.mnuReparcode, "RadioButton7", "S1"), 0))
                    Assert.Equal("CC1", Cells(Print(xMain, xMain.mnuRepcallcenter, "RadioButton3", "AR1"), 0))
+                   Assert.Equal("CC1", Cells(Print(xMain, xMain.mnuRepcallcenter, "RadioButton13"), 0))
                    Assert.Equal("CC1", Cells(Print(xMain, xMain.mnuRepcallcenterdetail, "RadioButton1"), 0))
                    Assert.Equal("TR1", Cells(Print(xMain, xMain.mnuReptrack, "RadioButton1"), 0))
                    Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappoint, "RadioButton3", "AR1"), 0))
@@ -84,6 +90,21 @@ Public Class ReportTests
 
                    Assert.Null(Print(xMain, xMain.mnuReptask, "RadioButton1", xDay:=Today.AddDays(-1)))
                    Assert.Equal("ไม่พบข้อมูล โปรดตรวจสอบ !", Messages.Last())
+
+                   ' Address labels for the customer range picked with the two seek buttons.
+                   xMain.mnuRepquotation.PerformClick()
+                   Dim q As Frm_repquotation = xMain.MdiChildren.OfType(Of Frm_repquotation)().Single()
+                   q.RadioButton14.PerformClick()
+                   For Each xPick In {"AR2", "AR3"}
+                       OnForm(Of Frm_seekarcode)(Sub(s)
+                                                     myFormParameterStrA = xPick
+                                                     s.Close()
+                                                 End Sub)
+                       If xPick = "AR2" Then q.BtnSeek2.PerformClick() Else q.BtnSeek3.PerformClick()
+                   Next
+                   Press(q, Keys.F5)
+                   q.Close()
+                   Assert.Equal("AR2;AR3", Cells(Preview(), 0))
                Finally
                    xMain.Close()
                End Try
@@ -118,7 +139,7 @@ Public Class ReportTests
                    xMain.BtnQ6.PerformClick()
                    Dim f As Frm_showanalysis = xMain.MdiChildren.OfType(Of Frm_showanalysis)().Single()
                    Dim xPoints = Function(c As DevExpress.XtraCharts.ChartControl) String.Join(";",
-                       c.Series(0).Points.Select(Function(p) If(p.Argument = "" Or p.Values(0) = 0, "0", p.Argument & "=" & p.Values(0))))
+                       c.Series(0).Points.Select(Function(p) If(p.Values(0) = 0, "0", p.Argument & "=" & p.Values(0))))
                    Assert.Equal(ThisMonth(Format(Today.Month, "00") & "=1250"), xPoints(f.ChartQsale))
                    Assert.Equal("AR1=1000;AR2=250", xPoints(f.ChartArsale))
                    Assert.Equal("Retail=2;Bank=1", xPoints(f.ChartARSector))

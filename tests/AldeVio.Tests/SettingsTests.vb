@@ -56,7 +56,6 @@ Public Class SettingsTests
                        xForm.GridView.MoveNext()
                    Next
                    xForm.ToolStripSave.PerformClick()
-                   Assert.True(False, String.Join("|", Messages) & "#" & xForm.Text & "#" & xForm.GridView.RowCount & "#" & xForm.TxtPersoncode.Text)
                    Assert.Equal(66, Rows("Select * From Permission Where Personcode='ADMIN'").Rows.Count)
                    Assert.Equal(1, Rows("Select * From Programlog Where Formname='Frm_permission' And Eventdata='A'").Rows.Count)
 
