@@ -4,7 +4,7 @@
 #   ./aldevio.sh start   starts the program (MONO_IOMAP=all mono src/bin/Debug/net48/AldeVio.exe)
 set -eo pipefail
 cd "$(dirname "$0")"
-export MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+export LANG=th_TH.UTF-8 MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 SUDO=""; [ "$(id -u)" = 0 ] || SUDO=sudo
 
 prepare() {

@@ -135,7 +135,6 @@ Public Class AppointTests
         Ui(Sub()
                Fresh()
                Exec("Update Company Set Showtoday='Y'")
-               myShowtoday = "Y" ' as the company screen leaves it (job 17)
                Appointment(Now.Date)
                Dim xMain As Frm_main = StartMain()
                Try
@@ -145,7 +144,6 @@ Public Class AppointTests
                    Child(Of Frm_fastdata)(xMain)
                    Assert.True(t.IsDisposed)
                Finally
-                   myShowtoday = ""
                    xMain.Close()
                End Try
            End Sub)

@@ -90,7 +90,7 @@ Public Module TestDb
     ''' <summary>Under dotnet test the program's StartupPath is the test host's folder: the files
     ''' that the program reads beside its .exe are linked there from the test's output folder.</summary>
     Private Sub LinkStartupFiles()
-        For Each xName In {"Language", "ReportsTH", "ReportsEN", "ReportsOT", "ProgramOption.txt", "Backup"}
+        For Each xName In {"Language", "ReportsTH", "ReportsEN", "ReportsOT", "ProgramOption.txt", "Backup", "Blank.gif", "Appoint.bmp", "Outoffice.bmp", "Metting.bmp", "Busy.bmp"}
             Dim xFrom = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, xName)
             If Directory.Exists(xFrom) OrElse File.Exists(xFrom) Then
                 Process.Start("ln", "-sfn """ & xFrom & """ """ & Path.Combine(Application.StartupPath, xName) & """").WaitForExit()
