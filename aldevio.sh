@@ -4,7 +4,7 @@
 #   ./aldevio.sh start   starts the program (MONO_IOMAP=all mono src/bin/Debug/net48/AldeVio.exe)
 set -eo pipefail
 cd "$(dirname "$0")"
-export LANG=th_TH.UTF-8 MONO_IOMAP=all DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
+export MONO_IOMAP=all DOTNET_CLI_UI_LANGUAGE=en DOTNET_CLI_TELEMETRY_OPTOUT=1 DOTNET_NOLOGO=1
 SUDO=""; [ "$(id -u)" = 0 ] || SUDO=sudo
 
 prepare() {
@@ -30,7 +30,7 @@ case "${1:-start}" in
     prepare
     dotnet build tests/AldeVio.Tests
     set +e
-    xvfb-run -a dotnet test tests/AldeVio.Tests --no-build 2>&1 | tee /tmp/aldevio-test.log
+    LANG=th_TH.UTF-8 xvfb-run -a dotnet test tests/AldeVio.Tests --no-build 2>&1 | tee /tmp/aldevio-test.log
     rc=${PIPESTATUS[0]}
     set -e
     line=$(grep -E '(Passed|Failed)!' /tmp/aldevio-test.log | tail -1)
@@ -40,7 +40,7 @@ case "${1:-start}" in
   start)
     prepare
     dotnet build src/AldeVio.vbproj
-    if [ -n "$DISPLAY" ]; then exec mono src/bin/Debug/net48/AldeVio.exe
-    else exec xvfb-run -a mono src/bin/Debug/net48/AldeVio.exe; fi ;;
+    if [ -n "$DISPLAY" ]; then LANG=th_TH.UTF-8 exec mono src/bin/Debug/net48/AldeVio.exe
+    else LANG=th_TH.UTF-8 exec xvfb-run -a mono src/bin/Debug/net48/AldeVio.exe; fi ;;
   *) echo "usage: $0 [test|start]"; exit 2 ;;
 esac
