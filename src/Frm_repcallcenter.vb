@@ -1013,14 +1013,15 @@ Public Class Frm_repcallcenter
                 ' lands in the Catch below and shows mErrorMsg.
                 If CDbl(TxtBeginYear.Text) < 2500 Then mBeginYear = TxtBeginYear.Text + 543 Else mBeginYear = TxtBeginYear.Text
                 If CDbl(TxtEndYear.Text) < 2500 Then mendYear = TxtEndYear.Text + 543 Else mendYear = TxtEndYear.Text
-                ' The years are Buddhist-era years, so the dates are built in the Thai Buddhist
-                ' calendar whatever the current culture. CInt turns "04" into 4.
-                DateStart = New Date(mBeginYear, CInt(ComboBeginMonth.Text), 1, New Globalization.ThaiBuddhistCalendar)
+                ' The string is day/month/year, and CDate reads it through the current culture, so
+                ' a month-first culture would take the parts in the other order. CInt turns "04"
+                ' into 4 before it goes into the string.
+                DateStart = CDate(1 & "/" & CInt(ComboBeginMonth.Text) & "/" & mBeginYear)
                 ' The end date is first built on day 28, which exists in every month, and then
                 ' moved forward to the month's last day. For example, month 04 gives 28/4,
                 ' DaysInMonth returns 30, and two days are added to reach 30/4. For February in a
                 ' 28-day year nothing is added.
-                DateEnd = New Date(mendYear, CInt(ComboEndMonth.Text), 28, New Globalization.ThaiBuddhistCalendar)
+                DateEnd = CDate(28 & "/" & CInt(ComboEndMonth.Text) & "/" & mendYear)
                 mendDays = Date.DaysInMonth(DateEnd.Year, DateEnd.Month)
                 If mendDays > 28 Then DateEnd = DateAdd(DateInterval.Day, mendDays - 28, DateEnd)
                 If myUserLevel = "A" Then

@@ -73,8 +73,8 @@ Public Class SeekTests
         Ui(Sub()
                Fresh()
                Exec("Insert Into Personcode(Personcode,Personname,Prguser,Passwords,Personlevel) Values ('U1','Udom','Y','pw','U');" &
-                    "Insert Into Taskhead(Docno,Days,Tasksubject,Policylevel) Values ('TK1',CURDATE()-INTERVAL 9 DAY,'Mine','2'),('TK2',CURDATE()-INTERVAL 9 DAY,'Others','2')," &
-                    "('TK3',CURDATE()-INTERVAL 8 DAY,'Open to all','1'),('TK4',CURDATE(),'Mine today','2');" &
+                    "Insert Into Taskhead(Docno,Days,Dateline,Tasksubject,Policylevel) Values ('TK1',CURDATE()-INTERVAL 9 DAY,CURDATE(),'Mine','2')," &
+                    "('TK2',CURDATE()-INTERVAL 9 DAY,CURDATE(),'Others','2'),('TK3',CURDATE()-INTERVAL 8 DAY,CURDATE(),'Open to all','1'),('TK4',CURDATE(),CURDATE(),'Mine today','2');" &
                     "Insert Into Taskpolicy(Docno,Personcode) Values ('TK1','U1'),('TK1','S09'),('TK2','S09'),('TK3','S09'),('TK4','U1')")
                Dim xMain As Frm_main = StartMain("U1", "pw")
                Try
