@@ -21,18 +21,10 @@ Public Module TestDb
     Private mUi As Control
     Private WithEvents mTimer As Windows.Forms.Timer
 
-    Public Function RootPath() As String
-        Dim xDir As String = AppDomain.CurrentDomain.BaseDirectory
-        While Not File.Exists(Path.Combine(xDir, "src", "Database", "aldevio.sql"))
-            xDir = Path.GetDirectoryName(xDir.TrimEnd("/"c))
-        End While
-        Return xDir
-    End Function
-
     ''' <summary>Drops and makes the test database from src/Database/aldevio.sql, and points
     ''' myDatabasetype, myStrConn and myConn at it.</summary>
     Public Sub Fresh()
-        Dim xSql As String = File.ReadAllText(Path.Combine(RootPath(), "src", "Database", "aldevio.sql"))
+        Dim xSql As String = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "aldevio.sql"))
         xSql = xSql.Substring(xSql.IndexOf("USE aldevio;") + "USE aldevio;".Length)
         Using xConn As New MySqlConnection(ConnStr.Replace("Database=" & Name & ";", ""))
             xConn.Open()
