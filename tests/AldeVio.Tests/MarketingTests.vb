@@ -26,9 +26,9 @@ Public Class MarketingTests
     End Sub
 
     ''' <summary>Double-clicks the first row the seek dialog T lists when it opens (auto-seek).</summary>
-    Private Sub PickFirst(Of T As Form)()
+    Private Sub PickFirst(Of T As Form)(ByVal xGrid As Func(Of T, GridView))
         OnForm(Of T)(Sub(s)
-                         Dim xView As Object = CallByName(s, "GridView", CallType.Get)
+                         Dim xView As GridView = xGrid(s)
                          xView.FocusedRowHandle = 0
                          xView.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(xView, Nothing)
                      End Sub)
@@ -61,7 +61,7 @@ Public Class MarketingTests
                    Press(f, Keys.F2)
                    Assert.Equal("00001|New year|1|1:Mail the catalogue|2:Call back", Row("Select h.Docno,Plantopic,Makplandocrun,GROUP_CONCAT(Planitem,':',Plandes Order By Planitem Separator '|') From Makplanhead h Join Makplandetail d On d.Docno=h.Docno,Docno"))
 
-                   PickFirst(Of Frm_seekmakplan)()
+                   PickFirst(Of Frm_seekmakplan)(Function(s) s.GridView)
                    f.BtnSeek.PerformClick()
                    Assert.Equal({"00001", "New year"}, {f.TxtDocno.Text, f.TxtPlantopic.Text})
                    Assert.Equal(2, f.GridViewDetail.RowCount)
@@ -98,7 +98,7 @@ Public Class MarketingTests
                    Press(f, Keys.F2)
                    Assert.Equal("DM1|Catalogue|C01:Acme|C02:Beta", Row("Select h.*,GROUP_CONCAT(Arcode,':',Arname Order By Arcode Separator '|') From Directmailhead h Join Directmaildetail d On d.Directmailcode=h.Directmailcode"))
 
-                   PickFirst(Of Frm_seekdirectmail)()
+                   PickFirst(Of Frm_seekdirectmail)(Function(s) s.GridView)
                    f.BtnSeek.PerformClick()
                    Assert.Equal({"DM1", "Catalogue"}, {f.TxtDirectmailcode.Text, f.TxtDirectmaildes.Text})
                    Assert.Equal(2, f.GridViewDetail.RowCount)
@@ -127,11 +127,16 @@ Public Class MarketingTests
                    Press(f, Keys.F2)
                    Assert.Equal("00001|Closed on Friday|1|1:Office closed|2:Back on Monday", Row("Select h.Docno,Messagesubject,Messagedocrun,GROUP_CONCAT(Messageitem,':',Messagedes Order By Messageitem Separator '|') From Messagehead h Join Messagedetail d On d.Docno=h.Docno,Docno"))
 
-                   PickFirst(Of Frm_seekmessage)()
+                   PickFirst(Of Frm_seekmessage)(Function(s) s.GridView)
                    f.BtnSeek.PerformClick()
                    Assert.Equal({"00001", "Closed on Friday"}, {f.TxtDocno.Text, f.TxtMessagesubject.Text})
                    Assert.Equal(2, f.GridView.RowCount)
                    Assert.Equal("Rep_message.mrt:2", Print(f))
+
+                   xMain.Close()
+                   Exec("Update Company Set Showtoday='Y'")
+                   xMain = StartMain()
+                   Assert.Equal("1", xMain.MdiChildren.OfType(Of Frm_showtoday)().Single().LabelMessage.Text)
                Finally
                    xMain.Close()
                End Try
@@ -156,7 +161,7 @@ Public Class MarketingTests
                    Press(f, Keys.F2)
                    Assert.Equal("00001|Visit|1|1|1:Bring samples|2:Ask for a quote", Row("Select h.Docno,Notesubject,Noteactive,Notedocrun,GROUP_CONCAT(Noteitem,':',Notedes Order By Noteitem Separator '|') From Notehead h Join Notedetail d On d.Docno=h.Docno,Docno"))
 
-                   PickFirst(Of Frm_seeknote)()
+                   PickFirst(Of Frm_seeknote)(Function(s) s.GridView)
                    f.BtnSeek.PerformClick()
                    Assert.Equal({"00001", "Visit"}, {f.TxtDocno.Text, f.TxtNotesubject.Text})
                    Assert.Equal(2, f.GridViewDetail.RowCount)
