@@ -4,14 +4,9 @@ Imports Stimulsoft.Report
 ''' <summary>Call-center tickets, phone list and product/service information (jobs 78-88), from the main window.</summary>
 Public Class CallCenterTests
 
-    ''' <summary>Raises a control's own event method (OnKeyDown, OnDoubleClick, OnLeave).</summary>
-    Private Sub Raise(ByVal xObject As Object, ByVal xMethod As String, ByVal ParamArray xArgs() As Object)
-        xObject.GetType().GetMethod(xMethod, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public, Nothing,
-                                    xArgs.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(xObject, xArgs)
-    End Sub
-
-    Private Sub Press(ByVal xForm As Form, ByVal xKey As Keys)
-        Raise(xForm, "OnKeyDown", New KeyEventArgs(xKey))
+    ''' <summary>Raises a grid view's own Click or DoubleClick, as the mouse does.</summary>
+    Private Sub Raise(ByVal xGridView As Object, ByVal xMethod As String)
+        xGridView.GetType().GetMethod(xMethod, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(xGridView, Nothing)
     End Sub
 
     ''' <summary>Focuses the first row of a grid view and double-clicks it.</summary>
