@@ -300,9 +300,12 @@ Partial Public Class Frm_calendar
   ''' </summary>
   Private Sub GridViewCurrday_DoubleClick(sender As Object, e As EventArgs) Handles GridViewCurrday.DoubleClick
     Try
-      If Trim(GridViewCurrday.GetFocusedRowCellValue("Docno") & "").Length = 0 Then Exit Sub
-      myFormParameterStrA = GridViewCurrday.GetFocusedRowCellValue("Docno")
-      myFormDataShow = "Frm_arappoint"
+      ' A booked slot opens its appointment; a free one starts a new appointment at its time and day.
+      If GridViewCurrday.RowCount = 0 Then Exit Sub
+      myFormParameterStrA = Trim(GridViewCurrday.GetFocusedRowCellValue("Docno") & "")
+      myFormParameterStrB = GridViewCurrday.GetFocusedRowCellValue("Times") & ""
+      myFormParameterStrC = GridViewCurrday.GetFocusedRowCellValue("Days") & ""
+      myFormDataShow = "Frm_arappointlink"
       Frm_main.TimerShow.Interval = 100
       Frm_main.TimerShow.Enabled = True
     Catch

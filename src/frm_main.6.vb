@@ -144,6 +144,16 @@ Partial Public Class Frm_main
                 End If
             End If
         End If
+        ' A calendar slot: Frm_arappoint's Load reads the number, time and day it hands on.
+        If myFormDataShow = "Frm_arappointlink" Then
+            If OpenPermission("Frm_arappoint") = "Y" Then
+                If Not CheckForm("Frm_arappoint") Then
+                    Dim FrmTemp As New Frm_arappoint
+                    FrmTemp.MdiParent = Me
+                    FrmTemp.Show()
+                End If
+            End If
+        End If
         If myFormDataShow = "Frm_message" Then
             If OpenPermission("Frm_message") = "Y" Then
                 If Not CheckForm("Frm_message") Then
