@@ -30,7 +30,7 @@ case "${1:-start}" in
     prepare
     dotnet build tests/AldeVio.Tests
     set +e
-    LANG=th_TH.UTF-8 xvfb-run -a dotnet test tests/AldeVio.Tests --no-build 2>&1 | tee /tmp/aldevio-test.log
+    LANG=th_TH.UTF-8 xvfb-run -a -s "-screen 0 1600x1200x24" dotnet test tests/AldeVio.Tests --no-build 2>&1 | tee /tmp/aldevio-test.log
     rc=${PIPESTATUS[0]}
     set -e
     line=$(grep -E '(Passed|Failed)!' /tmp/aldevio-test.log | tail -1)
@@ -41,6 +41,6 @@ case "${1:-start}" in
     prepare
     dotnet build src/AldeVio.vbproj
     if [ -n "$DISPLAY" ]; then LANG=th_TH.UTF-8 exec mono src/bin/Debug/net48/AldeVio.exe
-    else LANG=th_TH.UTF-8 exec xvfb-run -a mono src/bin/Debug/net48/AldeVio.exe; fi ;;
+    else LANG=th_TH.UTF-8 exec xvfb-run -a -s "-screen 0 1600x1200x24" mono src/bin/Debug/net48/AldeVio.exe; fi ;;
   *) echo "usage: $0 [test|start]"; exit 2 ;;
 esac

@@ -35,9 +35,14 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         Public Sub Print()
             ' The form's client area as it is on screen (Mono's DrawToBitmap leaves out the controls).
             Dim image As New Bitmap(Form.ClientSize.Width, Form.ClientSize.Height)
-            Using g = Graphics.FromImage(image)
-                g.CopyFromScreen(Form.PointToScreen(Point.Empty), Point.Empty, Form.ClientSize)
-            End Using
+            Try
+                Using g = Graphics.FromImage(image)
+                    g.CopyFromScreen(Form.PointToScreen(Point.Empty), Point.Empty, Form.ClientSize)
+                End Using
+            Catch ex As Exception
+                ' Part of the form lies off the screen: its own drawing is taken instead.
+                Form.DrawToBitmap(image, New Rectangle(Point.Empty, Form.ClientSize))
+            End Try
             ' A letter page in hundredths of an inch, the unit of the margins.
             Dim setup = mPrinterSettings.DefaultPageSettings
             Dim page = If(setup.Landscape, New Bitmap(1100, 850), New Bitmap(850, 1100))
