@@ -728,6 +728,11 @@ Namespace DevExpress.XtraGrid.Views.Base
             AddHandler g.CellMouseClick, AddressOf GridCellMouseClick
             AddHandler g.CellClick, Sub(s, e) If e.RowIndex >= 0 Then OnClick()
             AddHandler g.CellDoubleClick, Sub(s, e) If e.RowIndex >= 0 Then OnDoubleClick()
+            ' A double-click below the rows (an empty grid) is the view's too.
+            AddHandler g.DoubleClick, Sub(s, e)
+                                          Dim p As Point = g.PointToClient(Control.MousePosition)
+                                          If g.HitTest(p.X, p.Y).Type = DataGridViewHitTestType.None Then OnDoubleClick()
+                                      End Sub
             AddHandler g.Enter, AddressOf GridEnter
             AddHandler g.Leave, AddressOf GridLeave
             AddHandler g.DataError, Sub(s, e) e.ThrowException = False

@@ -6,13 +6,13 @@ Module BackupProgram
 
     Function Main() As Integer
         ' Started as "...\Backup\MySqlBackup.exe", Mono takes the backslashes as part of the file
-        ' name, so the folder (and the libraries beside the program) are found from that path.
+        ' name and looks for the libraries in the folder above: the program then runs again in a
+        ' domain whose base is its own folder, where the libraries beside it are found.
         Dim folder = Path.GetDirectoryName(GetType(BackupProgram).Assembly.Location.Replace("\"c, Path.DirectorySeparatorChar))
-        AddHandler AppDomain.CurrentDomain.AssemblyResolve,
-            Function(sender, e)
-                Dim library = Path.Combine(folder, New AssemblyName(e.Name).Name & ".dll")
-                Return If(File.Exists(library), Assembly.LoadFrom(library), Nothing)
-            End Function
+        If AppDomain.CurrentDomain.BaseDirectory.TrimEnd(Path.DirectorySeparatorChar) <> folder Then
+            Dim domain = AppDomain.CreateDomain("MySqlBackup", Nothing, New AppDomainSetup With {.ApplicationBase = folder})
+            Return domain.ExecuteAssembly(Path.Combine(folder, "MySqlBackup.exe"))
+        End If
         Try
             Dim dumpFile = Backup(folder)
             Console.WriteLine("Backup written to " & dumpFile)
@@ -23,7 +23,7 @@ Module BackupProgram
         End Try
     End Function
 
-    ' Kept apart from Main so that the libraries load only once Main can resolve them.
+    ' Kept apart from Main so that the libraries load only in the domain based in the program's folder.
     <MethodImpl(MethodImplOptions.NoInlining)>
     Private Function Backup(folder As String) As String
         ' Lines: database type, Access file, server, database, user, password, connect at start, S, version.

@@ -7,28 +7,6 @@ Imports Stimulsoft.Report
 ''' <summary>Appointments (jobs 4, 89-93): an appointment, the calendar, the search and today's items.</summary>
 Public Class AppointTests
 
-    Private Sub Exec(ByVal xSql As String)
-        Using xConn As New MySqlConnection(TestDb.ConnStr)
-            xConn.Open()
-            Call New MySqlCommand(xSql, xConn).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    ''' <summary>Raises an event the way the control itself does (Leave, DoubleClick, KeyDown).</summary>
-    Private Sub Raise(ByVal xObject As Object, ByVal xMethod As String, ByVal ParamArray xArgs() As Object)
-        xObject.GetType().GetMethod(xMethod, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing,
-                                    xArgs.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(xObject, xArgs)
-    End Sub
-
-    Private Sub Press(ByVal xForm As Form, ByVal xKey As Keys)
-        Raise(xForm, "OnKeyDown", New KeyEventArgs(xKey))
-    End Sub
-
-    Private Function Child(Of T As Form)(ByVal xMain As Frm_main) As T
-        WaitFor(Function() xMain.MdiChildren.OfType(Of T)().Any())
-        Return xMain.MdiChildren.OfType(Of T)().Single()
-    End Function
-
     ''' <summary>An appointment of 'admin' at 09:00 on the day, with one item.</summary>
     Private Sub Appointment(ByVal xDay As Date)
         Exec("Insert Into Arappointhead(Docno,Days,Times,Subject,Arcode,Arname,Appointstatus,Usercode,Policylevel) Values ('AP1','" &
@@ -85,6 +63,7 @@ Public Class AppointTests
                    ' F5 prints the screen (a preview here); a double-click on the slot opens the
                    ' appointment through the main window, where a change is saved.
                    Press(c, Keys.F5)
+                   WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(x) x.Name = "PrintFormPreview"))
                    Application.OpenForms.Cast(Of Form)().Single(Function(x) x.Name = "PrintFormPreview").Close()
                    Raise(c.GridViewCurrday, "OnDoubleClick")
                    f = Child(Of Frm_arappoint)(xMain)

@@ -4,11 +4,6 @@ Imports Stimulsoft.Report
 ''' <summary>Call-center tickets, phone list and product/service information (jobs 78-88), from the main window.</summary>
 Public Class CallCenterTests
 
-    ''' <summary>Raises a grid view's own Click or DoubleClick, as the mouse does.</summary>
-    Private Sub Raise(ByVal xGridView As Object, ByVal xMethod As String)
-        xGridView.GetType().GetMethod(xMethod, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(xGridView, Nothing)
-    End Sub
-
     ''' <summary>Focuses the first row of a grid view and double-clicks it.</summary>
     Private Sub Pick(ByVal xGridView As Object)
         xGridView.FocusedRowHandle = 0

@@ -5,24 +5,6 @@ Imports Stimulsoft.Report
 ''' <summary>Customers and quick search (jobs 5, 71-77): Frm_arcode, Frm_arhistory, Frm_seekarcode, Frm_fastdata.</summary>
 Public Class CustomerTests
 
-    Private Sub Exec(ByVal xSql As String)
-        Using xConn As New MySqlConnection(TestDb.ConnStr)
-            xConn.Open()
-            Call New MySqlCommand(xSql, xConn).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    ''' <summary>Raises an event the way the control itself does (Leave, DoubleClick).</summary>
-    Private Sub Raise(ByVal xObject As Object, ByVal xMethod As String, ByVal ParamArray xArgs() As Object)
-        xObject.GetType().GetMethod(xMethod, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing,
-                                    xArgs.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(xObject, xArgs)
-    End Sub
-
-    Private Function Child(Of T As Form)(ByVal xMain As Frm_main) As T
-        WaitFor(Function() xMain.MdiChildren.OfType(Of T)().Any())
-        Return xMain.MdiChildren.OfType(Of T)().Single()
-    End Function
-
     ''' <summary>The main window with customer C01 "Acme Ltd" and its customer screen showing it.</summary>
     Private Function OpenAcme(ByRef xMain As Frm_main) As Frm_arcode
         Exec("Insert Into Arcode(Arcode,Artype,Arname,Artel,Policylevel) Values ('C01','1','Acme Ltd','02-123456','1')")

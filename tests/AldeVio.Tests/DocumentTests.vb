@@ -5,23 +5,6 @@ Imports Stimulsoft.Report
 ''' <summary>Quotations, tasks, tracks and service cards (jobs 94-105), from the main window.</summary>
 Public Class DocumentTests
 
-    Private Sub Exec(ByVal xSql As String)
-        Using xConn As New MySqlConnection(TestDb.ConnStr)
-            xConn.Open()
-            Call New MySqlCommand(xSql, xConn).ExecuteNonQuery()
-        End Using
-    End Sub
-
-    ''' <summary>Raises an event the way the control itself does (Leave, DoubleClick, KeyDown).</summary>
-    Private Sub Raise(ByVal xObject As Object, ByVal xMethod As String, ByVal ParamArray xArgs() As Object)
-        xObject.GetType().GetMethod(xMethod, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic, Nothing,
-                                    xArgs.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(xObject, xArgs)
-    End Sub
-
-    Private Sub Press(ByVal xForm As Form, ByVal xKey As Keys)
-        Raise(xForm, "OnKeyDown", New KeyEventArgs(xKey))
-    End Sub
-
     ''' <summary>Picks the first row of a seek dialog after its search button, as a double-click does.</summary>
     Private Sub PickFirst(ByVal xDialog As Form, ByVal xGridView As Object)
         xDialog.Controls.Find("BtnSeek", True).OfType(Of Button)().Single().PerformClick()

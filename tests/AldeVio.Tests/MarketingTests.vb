@@ -5,13 +5,6 @@ Imports DevExpress.XtraGrid.Views.Grid
 ''' <summary>Marketing plans, direct mail, messages and notes (jobs 106-117), from the main window.</summary>
 Public Class MarketingTests
 
-    Private Sub Exec(ByVal xSql As String)
-        Using xConn As New MySqlConnection(TestDb.ConnStr)
-            xConn.Open()
-            Call New MySqlCommand(xSql, xConn).ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>The one row of a query, its values joined by "|".</summary>
     Private Function Row(ByVal xSql As String) As String
         Return String.Join("|", Rows(xSql).Rows.Cast(Of DataRow).Single().ItemArray)

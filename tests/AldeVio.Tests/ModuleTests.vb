@@ -6,13 +6,6 @@ Imports MySql.Data.MySqlClient
 ''' <summary>The rules of myModule that every screen's jobs rest on.</summary>
 Public Class ModuleTests
 
-    Private Sub Exec(ByVal xSql As String)
-        Using xConn As New MySqlConnection(TestDb.ConnStr)
-            xConn.Open()
-            Call New MySqlCommand(xSql, xConn).ExecuteNonQuery()
-        End Using
-    End Sub
-
     <Fact>
     Public Sub DatesAreGregorianLiteralsForEachDatabaseType()
         Dim xCulture As CultureInfo = Thread.CurrentThread.CurrentCulture

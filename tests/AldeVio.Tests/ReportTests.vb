@@ -144,6 +144,7 @@ Public Class ReportTests
                    Assert.Equal("AR1=1000;AR2=250", xPoints(f.ChartArsale))
                    Assert.Equal("Retail=2;Bank=1", xPoints(f.ChartARSector))
                    Press(f, Keys.F5)
+                   WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(x) x.Name = "PrintFormPreview"))
                    Dim xPage As Form = Application.OpenForms.Cast(Of Form).Single(Function(x) x.Name = "PrintFormPreview")
                    xPage.Close()
                Finally

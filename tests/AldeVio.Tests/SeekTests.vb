@@ -6,13 +6,6 @@ Public Class SeekTests
     ''' <summary>The values of the picked column that the last dialog listed, joined by "|".</summary>
     Private mListed As String
 
-    Private Sub Exec(ByVal xSql As String)
-        Using xConn As New MySqlConnection(TestDb.ConnStr)
-            xConn.Open()
-            Call New MySqlCommand(xSql, xConn).ExecuteNonQuery()
-        End Using
-    End Sub
-
     ''' <summary>On the next dialog T: fills it, searches with F7, keeps the listed values of
     ''' xColumn and double-clicks row xRow.</summary>
     Private Sub Pick(Of T As Form)(ByVal xColumn As String, ByVal xRow As Integer, Optional ByVal xFill As Action(Of T) = Nothing)

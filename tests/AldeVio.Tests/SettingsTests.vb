@@ -4,11 +4,6 @@ Imports System.Reflection
 ''' <summary>Jobs 16-22: caption editor, permissions, company, document numbering, program log.</summary>
 Public Class SettingsTests
 
-    ''' <summary>A key pressed on a screen, as its KeyPreview handler receives it.</summary>
-    Private Sub Press(ByVal xForm As Form, ByVal xKey As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(xForm, {New KeyEventArgs(xKey)})
-    End Sub
-
     Private Function Screen(Of T As Form)(ByVal xMain As Frm_main) As T
         Return xMain.MdiChildren.OfType(Of T)().SingleOrDefault()
     End Function
@@ -163,6 +158,29 @@ Public Class SettingsTests
                    xForm.ToolStripDel.PerformClick()
                    Assert.Equal({"C002"}, Rows("Select Refdoc From Programlog").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
                Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BackupButtonDumpsTheDatabaseBesideTheProgram()
+        Ui(Sub()
+               Fresh()
+               Dim xMain As Frm_main = StartMain()
+               Dim xFolder As String = Path.Combine(Application.StartupPath, "Backup")
+               Dim xBefore As String() = Directory.GetFiles(xFolder, "*.sql")
+               Dim xDump As String = ""
+               Try
+                   xMain.ToolsBtnBackup.PerformClick()
+                   WaitFor(Function()
+                               xDump = Directory.GetFiles(xFolder, TestDb.Name & "_*.sql").Except(xBefore).FirstOrDefault()
+                               Return xDump IsNot Nothing AndAlso File.ReadAllText(xDump).Contains("Administrator")
+                           End Function, 30)
+                   Assert.True(xDump IsNot Nothing, String.Join(" ", Messages))
+                   Assert.Matches("CREATE TABLE[^`]*`Personcode`", File.ReadAllText(xDump))
+               Finally
+                   If xDump IsNot Nothing Then File.Delete(xDump)
                    xMain.Close()
                End Try
            End Sub)

@@ -84,8 +84,11 @@ Public Module TestDb
     Private Sub LinkStartupFiles()
         For Each xName In {"Language", "ReportsTH", "ReportsEN", "ReportsOT", "ProgramOption.txt", "Backup", "Blank.gif", "Appoint.bmp", "Outoffice.bmp", "Metting.bmp", "Busy.bmp"}
             Dim xFrom = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, xName)
+            Dim xTo = Path.Combine(Application.StartupPath, xName)
+            ' The backup program reads the DatabaseOption.txt beside its real folder: that one is copied.
+            Dim xHow As String = If(xName = "Backup", "cp -r", "ln -s")
             If Directory.Exists(xFrom) OrElse File.Exists(xFrom) Then
-                Process.Start("ln", "-sfn """ & xFrom & """ """ & Path.Combine(Application.StartupPath, xName) & """").WaitForExit()
+                Process.Start("sh", "-c ""rm -rf '" & xTo & "' && " & xHow & " '" & xFrom & "' '" & xTo & "'""").WaitForExit()
             End If
         Next
     End Sub
@@ -99,11 +102,34 @@ Public Module TestDb
         End While
     End Sub
 
+    ''' <summary>Runs SQL on the test database (a test's own rows).</summary>
+    Public Sub Exec(ByVal xSql As String)
+        Using xConn As New MySqlConnection(ConnStr)
+            xConn.Open()
+            Call New MySqlCommand(xSql, xConn).ExecuteNonQuery()
+        End Using
+    End Sub
+
+    ''' <summary>Raises an event the way the control itself does (Leave, DoubleClick, KeyDown).</summary>
+    Public Sub Raise(ByVal xObject As Object, ByVal xMethod As String, ByVal ParamArray xArgs() As Object)
+        xObject.GetType().GetMethod(xMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic, Nothing,
+                                    xArgs.Select(Function(a) a.GetType()).ToArray(), Nothing).Invoke(xObject, xArgs)
+    End Sub
+
     ''' <summary>Presses a key on a form or control as the user does (SendKeys doesn't reach
     ''' the windows under Xvfb): its KeyDown handlers run.</summary>
     Public Sub Press(ByVal xControl As Control, ByVal xKey As Keys)
-        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(xControl, {New KeyEventArgs(xKey)})
+        Raise(xControl, "OnKeyDown", New KeyEventArgs(xKey))
     End Sub
+
+    ''' <summary>The main window's child screen of type T, once it is open.</summary>
+    Public Function Child(Of T As Form)(ByVal xMain As Form) As T
+        Dim xEnd As Date = Now.AddSeconds(10)
+        While Not xMain.MdiChildren.OfType(Of T)().Any() AndAlso Now < xEnd
+            Wait(50)
+        End While
+        Return xMain.MdiChildren.OfType(Of T)().Single()
+    End Function
 
     Private Sub mTimer_Tick(sender As Object, e As EventArgs) Handles mTimer.Tick
         For Each xForm As Form In Application.OpenForms.Cast(Of Form).ToList()
