@@ -116,7 +116,7 @@ Partial Public Class Frm_servicecard
                 KeyCheck = Trim(buf(0))
 
 
-                If KeyCheck = "LAB" Or KeyCheck = "BTN" Or KeyCheck = "CHB" Or KeyCheck = "TOT" Or KeyCheck = "GRB" Or KeyCheck = "TAB" Then
+                If KeyCheck = "LAB" Or KeyCheck = "BTN" Or KeyCheck = "CKB" Or KeyCheck = "TOT" Or KeyCheck = "GRB" Or KeyCheck = "TAB" Then
                     Call ShowLangText(Me, TabControl, ToolTip, buf)
                 End If
 
