@@ -12,11 +12,52 @@ Public Class SeekTests
         OnForm(Of T)(Sub(s)
                          If xFill IsNot Nothing Then xFill(s)
                          Press(s, Keys.F7)
-                         Dim xView As Object = s.GetType().GetProperty("GridView", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(s)
+                         Dim xView As Object = Ctl(s, "GridView")
                          mListed = String.Join("|", Enumerable.Range(0, xView.RowCount).Select(Function(i) CStr(xView.GetRowCellValue(i, xColumn))))
                          xView.FocusedRowHandle = xRow
                          xView.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(xView, Nothing)
                      End Sub)
+    End Sub
+
+    ''' <summary>A form's Friend control by name.</summary>
+    Private Shared Function Ctl(ByVal xForm As Object, ByVal xName As String) As Object
+        Return xForm.GetType().GetProperty(xName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(xForm)
+    End Function
+
+    ''' <summary>Each code + description editor (from its main-window item) opens its seek dialog with
+    ''' BtnSeek: a description text leaves the matching row, whose code and description come back.</summary>
+    <Theory>
+    <InlineData(GetType(Frm_seekstcode), "Stcode", "Stdes")>
+    <InlineData(GetType(Frm_seekmediacode), "Mediacode", "Mediades")>
+    <InlineData(GetType(Frm_seektaskcode), "Taskcode", "Taskdes")>
+    <InlineData(GetType(Frm_seekcontactcode), "Contactcode", "Contactdes")>
+    <InlineData(GetType(Frm_seekappointcode), "Appointcode", "Appointdes")>
+    <InlineData(GetType(Frm_seekproblemcode), "Problemcode", "Problemdes")>
+    <InlineData(GetType(Frm_seeksaleteam), "Saleteam", "Saleteamdes")>
+    <InlineData(GetType(Frm_seektrackcode), "Trackcode", "Trackdes")>
+    <InlineData(GetType(Frm_seekargroup), "Argroup", "Argroupdes")>
+    <InlineData(GetType(Frm_seekarlevelcode), "Arlevelcode", "Arleveldes")>
+    <InlineData(GetType(Frm_seekarsectorcode), "Arsectorcode", "Arsectordes")>
+    <InlineData(GetType(Frm_seekbusinesscode), "Businesscode", "Businessdes")>
+    <InlineData(GetType(Frm_seeklikecode), "Likecode", "Likedes")>
+    <InlineData(GetType(Frm_seekunlikecode), "Unlikecode", "Unlikedes")>
+    Public Sub CodeFoundByDescriptionLandsInItsEditor(ByVal xDialog As Type, ByVal xTable As String, ByVal xDes As String)
+        Ui(Sub()
+               Fresh()
+               Exec("Insert Into " & xTable & "(" & xTable & "," & xDes & ") Values ('A1','Alpha'),('B2','Beta')")
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   Ctl(xMain, "mnu" & xTable).PerformClick()
+                   Dim f As Form = xMain.MdiChildren.Single()
+                   Me.GetType().GetMethod("Pick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).MakeGenericMethod(xDialog).
+                       Invoke(Me, {xTable, 0, New Action(Of Form)(Sub(s) Ctl(s, "TxtSeek").Text = "et")})
+                   Ctl(f, "BtnSeek").PerformClick()
+                   Assert.Equal("B2", mListed)
+                   Assert.Equal({"B2", "Beta"}, {CStr(Ctl(f, "Txt" & xTable).Text), CStr(Ctl(f, "Txt" & xDes).Text)})
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
     End Sub
 
     <Fact>
