@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The code-table screens (jobs 24-55), each started from its main-window menu item. The thirteen
-''' code + description editors share one path, so Frm_mediacode stands for them; Frm_stcode adds its
-''' numbers. Frm_mediacode is driven by its keys, the others by their toolbar buttons.
+''' code + description editors share one path: Frm_mediacode's test walks it all by its keys, a Theory
+''' takes each other one from its menu item; Frm_stcode adds its numbers. The one-column lists likewise.
 ''' </summary>
 Public Class CodeTableTests
 
@@ -19,6 +19,11 @@ Public Class CodeTableTests
         Dim xForm = Application.OpenForms.OfType(Of Stimulsoft.Report.StiReportForm)().Last()
         xForm.Close()
         Return If(xForm.IsDesigner, "", xForm.Page.Text)
+    End Function
+
+    ''' <summary>A screen's control or the main window's item, by its name.</summary>
+    Private Shared Function Part(ByVal xObject As Object, ByVal xName As String) As Object
+        Return xObject.GetType().GetProperty(xName, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(xObject)
     End Function
 
     Private Shared Sub Run(Of T As Form)(ByVal xItem As Func(Of Frm_main, DevComponents.DotNetBar.ButtonItem), ByVal xBody As Action(Of T))
@@ -53,6 +58,34 @@ Public Class CodeTableTests
                 f.TxtMediacode.Text = "TV" : f.TxtMediades.Text = "Other" : Press(f, Keys.F2)
                 Assert.Equal({"ไม่มีการป้อนรหัสโปรดตรวจสอบ ! ", "ต้องการบันทึกข้อมูลนี้หรือไม่ ? ", "ช้อมูลซ้ำ โปรดตรวจสอบ !"}, Messages)
                 Assert.Equal("TV/TV spots", Table("Select * From Mediacode"))
+            End Sub)
+    End Sub
+
+    ''' <summary>The other code + description editors, each from its menu item (mnu + table) to its screen
+    ''' (Frm_ + table), code box Txt + table, description box Txt + description column.</summary>
+    <Theory>
+    <InlineData("Taskcode", "Taskdes")>
+    <InlineData("Contactcode", "Contactdes")>
+    <InlineData("Appointcode", "Appointdes")>
+    <InlineData("Saleteam", "Saleteamdes")>
+    <InlineData("Trackcode", "Trackdes", "/0.00")>
+    <InlineData("Argroup", "Argroupdes")>
+    <InlineData("Arlevelcode", "Arleveldes")>
+    <InlineData("Arsectorcode", "Arsectordes")>
+    <InlineData("Businesscode", "Businessdes")>
+    <InlineData("Likecode", "Likedes")>
+    <InlineData("Unlikecode", "Unlikedes")>
+    Public Sub CodeEditorFromItsMenuAddsTwoDeletesOneAndPrintsTheOneLeft(ByVal xTable As String, ByVal xDes As String, Optional ByVal xMore As String = "")
+        Run(Of Form)(Function(m) Part(m, "mnu" & xTable),
+            Sub(f)
+                Assert.Equal("Frm_" & LCase(xTable), f.Name)
+                Part(f, "Txt" & xTable).Text = "A1" : Part(f, "Txt" & xDes).Text = "First" : Part(f, "ToolStripSave").PerformClick()
+                Part(f, "Txt" & xTable).Text = "B2" : Part(f, "Txt" & xDes).Text = "Second" : Part(f, "ToolStripSave").PerformClick()
+                Part(f, "Txt" & xTable).Text = "A1" : Leave(Part(f, "Txt" & xTable)) : Part(f, "ToolStripDel").PerformClick()
+                Assert.Equal("B2/Second" & xMore, Table("Select * From " & xTable))
+                Press(f, Keys.F5)
+                Dim xText As String = Preview()
+                Assert.Contains("Second", xText) : Assert.DoesNotContain("First", xText)
             End Sub)
     End Sub
 
@@ -106,6 +139,28 @@ Public Class CodeTableTests
                 Messages.Clear()
                 f.ToolStripPrint.PerformClick()
                 Assert.Equal({"ไม่พบข้อมูล โปรดตรวจสอบ !"}, Messages)
+            End Sub)
+    End Sub
+
+    ''' <summary>The other one-column lists, each from its menu item; the grid's column is named as the table.</summary>
+    <Theory>
+    <InlineData("Hobby")>
+    <InlineData("Province")>
+    <InlineData("Origin")>
+    <InlineData("Nationality")>
+    <InlineData("Relegation")>
+    Public Sub OneColumnListFromItsMenuSavesTwoLinesAndPrintsBoth(ByVal xTable As String)
+        Run(Of Form)(Function(m) Part(m, "mnu" & xTable),
+            Sub(f)
+                Assert.Equal("Frm_" & LCase(xTable), f.Name)
+                Dim xGrid As Object = Part(f, "GridView")
+                xGrid.SetFocusedRowCellValue(xGrid.Columns(xTable), "Alpha")
+                Part(f, "BtnAddItem").PerformClick() : xGrid.SetFocusedRowCellValue(xGrid.Columns(xTable), "Beta")
+                Press(f, Keys.F2)
+                Assert.Equal("Alpha,Beta", Table("Select * From " & xTable))
+                Press(f, Keys.F5)
+                Dim xText As String = Preview()
+                Assert.Contains("Alpha", xText) : Assert.Contains("Beta", xText)
             End Sub)
     End Sub
 
