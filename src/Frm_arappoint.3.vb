@@ -103,6 +103,7 @@ Partial Public Class Frm_arappoint
         mChkLoop = False
 
         TxtDocno.Text = ""
+        mChkrundoc = "N"
         TxtDays.DateTime = System.DateTime.Now
         ComboTimes.SelectedIndex = 0
 

@@ -473,7 +473,7 @@ Partial Public Class Frm_calendar
 
             ' The second pass appends the Chkstatus result to each non-empty day cell. Leading
             ' cells hold "" and trailing cells stay DBNull, and both are skipped.
-            For j = 0 To 4
+            For j = 0 To GridViewCalendar.RowCount - 1
 
                 If Not IsDBNull(GridViewCalendar.GetFocusedRowCellValue("Mon")) Then
 

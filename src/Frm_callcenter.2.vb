@@ -354,6 +354,7 @@ Partial Public Class Frm_callcenter
         ComboCallstatus.Text = ""
         ComboRemote.Text = ""
         TxtDocno.Text = ""
+        mChkrundoc = "N"
         TxtDays.DateTime = Date.Now
         TxtTimes.Text = Timenow()
         '-----

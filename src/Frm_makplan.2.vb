@@ -238,6 +238,7 @@ Partial Public Class Frm_makplan
         mChkLoop = False
 
         TxtDocno.Text = ""
+        mChkrundoc = "N"
         ' The document date, begin date and end date all restart at the current date and time.
         TxtDays.DateTime = Date.Now
         TxtBeginday.DateTime = Date.Now

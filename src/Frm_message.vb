@@ -251,6 +251,7 @@ Public Class Frm_message
         Text = SetMode(mFormtext, "Add")
         mChkLoop = False
         TxtDocno.Text = ""
+        mChkrundoc = "N"
         TxtDays.DateTime = Date.Now
         TxtBeginday.DateTime = Date.Now
         TxtEndday.DateTime = Date.Now
@@ -377,9 +378,12 @@ Public Class Frm_message
             MessageBox.Show(mWarningMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
-        ' Only an empty grid is refused. A grid of blank lines passes, and the head is then saved
-        ' with no detail rows.
-        If GridView.RowCount = 0 Then
+        ' Blank lines alone are refused, so the head is never saved without detail rows.
+        Dim vCheck As Boolean = False
+        For j As Integer = 0 To GridView.RowCount - 1
+            If Trim(GridView.GetRowCellValue(j, "Messagedes").ToString).Length > 0 Then vCheck = True
+        Next
+        If vCheck = False Then
             MessageBox.Show(mWarningMsg1, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         End If
@@ -951,8 +955,7 @@ Public Class Frm_message
     End Sub
     ''' <summary>
     ''' Clicking R switches to Add mode and arms numbering from the Docno table for the next add.
-    ''' Nothing shown here sets mChkrundoc back to "N", so later adds on this form keep taking a
-    ''' fresh number.
+    ''' ClearText sets mChkrundoc back to "N", so a number typed after a save is kept as typed.
     ''' </summary>
     Private Sub BtnAutorun_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAutorun.Click
         Text = SetMode(mFormtext, "Add")

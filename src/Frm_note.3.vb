@@ -238,6 +238,7 @@ Partial Public Class Frm_note
         ' changes.
         mChkLoop = False
         TxtDocno.Text = ""
+        mChkrundoc = "N"
         ' A new note starts with the current date and time.
         TxtDays.DateTime = System.DateTime.Now
         ComboNoteactive.SelectedIndex = 0

@@ -114,7 +114,6 @@ Partial Public Class Frm_note
                 mChkPolicy = True
             Else
                 sql = "Select * From Notehead Where Docno=" & SqlParam("docno") & " "
-                sql = "Select * From Makplanhead Where Docno=" & SqlParam("docno") & " "
                 ' myCmd is shared, so parameters from an earlier query must be cleared before
                 ' adding new ones.
                 myCmd.Parameters.Clear()

@@ -670,6 +670,7 @@ Public Class Frm_personcode
         End If
         ShowCombo()
         TxtPersoncode.Text = ""
+        mChkrundoc = "N"
         TxtPersontitle.Text = ""
         TxtPersonname.Text = ""
         TxtPersonnickname.Text = ""

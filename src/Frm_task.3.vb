@@ -137,6 +137,7 @@ Partial Public Class Frm_task
         Text = SetMode(mFormtext, "Add")
         mChkLoop = False
         TxtDocno.Text = ""
+        mChkrundoc = "N"
         TxtDays.DateTime = DateTime.Now
         TxtDateline.DateTime = DateTime.Now
         TxtDateupdate.DateTime = DateTime.Now

@@ -46,6 +46,8 @@ Public Class AppointTests
                                 Rows("Select Docno,Arname,Times,Date_Format(Days,'%Y-%m-%d'),Usercode From Arappointhead").Rows(0).ItemArray)
                    Assert.Equal("Bring the price list", Rows("Select Appointdetail From Arappointdetail Where Docno='00001'").Rows(0)(0))
                    Assert.Equal("Administrator", Rows("Select Personname From Arappointpolicy Where Personcode='admin'").Rows(0)(0))
+                   f.TxtDocno.Text = "AP-9" : f.TxtDays.DateTime = xDay.AddDays(1) : Press(f, Keys.F2)
+                   Assert.Equal(1, Rows("Select * From Arappointhead Where Docno='AP-9'").Rows.Count)
                    f.Close()
 
                    ' The calendar marks the day; its button in the month view lists it and shows the day.
@@ -73,6 +75,30 @@ Public Class AppointTests
                    Assert.Equal("Demo and contract", Rows("Select Subject From Arappointhead").Rows(0)(0))
                    Assert.Equal(1, Rows("Select * From Arappointdetail").Rows.Count)
                    Assert.Equal({"A", "E"}, Rows("Select Eventdata From Programlog Where Refdoc='00001' Order By Item").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+               Finally
+                   Thread.CurrentThread.CurrentCulture = xCulture
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CalendarMarksAnAppointmentInTheSixthWeekRow()
+        Ui(Sub()
+               Fresh()
+               Appointment(New Date(2026, 8, 31))
+               Dim xCulture As CultureInfo = Thread.CurrentThread.CurrentCulture
+               Thread.CurrentThread.CurrentCulture = New CultureInfo("th-TH")
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.ToolsBtnArappoint.PerformClick()
+                   Dim c As Frm_calendar = Child(Of Frm_calendar)(xMain)
+                   c.TxtCurryear.Text = "2569"
+                   c.ComboCurrmonth.SelectedIndex = 7
+                   Raise(c.TxtCurryear, "OnLeave", EventArgs.Empty)
+                   Assert.Equal("31.", c.GridViewCalendar.GetRowCellValue(5, "Mon"))
+                   c.TabControl.SelectedIndex = 1
+                   Assert.Equal({"31.", "09:00 Demo"}, {c.Lb36.Text, c.Btn36.Text.Trim()})
                Finally
                    Thread.CurrentThread.CurrentCulture = xCulture
                    xMain.Close()

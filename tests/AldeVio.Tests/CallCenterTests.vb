@@ -46,6 +46,8 @@ Public Class CallCenterTests
                    Assert.Equal("1|Item 0|2|Item 1", Cell("Select Group_concat(CallItem,'|',Calldes Order By CallItem Separator '|') From Callcenterdetail Where Docno='CC00042'"))
                    Assert.Equal("admin", Cell("Select Personcode From Callcenterpolicy Where Docno='CC00042'"))
                    Assert.Equal("", f.TxtDocno.Text)
+                   f.TxtDocno.Text = "CALL-900" : f.TxtArname.Text = "Beta" : f.ComboCallstatus.Text = "N" : f.ComboRemote.Text = "Y" : Press(f, Keys.F2)
+                   Assert.Equal("CALL-900", Cell("Select Docno From Callcenterhead Where Arname='Beta'"))
 
                    OnForm(Of Frm_seekcallcenter)(Sub(s)
                                                       s.TxtSeek.Text = "Acme"

@@ -101,6 +101,7 @@ Public Class DocumentTests
                                                t.GridViewDetail.FocusedRowHandle = 0
                                                t.GridViewDetail.SetFocusedRowCellValue(t.GridViewDetail.Columns("Taskdes"), "Pack it")
                                                t.ToolStripSave.PerformClick()
+                                               t.TxtDocno.Text = "T-9" : t.ToolStripSave.PerformClick()
                                            Finally
                                                t.Close()
                                            End Try
@@ -108,6 +109,7 @@ Public Class DocumentTests
                    c.BtnTask.PerformClick()
                    WaitFor(Function() xShown IsNot Nothing AndAlso Application.OpenForms.OfType(Of Frm_task)().Count = 0)
                    Assert.Equal("Acme Ltd|C001", xShown)
+                   Assert.Equal("00001,T-9", Row("Select Group_concat(Docno Order By Docno) From Taskhead"))
                    Assert.Equal("00001|1|C001|C01|Acme Ltd|1 Main Road|Pack it", Row("Select h.Docno,Refdoctype,Refdoc,Arcode,Arname,Araddr1,d.Taskdes From Taskhead h Join Taskdetail d On d.Docno=h.Docno"))
 
                    xMain.ToolsBtnTask.PerformClick()

@@ -52,6 +52,8 @@ Public Class MarketingTests
 
                    Lines(f.GridViewDetail, "Plandes", "Mail the catalogue", "Call back")
                    Press(f, Keys.F2)
+                   f.TxtDocno.Text = "00001" : Lines(f.GridViewDetail, "Plandes", "Copy") : Press(f, Keys.F2)
+                   Assert.Equal("ช้อมูลซ้ำ โปรดตรวจสอบ !", Messages.Last())
                    Assert.Equal("00001|New year|1|1:Mail the catalogue|2:Call back", Row("Select h.Docno,Plantopic,Makplandocrun,GROUP_CONCAT(Planitem,':',Plandes Order By Planitem Separator '|') From Makplanhead h Join Makplandetail d On d.Docno=h.Docno,Docno"))
 
                    PickFirst(Of Frm_seekmakplan)(Function(s) s.GridView)
@@ -111,13 +113,17 @@ Public Class MarketingTests
                    xMain.ToolsBtnMessage.PerformClick()
                    Dim f As Frm_message = xMain.MdiChildren.OfType(Of Frm_message)().Single()
                    f.TxtMessagesubject.Text = "Closed on Friday"
-                   Lines(f.GridView, "Messagedes", "Office closed", "Back on Monday")
                    Press(f, Keys.F2)
                    Assert.Equal("ไม่มีการป้อนนเลขที่เอกสารโปรดตรวจสอบ ! ", Messages.Last())
-                   Assert.Equal(0, Rows("Select * From Messagehead").Rows.Count)
-
                    f.BtnAutorun.PerformClick()
                    Press(f, Keys.F2)
+                   Assert.Equal("ไม่มีการป้อนรายละเอียด โปรดตรวจสอบ ! ", Messages.Last())
+                   Assert.Equal(0, Rows("Select * From Messagehead").Rows.Count)
+
+                   Lines(f.GridView, "Messagedes", "Office closed", "Back on Monday")
+                   Press(f, Keys.F2)
+                   f.TxtDocno.Text = "00001" : Lines(f.GridView, "Messagedes", "Copy") : Press(f, Keys.F2)
+                   Assert.Equal("ช้อมูลซ้ำ โปรดตรวจสอบ !", Messages.Last())
                    Assert.Equal("00001|Closed on Friday|1|1:Office closed|2:Back on Monday", Row("Select h.Docno,Messagesubject,Messagedocrun,GROUP_CONCAT(Messageitem,':',Messagedes Order By Messageitem Separator '|') From Messagehead h Join Messagedetail d On d.Docno=h.Docno,Docno"))
 
                    PickFirst(Of Frm_seekmessage)(Function(s) s.GridView)
@@ -152,6 +158,8 @@ Public Class MarketingTests
 
                    f.BtnAutorun.PerformClick()
                    Press(f, Keys.F2)
+                   f.TxtDocno.Text = "00001" : Lines(f.GridViewDetail, "Notedes", "Copy") : Press(f, Keys.F2)
+                   Assert.Equal("ช้อมูลซ้ำ โปรดตรวจสอบ !", Messages.Last())
                    Assert.Equal("00001|Visit|1|1|1:Bring samples|2:Ask for a quote", Row("Select h.Docno,Notesubject,Noteactive,Notedocrun,GROUP_CONCAT(Noteitem,':',Notedes Order By Noteitem Separator '|') From Notehead h Join Notedetail d On d.Docno=h.Docno,Docno"))
 
                    PickFirst(Of Frm_seeknote)(Function(s) s.GridView)
@@ -159,6 +167,27 @@ Public Class MarketingTests
                    Assert.Equal({"00001", "Visit"}, {f.TxtDocno.Text, f.TxtNotesubject.Text})
                    Assert.Equal(2, f.GridViewDetail.RowCount)
                    Assert.Equal("Rep_note.mrt:2", Print(f))
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub PrivateNoteIsNotPrintedForAUserNotOnItsList()
+        Ui(Sub()
+               Fresh()
+               Exec("Insert Into Personcode(Personcode,Personname,Prguser,Passwords,Personlevel) Values ('U1','Udom','Y','pw','U');" &
+                    "Insert Into Notehead(Docno,Days,Notesubject,Usercode,Policylevel) Values ('00001',CURDATE(),'Salaries','admin','2');" &
+                    "Insert Into Notepolicy(Docno,Personcode) Values ('00001','admin')")
+               Dim xMain As Frm_main = StartMain("U1", "pw")
+               Try
+                   xMain.mnuNote.PerformClick()
+                   Dim f As Frm_note = xMain.MdiChildren.OfType(Of Frm_note)().Single()
+                   f.TxtDocno.Text = "00001"
+                   Press(f, Keys.F5)
+                   Assert.Equal("ไม่สามารถเพิ่มข้อมูลนี้ได้ โปรดตรวจสอบสิทธิ์การใช้งาน ! ", Messages.Last())
+                   Assert.Empty(Application.OpenForms.OfType(Of StiReportForm)())
                Finally
                    xMain.Close()
                End Try
