@@ -44,9 +44,9 @@ Partial Public Class Frm_arappoint
             ' OleDb binds the positional '?' marker, while the other providers match the '@Docno'
             ' name.
             If myDatabasetype = 0 Then
-                SearchStr = "Select * From Callcenterhead  Where Docno=? "
+                SearchStr = "Select * From Arappointhead  Where Docno=? "
             Else
-                SearchStr = "Select * From Callcenterhead  Where Docno=@Docno "
+                SearchStr = "Select * From Arappointhead  Where Docno=@Docno "
             End If
 
             With myCmd
@@ -62,7 +62,7 @@ Partial Public Class Frm_arappoint
             End With
             mySqldr.Read()
 
-            ' An empty StrB means no call-centre document exists for this Docno. Otherwise StrB
+            ' An empty StrB means no appointment exists for this Docno. Otherwise StrB
             ' holds that Docno.
             If mySqldr.HasRows = False Then
                 myFormParameterStrB = ""

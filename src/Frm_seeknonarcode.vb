@@ -331,11 +331,13 @@ Public Class Frm_seeknonarcode
     Private Sub Frm_seeknonarcode_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         CreateLanguageFileWithGrid(Me, TabControl, GridControl)
         SetLanguage()
+        Dim mySeekText As String = TxtSeek.Text
         ClearText()
+        TxtSeek.Text = mySeekText
         myFormParameterStrA = ""
 
-        ' With automatic search on, the search runs with the empty text ClearText left. With all
-        ' field boxes ticked, it lists every unlinked record the user may see.
+        ' With automatic search on, the search runs with the handed-on text. With all field
+        ' boxes ticked, an empty text lists every unlinked record the user may see.
         If mySeekauto = "Y" Then Call SeekData()
 
         If Trim(TxtSeek.Text).Length = 0 Then

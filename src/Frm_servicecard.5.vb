@@ -75,8 +75,8 @@ Partial Public Class Frm_servicecard
                 TxtDays.DateTime = mySqldr("Days")
                 TxtTimes.Text = mySqldr("Times")
                 TxtRefdoc.Text = mySqldr("Refdoc")
-                TxtDaybegincontract.DateTime = Now
-                TxtDayendcontract.DateTime = Now
+                TxtDaybegincontract.DateTime = mySqldr("Daybegincontract")
+                TxtDayendcontract.DateTime = mySqldr("Dayendcontract")
                 TxtPart1.Text = mySqldr("Part1")
                 TxtPart2.Text = mySqldr("Part2")
                 TxtPart3.Text = mySqldr("Part3")

@@ -44,7 +44,7 @@ Partial Public Class Frm_showanalysis
     End Sub
 
     Private Sub PrintData()
-        If mCanprint = "Y" Then
+        If mCanprint = "N" Then
             ' Nothing
         Else
             ' Margins are in hundredths of an inch.

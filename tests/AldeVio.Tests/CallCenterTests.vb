@@ -64,9 +64,10 @@ Public Class CallCenterTests
     End Sub
 
     <Fact>
-    Public Sub HandOnNeedsACustomerNameAndFillsTheQuotation()
+    Public Sub HandOnNeedsACustomerNameAndFillsTheQuotationAndTheCallersHistory()
         Ui(Sub()
                Fresh()
+               Exec("Insert Into Callcenterhead(Docno,Days,Arcode,Arname,Artel) Values ('C1',CURDATE(),'','Acme Ltd','02-123456'),('C2',CURDATE(),'','Bolt','02-777-8888')")
                Dim xMain As Frm_main = StartMain()
                Try
                    xMain.BtnQ2.PerformClick()
@@ -78,6 +79,13 @@ Public Class CallCenterTests
 
                    f.TxtArname.Text = "Acme Ltd"
                    f.TxtArtel.Text = "02-123456"
+                   Dim xListed As String = Nothing
+                   OnForm(Of Frm_seeknonarcode)(Sub(s)
+                                                     xListed = s.TxtSeek.Text & "|" & s.GridView.RowCount & "|" & s.GridView.GetRowCellValue(0, "Docno")
+                                                     s.Close()
+                                                 End Sub)
+                   f.BtnShowCallhistory.PerformClick()
+                   Assert.Equal("02-123456|1|C1", xListed)
                    f.BtnQuotation.PerformClick()
                    WaitFor(Function() xMain.MdiChildren.OfType(Of Frm_quotation)().Any())
                    Dim q As Frm_quotation = xMain.MdiChildren.OfType(Of Frm_quotation)().Single()

@@ -86,6 +86,7 @@ Public Class DocumentTests
         Ui(Sub()
                Fresh()
                Ticket()
+               Exec("Insert Into Arappointhead(Docno,Days,Arcode,Arname) Values ('A001',CURDATE(),'C07','Appointed Co')")
                Dim xMain As Frm_main = StartMain()
                Try
                    xMain.ToolsBtnCellcenter.PerformClick()
@@ -93,26 +94,39 @@ Public Class DocumentTests
                    c.TxtDocno.Text = "C001"
                    Raise(c.TxtDocno, "OnLeave", EventArgs.Empty)
                    Dim xShown As String = Nothing
-                   OnForm(Of Frm_task)(Sub(t)
-                                           Try
-                                               xShown = t.TxtArname.Text & "|" & t.TxtRefdoc.Text
-                                               t.BtnAutorun.PerformClick()
-                                               t.TxtTasksubject.Text = "Deliver the desk"
-                                               t.GridViewDetail.FocusedRowHandle = 0
-                                               t.GridViewDetail.SetFocusedRowCellValue(t.GridViewDetail.Columns("Taskdes"), "Pack it")
-                                               t.ToolStripSave.PerformClick()
-                                           Finally
-                                               t.Close()
-                                           End Try
-                                       End Sub)
-                   c.BtnTask.PerformClick()
-                   WaitFor(Function() xShown IsNot Nothing AndAlso Application.OpenForms.OfType(Of Frm_task)().Count = 0)
+                   Dim xTask = Sub(xButton As Button)
+                                   xShown = Nothing
+                                   OnForm(Of Frm_task)(Sub(t)
+                                                           Try
+                                                               xShown = t.TxtArname.Text & "|" & t.TxtRefdoc.Text
+                                                               t.BtnAutorun.PerformClick()
+                                                               t.TxtTasksubject.Text = "Deliver the desk"
+                                                               t.GridViewDetail.FocusedRowHandle = 0
+                                                               t.GridViewDetail.SetFocusedRowCellValue(t.GridViewDetail.Columns("Taskdes"), "Pack it")
+                                                               t.ToolStripSave.PerformClick()
+                                                           Finally
+                                                               t.Close()
+                                                           End Try
+                                                       End Sub)
+                                   xButton.PerformClick()
+                                   WaitFor(Function() xShown IsNot Nothing AndAlso Application.OpenForms.OfType(Of Frm_task)().Count = 0)
+                               End Sub
+                   xTask(c.BtnTask)
                    Assert.Equal("Acme Ltd|C001", xShown)
                    Assert.Equal("00001|1|C001|C01|Acme Ltd|1 Main Road|Pack it", Row("Select h.Docno,Refdoctype,Refdoc,Arcode,Arname,Araddr1,d.Taskdes From Taskhead h Join Taskdetail d On d.Docno=h.Docno"))
 
+                   ' From the appointment the task keeps its number.
+                   xMain.ToolsBtnArcode.PerformClick()
+                   Raise(Child(Of Frm_arcode)(xMain).GridViewArappoint, "OnDoubleClick")
+                   Dim a As Frm_arappoint = Child(Of Frm_arappoint)(xMain)
+                   a.TxtDocno.Text = "A001"
+                   Raise(a.TxtDocno, "OnLeave", EventArgs.Empty)
+                   xTask(a.BtnTask)
+                   Assert.Equal("Appointed Co|A001", xShown)
+                   Assert.Equal("2|A001|C07", Row("Select Refdoctype,Refdoc,Arcode From Taskhead Where Docno='00002'"))
+
                    xMain.ToolsBtnTask.PerformClick()
                    Dim f As Frm_task = xMain.MdiChildren.OfType(Of Frm_task)().Single()
-                   Exec("Insert Into Arappointhead(Docno,Days,Arcode,Arname) Values ('A001',CURDATE(),'C07','Appointed Co')")
                    f.ComboRefdoctype.SelectedIndex = 1
                    f.TxtRefdoc.Text = "A001"
                    Raise(f.TxtRefdoc, "OnLeave", EventArgs.Empty)
@@ -193,17 +207,23 @@ Public Class DocumentTests
                    Assert.Equal(0, Rows("Select * From Servicecardhead").Rows.Count)
 
                    f.TxtDocno.Text = "SC001"
+                   f.TxtDaybegincontract.DateTime = New Date(2025, 1, 1)
+                   f.TxtDayendcontract.DateTime = New Date(2025, 12, 31)
                    Press(f, Keys.F2)
                    Assert.Equal("SC001|Acme Ltd|Clean the printer|500.00", Row("Select h.Docno,Arname,Description,Servicemoney From Servicecardhead h Join Servicecarddetail d On d.Docno=h.Docno"))
 
+                   ' The opened card shows its contract period, and saving it again keeps it.
                    OnForm(Of Frm_seekservicecard)(Sub(s) PickFirst(s, s.GridView))
                    f.BtnSeekCallcenter.PerformClick()
                    Assert.Equal({"SC001", "Acme Ltd"}, {f.TxtDocno.Text, f.TxtArname.Text})
+                   Assert.Equal({New Date(2025, 1, 1), New Date(2025, 12, 31)}, {f.TxtDaybegincontract.DateTime.Date, f.TxtDayendcontract.DateTime.Date})
                    Assert.Equal(1, f.GridViewDetail.RowCount)
                    Press(f, Keys.F5)
                    Dim xReport As StiReport = Preview()
                    Assert.EndsWith("Rep_servicecard.mrt", xReport.ReportFile)
                    Assert.Equal(1, TableRows(xReport, "View_servicecard"))
+                   Press(f, Keys.F2)
+                   Assert.Equal("2025-01-01|2025-12-31", Row("Select Date_Format(Daybegincontract,'%Y-%m-%d'),Date_Format(Dayendcontract,'%Y-%m-%d') From Servicecardhead"))
                Finally
                    xMain.Close()
                End Try

@@ -129,11 +129,13 @@ Public Class ReportTests
            End Sub)
     End Sub
 
-    <Fact>
-    Public Sub AnalysisChartsHoldTheYearsSumsAndPrintOnlyWithoutThePrintRight()
+    <Theory>
+    <InlineData("Y")>
+    <InlineData("N")>
+    Public Sub AnalysisChartsHoldTheYearsSumsAndPrintOnlyWithThePrintRight(ByVal xCanprint As String)
         Ui(Sub()
                Fresh()
-               Seed("Insert Into Permission Values ('admin','Frm_showanalysis','Y','Y','Y','Y','N','Y')")
+               Seed("Insert Into Permission Values ('admin','Frm_showanalysis','Y','Y','Y','Y','" & xCanprint & "','Y')")
                Dim xMain As Frm_main = StartMain()
                Try
                    xMain.BtnQ6.PerformClick()
@@ -144,9 +146,9 @@ Public Class ReportTests
                    Assert.Equal("AR1=1000;AR2=250", xPoints(f.ChartArsale))
                    Assert.Equal("Retail=2;Bank=1", xPoints(f.ChartARSector))
                    Press(f, Keys.F5)
-                   WaitFor(Function() Application.OpenForms.Cast(Of Form).Any(Function(x) x.Name = "PrintFormPreview"))
-                   Dim xPage As Form = Application.OpenForms.Cast(Of Form).Single(Function(x) x.Name = "PrintFormPreview")
-                   xPage.Close()
+                   Dim xPage As Form = Application.OpenForms.Cast(Of Form).SingleOrDefault(Function(x) x.Name = "PrintFormPreview")
+                   Assert.Equal(xCanprint = "Y", xPage IsNot Nothing)
+                   If xPage IsNot Nothing Then xPage.Close()
                Finally
                    xMain.Close()
                End Try
