@@ -196,4 +196,51 @@ Public Class MainTests
                End Try
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub LoginAgainSwitchesToAUserMadeOnTheStaffScreen()
+        Ui(Sub()
+               Fresh()
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.mnuPersoncode.PerformClick()
+                   Dim xPerson As Frm_personcode = Child(Of Frm_personcode)(xMain)
+                   xPerson.TxtPersoncode.Text = "S2" : xPerson.TxtPersonname.Text = "Somsri"
+                   xPerson.ComboPrguser.Text = "Y" : xPerson.TxtPasswords.Text = "pw" : xPerson.ToolStripSave.PerformClick()
+                   LoginAs("S2", "pw")
+                   xMain.ButtonItemLogin.PerformClick()
+                   Assert.Equal("[ User Name : Somsri ]", xMain.UserStatus.Text)
+                   Assert.Equal("S2", myUserCode)
+                   Assert.Equal("N", myUserLevel)
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StatusStripColourTrayAndExitWorkOnTheMainWindow()
+        Ui(Sub()
+               Fresh()
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   Raise(xMain.MainStatus, "OnClick", EventArgs.Empty)
+                   Assert.True(xMain.WebBrowser.Visible And xMain.WebBrowser.Dock = DockStyle.Fill)
+                   Raise(xMain.MainStatus, "OnClick", EventArgs.Empty)
+                   Assert.False(xMain.WebBrowser.Visible Or xMain.WebBrowser.Dock = DockStyle.Fill)
+                   For Each xStep In {(DevComponents.DotNetBar.eStyle.Office2007Blue, Color.LightSteelBlue), (DevComponents.DotNetBar.eStyle.Office2007Silver, Color.Gainsboro), (DevComponents.DotNetBar.eStyle.Office2007Black, Color.DarkGray)}
+                       xMain.ButtonItemColor.PerformClick()
+                       Assert.Equal(xStep, (xMain.StyleManager.ManagerStyle, xMain.MainRibbonControl.BackColor))
+                   Next
+                   xMain.ControlBtnHide.PerformClick()
+                   Assert.False(xMain.Visible)
+                   Raise(xMain.NotifyIcon, "OnClick", EventArgs.Empty)
+                   Assert.True(xMain.Visible)
+                   xMain.ButtonItemExit.PerformClick()
+                   Assert.True(xMain.IsDisposed)
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
 End Class

@@ -164,6 +164,35 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub LogPrintListsTheRowsOfTheConditionOrSaysNoneAreFound()
+        Ui(Sub()
+               Fresh()
+               Exec("Insert Into Programlog(Systemevent,Refdoc,Days,Times,Eventdata,Usercode,Formname) Values " &
+                    "('บันทึกลูกค้า','C001','2024-03-05','09:00','A','admin','Frm_arcode'),('บันทึกลูกค้า','C002','2024-03-06','10:00','E','admin','Frm_arcode')," &
+                    "('บันทึกลูกค้า','C003','2024-04-01','11:00','E','admin','Frm_arcode')")
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.ToolsBtnProgramlog.PerformClick()
+                   Dim xForm As Frm_programlog = Screen(Of Frm_programlog)(xMain)
+                   xForm.TxtBeginday.DateTime = New Date(2024, 3, 1)
+                   xForm.TxtEndday.DateTime = New Date(2024, 3, 31)
+                   xForm.ComboEventdata.Text = "E = Edit"
+                   Press(xForm, Keys.F5)
+                   Dim xPreview = Application.OpenForms.OfType(Of Stimulsoft.Report.StiReportForm)().Single()
+                   xPreview.Close()
+                   Assert.Contains("Programlog (1)", xPreview.Page.Text)
+                   Assert.Contains("C002", xPreview.Page.Text)
+                   xForm.ComboEventdata.Text = "D = Delete"
+                   Press(xForm, Keys.F5)
+                   Assert.Equal("ไม่พบข้อมูล โปรดตรวจสอบ !", Messages.Last())
+                   Assert.Empty(Application.OpenForms.OfType(Of Stimulsoft.Report.StiReportForm)())
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BackupButtonDumpsTheDatabaseBesideTheProgram()
         Ui(Sub()
                Fresh()
