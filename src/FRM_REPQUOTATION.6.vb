@@ -68,7 +68,7 @@ Partial Public Class Frm_repquotation
                     ' The code is written back as stored in Arcode, which can differ from what was
                     ' typed.
                     TxtCode2.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Not IsDBNull(mySqldr.Item("Arname")) AndAlso mySqldr.Item("Arname") <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -148,7 +148,7 @@ Partial Public Class Frm_repquotation
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode3.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Not IsDBNull(mySqldr.Item("Arname")) AndAlso mySqldr.Item("Arname") <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
