@@ -133,6 +133,7 @@ Partial Public Class Frm_arappoint
             mySqldr.Close()
 
         Catch ex
+            mChkPolicy = False
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         Finally
             myConn.Close()
