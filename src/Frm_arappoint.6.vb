@@ -140,7 +140,7 @@ Partial Public Class Frm_arappoint
             For i = 0 To GridViewDetail.RowCount - 1
                 ' Rows whose detail text is blank after trimming are not saved, so they are
                 ' dropped from the appointment.
-                If ((Microsoft.VisualBasic.Trim(GridViewDetail.GetFocusedRowCellValue("Appointdetail")).Length > 0)) Then
+                If ((Microsoft.VisualBasic.Trim(QuoteSqlValue(GridViewDetail.GetFocusedRowCellValue("Appointdetail"))).Length > 0)) Then
                     SqlStr = "Insert Into Arappointdetail(Docno,AppointItem,Appointdetail)"
                     SqlStr = SqlStr & " Values ('" & QuoteSqlValue(TxtDocno.Text) & "',"
                     ' AppointItem goes in without quotes, so the cell must hold a number.
@@ -178,7 +178,7 @@ Partial Public Class Frm_arappoint
             For i = 0 To GridViewPolicy.RowCount - 1
                 ' Rows with no person code are skipped. Only listed persons end up in the policy
                 ' table.
-                If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
+                If QuoteSqlValue(GridViewPolicy.GetFocusedRowCellValue("Personcode")) <> "" Then
                     SqlStr = "Insert Into Arappointpolicy(Docno,Personcode,Personname)"
                     SqlStr = SqlStr & " Values ('" & QuoteSqlValue(TxtDocno.Text) & "',"
                     SqlStr = SqlStr & "'" & QuoteSqlValue(GridViewPolicy.GetFocusedRowCellValue("Personcode")) & "',"
@@ -213,7 +213,7 @@ Partial Public Class Frm_arappoint
             GridViewFile.MoveFirst()
             For i = 0 To GridViewFile.RowCount - 1
                 ' A file row is kept if it has either a description or a path.
-                If GridViewFile.GetFocusedRowCellValue("Attnfiledes") <> "" Or GridViewFile.GetFocusedRowCellValue("Attnfilepath") <> "" Then
+                If QuoteSqlValue(GridViewFile.GetFocusedRowCellValue("Attnfiledes")) <> "" Or QuoteSqlValue(GridViewFile.GetFocusedRowCellValue("Attnfilepath")) <> "" Then
                     SqlStr = "Insert Into Arappointfile(Docno,Attnfileitem,Attnfiledes,Attnfilepath)"
                     SqlStr = SqlStr & " Values ('" & QuoteSqlValue(TxtDocno.Text) & "',"
                     ' Attnfileitem is also written unquoted and must be numeric.
