@@ -295,6 +295,8 @@ Partial Public Class Frm_arappoint
                     GridControlFile.DataSource = Ds.Tables("Arappointfile")
                 Else
                     ' When no visible appointment matches, the form keeps its current contents.
+                    mySqldr.Close()
+                    myConn.Close()
                     Exit Sub
                 End If
                 mySqldr.Close()
