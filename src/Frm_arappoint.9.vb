@@ -99,7 +99,7 @@ Partial Public Class Frm_arappoint
             Report.RegData(DaReport)
 
             ' The log is written inside this transaction on the same connection as the report
-            ' query. Both branches reach Commit below.
+            ' query. Each branch commits before opening the viewer or designer.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             If mChkprintdata = "P" Then
                 '//-------------- save log print
@@ -111,6 +111,7 @@ Partial Public Class Frm_arappoint
                     Case 2
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 Report.Show()
             Else
                 Select Case myDatabasetype
@@ -121,13 +122,12 @@ Partial Public Class Frm_arappoint
                     Case 2
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 Report.Design()
             End If
 
-            ' Commit comes after Show or Design returns, so the log row is kept only if opening
-            ' the viewer or designer does not throw. On an exception the Catch runs without
-            ' Commit.
-            myTr.Commit()
+            ' Commit comes before Show or Design, so the log row is kept even if opening the
+            ' viewer or designer throws.
             myConn.Close()
             myConn.Close()
         Catch ex As Exception
@@ -309,8 +309,7 @@ Partial Public Class Frm_arappoint
     Private Sub RepositoryItemButtonEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' Len treats an empty cell (Nothing) as 0. A description the user already typed is
             ' kept, and only the path is replaced.
             If Len(GridViewFile.GetFocusedRowCellValue("Attnfiledes")) = 0 Then
