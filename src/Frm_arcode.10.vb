@@ -207,7 +207,7 @@ Partial Public Class Frm_arcode
 
             ' The new cell value is used directly as the search code. An empty value ends the
             ' lookup without a query.
-            SeekCode = e.Value
+            SeekCode = If(e.Value Is Nothing OrElse IsDBNull(e.Value), "", CStr(e.Value))
             ShowUnLikecode(SeekCode)
 
         End If
@@ -380,6 +380,7 @@ Partial Public Class Frm_arcode
                                                          mySqldr.Item("Personname"))
                 mChkLoop = True
             End If
+            mChkLoop = True
 
             mySqldr.Close()
             myConn.Close()
@@ -388,6 +389,7 @@ Partial Public Class Frm_arcode
             MessageBox.Show(mErrorMsg & ex.Message, "Message",
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
+            mChkLoop = True
             Exit Sub
         End Try
 
@@ -402,7 +404,7 @@ Partial Public Class Frm_arcode
         ' Only edits to the Personcode column start a lookup. Writing Personname never does.
         If e.Column.Name = "Personcode" Then
 
-            SeekCode = e.Value
+            SeekCode = If(e.Value Is Nothing OrElse IsDBNull(e.Value), "", CStr(e.Value))
             ShowPersoncode(SeekCode)
 
         End If
