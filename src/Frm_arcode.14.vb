@@ -91,7 +91,7 @@ Partial Public Class Frm_arcode
             ' command on the same connection.
             mySqldr.Read()
 
-            ' When no task matches, both grids keep the data source they already had.
+            ' When no task matches, both grids are cleared.
             If mySqldr.HasRows = True Then
                 mySqldr.Close()
 
@@ -130,6 +130,10 @@ Partial Public Class Frm_arcode
 
                 myAdapter.Fill(myDataSetp, "Taskdetail")
                 GridControlTaskDetail.DataSource = myDataSetp.Tables("Taskdetail")
+            Else
+                mySqldr.Close()
+                GridControlTask.DataSource = Nothing
+                GridControlTaskDetail.DataSource = Nothing
             End If
 
         Catch ex As Exception
