@@ -85,7 +85,7 @@ Partial Public Class Frm_arcode
             End With
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
 
-            Sql = "Select * From  Arcode Where Arcode='" & TxtArcode.Text & "'"
+            Sql = "Select * From  Arcode Where Arcode='" & SqlText(TxtArcode.Text) & "'"
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -106,7 +106,7 @@ Partial Public Class Frm_arcode
 
             Dim LoopConV As Integer = 0
             Sql = "Delete From Arhistory "
-            Sql &= "Where Arcode='" & TxtArcode.Text & "' "
+            Sql &= "Where Arcode='" & SqlText(TxtArcode.Text) & "' "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -160,42 +160,42 @@ Partial Public Class Frm_arcode
             End If
             'Edit Arcode
             Sql = "Update  Arcode Set "
-            Sql &= "Artype='" & Mid(ComboArtype.Text, 1, 1) & "',"
-            Sql &= "Artitle='" & TxtArtitle.Text & "',"
-            Sql &= "Arname='" & TxtArname.Text & "',"
-            Sql &= "Arnickname='" & TxtArnickname.Text & "',"
-            Sql &= "Araddr1='" & TxtAraddr1.Text & "',"
+            Sql &= "Artype='" & SqlText(Mid(ComboArtype.Text, 1, 1)) & "',"
+            Sql &= "Artitle='" & SqlText(TxtArtitle.Text) & "',"
+            Sql &= "Arname='" & SqlText(TxtArname.Text) & "',"
+            Sql &= "Arnickname='" & SqlText(TxtArnickname.Text) & "',"
+            Sql &= "Araddr1='" & SqlText(TxtAraddr1.Text) & "',"
 
-            Sql &= "Araddr2='" & TxtAraddr2.Text & "',"
-            Sql &= "Arprovince='" & ComboArprovince.Text & "',"
-            Sql &= "Arpostcode='" & TxtArpostcode.Text & "',"
+            Sql &= "Araddr2='" & SqlText(TxtAraddr2.Text) & "',"
+            Sql &= "Arprovince='" & SqlText(ComboArprovince.Text) & "',"
+            Sql &= "Arpostcode='" & SqlText(TxtArpostcode.Text) & "',"
 
-            Sql &= "Armailaddr1='" & TxtArmailaddr1.Text & "',"
-            Sql &= "Armailaddr2='" & TxtArmailaddr2.Text & "',"
-            Sql &= "Armailprovince='" & ComboArmailprovince.Text & "',"
-            Sql &= "Armailpostcode='" & TxtArmailpostcode.Text & "',"
+            Sql &= "Armailaddr1='" & SqlText(TxtArmailaddr1.Text) & "',"
+            Sql &= "Armailaddr2='" & SqlText(TxtArmailaddr2.Text) & "',"
+            Sql &= "Armailprovince='" & SqlText(ComboArmailprovince.Text) & "',"
+            Sql &= "Armailpostcode='" & SqlText(TxtArmailpostcode.Text) & "',"
 
-            Sql &= "Artel='" & TxtArtel.Text & "',"
-            Sql &= "Arfax='" & TxtArfax.Text & "',"
-            Sql &= "Armobile='" & TxtArmobile.Text & "',"
-            Sql &= "Armail='" & TxtArmail.Text & "',"
+            Sql &= "Artel='" & SqlText(TxtArtel.Text) & "',"
+            Sql &= "Arfax='" & SqlText(TxtArfax.Text) & "',"
+            Sql &= "Armobile='" & SqlText(TxtArmobile.Text) & "',"
+            Sql &= "Armail='" & SqlText(TxtArmail.Text) & "',"
 
-            Sql &= "Arweb='" & TxtArweb.Text & "',"
-            Sql &= "Arlevelcode='" & TxtArlevelcode.Text & "',"
-            Sql &= "Arleveldes='" & TxtArleveldes.Text & "',"
-            Sql &= "Argroup='" & TxtArgroup.Text & "',"
-            Sql &= "Argroupdes='" & TxtArgroupdes.Text & "',"
+            Sql &= "Arweb='" & SqlText(TxtArweb.Text) & "',"
+            Sql &= "Arlevelcode='" & SqlText(TxtArlevelcode.Text) & "',"
+            Sql &= "Arleveldes='" & SqlText(TxtArleveldes.Text) & "',"
+            Sql &= "Argroup='" & SqlText(TxtArgroup.Text) & "',"
+            Sql &= "Argroupdes='" & SqlText(TxtArgroupdes.Text) & "',"
 
-            Sql &= "Arbirthday='" & TxtArbirthday.Text & "',"
-            Sql &= "Businesscode='" & TxtBusinesscode.Text & "',"
-            Sql &= "Businessdes='" & TxtBusinessdes.Text & "',"
-            Sql &= "Arsectorcode='" & TxtArsectorcode.Text & "',"
-            Sql &= "Arsectordes='" & TxtArsectordes.Text & "',"
+            Sql &= "Arbirthday='" & SqlText(TxtArbirthday.Text) & "',"
+            Sql &= "Businesscode='" & SqlText(TxtBusinesscode.Text) & "',"
+            Sql &= "Businessdes='" & SqlText(TxtBusinessdes.Text) & "',"
+            Sql &= "Arsectorcode='" & SqlText(TxtArsectorcode.Text) & "',"
+            Sql &= "Arsectordes='" & SqlText(TxtArsectordes.Text) & "',"
 
             Sql &= "HistorylinkID=" & LoopConV & ","
             Sql &= "UserCode='" & myUserCode & "',"
-            Sql &= "Policylevel='" & Mid(ComboPolicylevel.Text, 1, 1) & "' "
-            Sql &= " Where Arcode='" & TxtArcode.Text & "' "
+            Sql &= "Policylevel='" & SqlText(Mid(ComboPolicylevel.Text, 1, 1)) & "' "
+            Sql &= " Where Arcode='" & SqlText(TxtArcode.Text) & "' "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -272,23 +272,23 @@ Partial Public Class Frm_arcode
                     Sql = "INSERT INTO Arcontact ( Arcode , Arcontactitem , Arcontacttitle , Arcontactname , Arcontactnickname , Arcontactposition ,"
                     Sql &= " Arcontactaddr1 , Arcontactaddr2 , Arcontactprovince , Arcontactpostcode , Arcontacttel , Arcontactmobile , Arcontactfax , "
                     Sql &= " Arcontactmail , Arcontactweb , Arcontactcomments , Arcontactbirthday , HistorylinkID) "
-                    Sql &= " Values ('" & TxtArcode.Text & "',"
+                    Sql &= " Values ('" & SqlText(TxtArcode.Text) & "',"
                     Sql &= "" & Loop1 + 1 & ","
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontacttitle") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactname") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactnickname") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactposition") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactaddr1") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactaddr2") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactprovince") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactpostcode") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontacttel") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactmobile") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactfax") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactmail") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactweb") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactcomments") & "',"
-                    Sql &= "'" & GridViewContact.GetFocusedRowCellValue("Arcontactbirthday") & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontacttitle")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactname")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactnickname")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactposition")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactaddr1")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactaddr2")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactprovince")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactpostcode")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontacttel")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactmobile")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactfax")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactmail")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactweb")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactcomments")) & "',"
+                    Sql &= "'" & SqlText(GridViewContact.GetFocusedRowCellValue("Arcontactbirthday")) & "',"
                     Sql &= "" & HistoryID & ")"
                     With myCmd
                         .CommandType = CommandType.Text
