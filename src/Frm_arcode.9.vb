@@ -274,7 +274,9 @@ Partial Public Class Frm_arcode
     Private Sub RepositoryItemButtonEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
+        If OpenFileDialog.ShowDialog() <> DialogResult.OK Then
+            Exit Sub
+        End If
 
         GridViewContact.SetFocusedRowCellValue(GridViewContact.Columns("Makplanfilepath"), OpenFileDialog.FileName)
 
