@@ -34,7 +34,7 @@ Public Class Frm_arhistory
         ElseIf e.KeyCode = Keys.Up Then
             SendKeys.SendWait("+{Tab}")
         ElseIf e.KeyCode = Keys.F2 Then
-            SaveData()
+            If ToolStripSave.Enabled Then SaveData()
         ElseIf e.KeyCode = Keys.F4 Then
             ClearText()
         ElseIf e.KeyCode = Keys.F9 Then
@@ -329,7 +329,10 @@ Public Class Frm_arhistory
                 mCanprint = mySqldr.Item("Canprint").ToString.ToUpper
                 mCandesign = mySqldr.Item("Candesign").ToString.ToUpper
                 If mCanadd = "N" And mCanedit = "N" Then ToolStripSave.Enabled = False
-                If mCanopen = "N" Then myConn.Close()
+                If mCanopen = "N" Then
+                    myConn.Close()
+                    Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+                End If
             End If
             myConn.Close()
         Catch ex As Exception
