@@ -326,7 +326,8 @@ Partial Public Class Frm_calendar
             PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 50
             PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 100
             PrintForm.Print()
-        Catch
+        Catch ex As System.Exception
+            MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
     End Sub
     Private Sub ToolStripExit_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripExit.Click
