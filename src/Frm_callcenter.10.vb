@@ -55,7 +55,7 @@ Partial Public Class Frm_callcenter
             ' The error box shows the prefix followed by the provider's exception text. The reader
             ' and connection are then closed.
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
         End Try
     End Sub
@@ -67,6 +67,7 @@ Partial Public Class Frm_callcenter
         Dim Frm_seekarlevelcode As New Frm_seekarlevelcode
         Frm_seekarlevelcode.Location = New Point(129, 101)
         Frm_seekarlevelcode.ShowDialog(Me)
+        Frm_seekarlevelcode.Dispose()
         ' A blank or whitespace-only myFormParameterStrA means nothing is looked up, and the boxes
         ' stay as they were.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -118,7 +119,7 @@ Partial Public Class Frm_callcenter
             myConn.Close()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
         End Try
     End Sub
@@ -126,6 +127,7 @@ Partial Public Class Frm_callcenter
         Dim Frm_seekmediacode As New Frm_seekmediacode
         Frm_seekmediacode.Location = New Point(129, 101)
         Frm_seekmediacode.ShowDialog(Me)
+        Frm_seekmediacode.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowMediacode(myFormParameterStrA)
         End If
@@ -170,7 +172,7 @@ Partial Public Class Frm_callcenter
             mySqldr.Close()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
         End Try
     End Sub
@@ -223,7 +225,7 @@ Partial Public Class Frm_callcenter
             myConn.Close()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
         End Try
     End Sub
