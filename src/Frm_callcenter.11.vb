@@ -74,7 +74,7 @@ Partial Public Class Frm_callcenter
                     "Message", _
                     MessageBoxButtons.OK, _
                     MessageBoxIcon.Exclamation)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
             Exit Sub
         Finally
@@ -161,7 +161,7 @@ Partial Public Class Frm_callcenter
                     "Message", _
                     MessageBoxButtons.OK, _
                     MessageBoxIcon.Exclamation)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
             Exit Sub
         Finally
