@@ -96,6 +96,7 @@ Partial Public Class Frm_callcenter
             End If
 
         Catch ex As Exception
+            mChkPolicy = False
             MessageBox.Show(mNotFoundMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             myConn.Close()
