@@ -301,6 +301,8 @@ Partial Public Class Frm_callcenter
                 Else
                     ' No visible call means the form stays as it is and the track check is
                     ' skipped.
+                    mySqldr.Close()
+                    myConn.Close()
                     Exit Sub
                 End If
                 mySqldr.Close()
