@@ -307,8 +307,7 @@ Partial Public Class Frm_callcenter
     Private Sub RepositoryItemButtonEdit1_ButtonClick(sender As System.Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' Len of Nothing is 0, so an empty or unset description defaults to the file name. A
             ' description already typed is kept, while the path is always replaced.
             If Len(GridViewFile.GetFocusedRowCellValue("Attnfiledes")) = 0 Then
