@@ -429,8 +429,7 @@ Public Class Frm_callcenterinformation
 
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        TxtInfofilepath.Text = OpenFileDialog.FileName
+        If OpenFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then TxtInfofilepath.Text = OpenFileDialog.FileName
     End Sub
 
 #Region "DeleteData"
@@ -485,7 +484,7 @@ Public Class Frm_callcenterinformation
             mySqldr.Close()
 
             mSQL = "Delete From Callcenterinformation "
-            mSQL = mSQL & "Where InfoID='" & TxtInfoID.Value & "' "
+            mSQL = mSQL & "Where InfoID=" & TxtInfoID.Value & " "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = mSQL
