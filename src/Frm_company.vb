@@ -338,8 +338,9 @@ Public Class Frm_company
                 TxtLogclear.Value = (mySqldr.Item("Logclear"))
                 ComboShowtoday.Text = mySqldr.Item("Showtoday")
 
-                myConn.Close()
             End If
+            mySqldr.Close()
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             myConn.Close()
