@@ -368,6 +368,7 @@ Public Class Frm_department
                 mySqldr.Close()
 
             End If
+            Dim mInserted As Boolean = False
             Dim mParamName As String = "@Department"
             If myDatabasetype = 0 Then mParamName = "?"
             GridView.MoveFirst()
@@ -380,6 +381,7 @@ Public Class Frm_department
                     mSql = "Insert Into Department(Department)"
                     mSql = mSql & " Values (" & mParamName & ") "
 
+                    mInserted = True
                     ' Held as Object so these calls are late bound and work for whichever
                     ' provider's command myCmd holds.
                     Dim mCmd As Object = myCmd
@@ -411,7 +413,11 @@ Public Class Frm_department
             myConn.Close()
             GridView.MoveFirst()
             ' myClearText set to "Y" reloads the grid from the database after a save.
-            If myClearText = "Y" Then ClearText()
+            If myClearText = "Y" Then
+                ClearText()
+            ElseIf mInserted Then
+                Me.Text = SetMode(mFormtext, "Edit")
+            End If
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             Try
