@@ -69,7 +69,7 @@ Partial Public Class Frm_directmail
 
         If e.Column.Name = "Arcode" Then
             Dim mArcode As String
-            mArcode = e.Value
+            mArcode = Convert.ToString(e.Value)
             ShowDataArcode(mArcode)
         End If
 
