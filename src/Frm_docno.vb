@@ -319,8 +319,8 @@ Public Class Frm_docno
                 TxtArappointdocref.Text = mySqldr.Item("Arappointdocref")
                 TxtArappointdocrun.Value = mySqldr.Item("Arappointdocrun")
 
-                myConn.Close()
             End If
+            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
