@@ -49,7 +49,7 @@ Partial Public Class Frm_fastdata
             ' labels stay empty.
             mySqldr.Read()
             If mySqldr.HasRows = True Then
-                LabelAppointlocation.Text = mySqldr.Item("Location")
+                LabelAppointlocation.Text = Convert.ToString(mySqldr.Item("Location"))
                 LabelAppointdes.Text = mySqldr.Item("Appointcode") & " - " & mySqldr.Item("Appointdes")
                 LabelAppointsector.Text = mySqldr.Item("Arsectorcode") & " - " & mySqldr.Item("Arsectordes")
                 ' Only levels "1", "2" and "3" set a text; any other value leaves the label
