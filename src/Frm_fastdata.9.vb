@@ -262,11 +262,11 @@ Partial Public Class Frm_fastdata
                     myAdapter = New MySqlDataAdapter With {.SelectCommand = New MySqlCommand(mSeekCmd, myConn)}
             End Select
 
-            ' The test trims the text but the pattern does not: "  smith" becomes "%  smith%". A %
+            ' The test and the pattern both trim the text: "  smith" becomes "%smith%". A %
             ' or _ typed by the user also acts as a wildcard.
             If Trim(mSeek).Length <> 0 Then
                 For mIndex As Integer = 1 To 7
-                    AddSeekParam(myAdapter.SelectCommand, "Seek" & mIndex, "%" & mSeek & "%")
+                    AddSeekParam(myAdapter.SelectCommand, "Seek" & mIndex, "%" & Trim(mSeek) & "%")
                 Next
             End If
             ' Usercode is added after Seek1 to Seek7 because its placeholder comes last in both
