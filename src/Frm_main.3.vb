@@ -76,7 +76,7 @@ Partial Public Class Frm_main
     Private Sub ReadProgramOptionFile()
         Try
             Dim myfile As String = Application.StartupPath & "\ProgramOption.txt"
-            ' With no option file, myLanguage keeps its current value.
+            ' With no option file, myLanguage keeps its current value unless the version check sets it.
             If Not File.Exists(myfile) Then
                 Return
             End If
@@ -106,12 +106,12 @@ Partial Public Class Frm_main
                 Str.Close()
             End Using
 
+        Catch
+        Finally
             'CHECK VERSION
             If myModule.myVersion = "SS" Then
                 myModule.myLanguage = "TH"
             End If
-
-        Catch
         End Try
     End Sub
     Private Sub SetLanguage()
