@@ -213,11 +213,10 @@ Partial Public Class Frm_main
             MessageBox.Show(mConnectMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
-            ' The permission key and the CheckForm name here are Frm_callcenter, not the report
-            ' class created below. This report therefore opens only under the call center screen's
-            ' permission, and depends on what CheckForm returns for that screen's name.
+            ' The permission key here is Frm_callcenter, not the report class created below. This
+            ' report therefore opens only under the call center screen's permission.
             If OpenPermission("Frm_callcenter") = "Y" Then
-                If Not CheckForm("Frm_callcenter") Then
+                If Not CheckForm("Frm_repcallcenter") Then
                     Dim aForm As New Frm_repcallcenter
                     aForm.MdiParent = Me
                     aForm.Show()
@@ -263,10 +262,10 @@ Partial Public Class Frm_main
             MessageBox.Show(mConnectMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
         Else
-            ' The key and the CheckForm name are Frm_track, while the class created is
+            ' The key is Frm_track, while the class created is
             ' Frm_reptrack. Permission rows for this report must be kept under Frm_track.
             If OpenPermission("Frm_track") = "Y" Then
-                If Not CheckForm("Frm_track") Then
+                If Not CheckForm("Frm_reptrack") Then
                     Dim aForm As New Frm_reptrack
                     aForm.MdiParent = Me
                     aForm.Show()
