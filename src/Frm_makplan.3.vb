@@ -229,6 +229,7 @@ Partial Public Class Frm_makplan
                 End If
                 mySqldr.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
