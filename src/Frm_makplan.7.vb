@@ -267,6 +267,8 @@ Partial Public Class Frm_makplan
 
                     ' No row means the plan does not exist or is not visible to this user. The
                     ' form is left unchanged.
+                    mySqldr.Close()
+                    myConn.Close()
                     Exit Sub
 
                 End If ' --- Mysqldr.hasrow
