@@ -193,10 +193,14 @@ Partial Public Class Frm_makplan
     ''' </summary>
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
         mChkLoop = False
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Planitem")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The item number is taken from RowCount right after AddNewRow. Deleting rows leaves gaps,
+        ' The item number is one above the highest existing item number. Deleting rows leaves gaps,
         ' for example 1,3 after removing 2 of 1,2,3. BtmAdj restores 1,2.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Planitem"), CType(GridViewDetail.RowCount, Object))
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Planitem"), CType(mMaxItem + 1, Object))
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Plandes"), CType("", Object))
         mChkLoop = True
     End Sub
@@ -263,8 +267,7 @@ Partial Public Class Frm_makplan
 
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' The description is filled with the full path only when it is empty, so a typed
             ' description is kept. Len of an empty cell is 0.
             If Len(GridViewFile.GetFocusedRowCellValue("Makplanfiledes")) = 0 Then
