@@ -290,9 +290,7 @@ Partial Public Class Frm_note
     Private Sub RepositoryItemButtonEdit1_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles BtnfileSeek.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' The description defaults to the full file path only when it is empty. A description
             ' the user typed is kept.
             If Len(GridViewFile.GetFocusedRowCellValue("Notefiledes")) = 0 Then GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Notefiledes"), OpenFileDialog.FileName)
