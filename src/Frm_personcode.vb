@@ -223,6 +223,7 @@ Public Class Frm_personcode
                 End While
             End If
             mySqldr.Close()
+            myConn.Close()
             If ComboDepartment.Items.Count > 0 Then
                 ComboDepartment.SelectedIndex = 0
             End If
@@ -494,6 +495,7 @@ Public Class Frm_personcode
             End Select
 
             myTr.Commit()
+            mChkrundoc = "N"
             myConn.Close()
             If myClearText = "Y" Then
                 ClearText()
@@ -814,9 +816,12 @@ Public Class Frm_personcode
 
         OpenFileDialog.Filter = "Jpg files (*.jpg)|*.jpg|Bitmap files(*.bmp)|*.bmp|Gif files(*.gif)|*.gif|All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
+        If OpenFileDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
         TxtPersonpictpath.Text = OpenFileDialog.FileName
         If TxtPersonpictpath.TextLength > 0 Then
+            ClearPicture()
             Picture.Image = Image.FromFile(TxtPersonpictpath.Text)
         End If
 
