@@ -614,7 +614,7 @@ Public Class Frm_persontarget
     ''' <summary>
     ''' Two lookups run on one connection. The Personcode table fills code, title and name, then
     ''' Persontarget decides the mode. A found target row switches to Edit mode with its values; no
-    ''' row zeroes the targets without changing the mode. A code missing from Personcode leaves the
+    ''' row zeroes the targets and returns to Add mode. A code missing from Personcode leaves the
     ''' name fields as they were.
     ''' </summary>
     Private Sub ShowPersoncode(ByVal SeekCode As String)
@@ -674,6 +674,7 @@ Public Class Frm_persontarget
                 Me.TxtTarget_quarter.Value = mySqldr.Item("Target_quarter")
                 Me.TxtTarget_year.Value = mySqldr.Item("Target_year")
             Else
+                Me.Text = SetMode(mFormtext, "Add")
                 Me.TxtTarget_month.Value = 0
                 Me.TxtTarget_quarter.Value = 0
                 Me.TxtTarget_year.Value = 0
