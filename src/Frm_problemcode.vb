@@ -485,7 +485,9 @@ Public Class Frm_problemcode
     Private Sub BtnOpenfile_Click(sender As System.Object, e As System.EventArgs) Handles BtnOpenfile.Click
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
+        If OpenFileDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
         ' Only the path is stored. The box's MaxLength of 100 limits typing, not this assignment.
         Me.TxtProblemfile.Text = OpenFileDialog.FileName
 
