@@ -493,6 +493,7 @@ Public Class Frm_province
                 .ExecuteNonQuery()
             End With
             myTr.Commit()
+            myConn.Close()
             ' Reloads the grid from the now empty table.
             ClearText()
         Catch ex As Exception
