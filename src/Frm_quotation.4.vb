@@ -82,6 +82,16 @@ Partial Public Class Frm_quotation
                     If mChkrundoc = "Y" Then
                         ' The counter is read and advanced inside the same transaction, so a
                         ' failed save rolls the increment back too.
+                        ' Touching the counter row first takes its write lock, so another save
+                        ' waits here until this transaction ends before reading the counter.
+                        mySQL = "Update Docno Set Quotationdocrun=Quotationdocrun"
+                        With myCmd
+                            .CommandType = CommandType.Text
+                            .CommandText = mySQL
+                            .Connection = myConn
+                            .Transaction = myTr
+                            .ExecuteNonQuery()
+                        End With
                         mySQL = "Select * From Docno"
                         With myCmd
                             .CommandType = CommandType.Text
@@ -112,6 +122,25 @@ Partial Public Class Frm_quotation
                         End If
                         ' This closes the reader when Docno has no rows. On the other path it was
                         ' already closed, and closing again is harmless.
+                        mySqldr.Close()
+                        ' The generated number must not already be in use.
+                        mySQL = "Select * From  Quotationhead Where Docno=@Docno"
+                        With myCmd
+                            .CommandType = CommandType.Text
+                            .CommandText = mySQL
+                            .Connection = myConn
+                            .Transaction = myTr
+                            .Parameters.Clear()
+                            .Parameters.AddWithValue("@Docno", Me.TxtDocno.Text)
+                            mySqldr = .ExecuteReader
+                            .Parameters.Clear()
+                        End With
+                        If mySqldr.HasRows = True Then
+                            mySqldr.Close()
+                            MessageBox.Show(mDupMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                            myTr.Rollback()
+                            Exit Sub
+                        End If
                         mySqldr.Close()
                     End If 'end chkrundoc="Y" 
                 End If 'end myrundoc ="Y"
