@@ -256,7 +256,7 @@ Partial Public Class Frm_quotation
 
 
           '----------------------读取明细数据
-          mySqlText = "Select * From Quotationdetail Where Docno='" & mySeek & "'"
+          mySqlText = "Select * From Quotationdetail Where Docno='" & mySeek & "' Order By Item "
 
           Select Case myDatabasetype
             Case 0
@@ -314,7 +314,9 @@ Partial Public Class Frm_quotation
 
           GridControlPolicy.DataSource = myDs.Tables("Quotationpolicy")
         Else
-          ' Returns from inside the Try, so the closing lines below are not reached on this path.
+          ' Returns from inside the Try, so the reader and connection are closed here first.
+          mySqldr.Close()
+          myConn.Close()
           Return
         End If
         mySqldr.Close()
