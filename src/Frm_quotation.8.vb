@@ -278,8 +278,7 @@ Partial Public Class Frm_quotation
     Private Sub BtnQfilepath_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles BtnQfilepath.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' A description the user already typed is kept; only an empty one is filled with the
             ' full path.
             If Len(GridViewFile.GetFocusedRowCellValue("Qfiledes")) = 0 Then
