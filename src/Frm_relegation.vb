@@ -437,6 +437,7 @@ Public Class Frm_relegation
             End With
 
             myTr.Commit()
+            myConn.Close()
 
             ' Reloads the grid from the now empty table and resets the title to Add mode.
             ClearText()
