@@ -534,6 +534,7 @@ Public Class Frm_repappoint
                     ' ShowData assigns its own connection to the shared myConn and closes it
                     ' before returning, so the adapter below is built on that connection.
                     ' DbDataAdapter.Fill opens a closed connection and closes it again.
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -594,6 +595,7 @@ Public Class Frm_repappoint
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -713,6 +715,7 @@ Public Class Frm_repappoint
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -773,16 +776,17 @@ Public Class Frm_repappoint
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
                     mSQL = "Select * From Arappointhead "
-                    mSQL = mSQL & " Where ( Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
-                    mSQL = mSQL & " And  Usercode=" & ParamText("code") & ") "
+                    mSQL = mSQL & " Where Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
+                    mSQL = mSQL & " And ( Usercode=" & ParamText("code") & " "
                     ' The same code is bound twice under two names because OleDb needs one value
-                    ' per "?" marker. The Docno subquery sits outside the parenthesized date test,
-                    ' so rows reached through it are not limited by the date range.
-                    mSQL = mSQL & " Or Docno in(Select Docno From Arappointpolicy Where Personcode=" & ParamText("code2") & " ) "
+                    ' per "?" marker. The Docno subquery is grouped with the Usercode test, so
+                    ' rows reached through it are limited by the date range as well.
+                    mSQL = mSQL & " Or Docno in(Select Docno From Arappointpolicy Where Personcode=" & ParamText("code2") & " ) ) "
                     mSQL = mSQL & " Order By Docno"
                 Else
                     mSQL = "Select Docno,Days,Times,Arcode,Artitle,Arname,Appointdes,Subject,Location,Arsectordes,Appointstatus,Appointlevel From View_arappointpolicy "
@@ -1153,7 +1157,7 @@ Public Class Frm_repappoint
     Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged
         Label1.Visible = True
         Label2.Visible = True
-        Label3.Visible = True
+        Label3.Visible = False
         Label4.Visible = False
         Label5.Visible = False
         Label6.Visible = False
