@@ -195,6 +195,7 @@ Partial Public Class Frm_repappointanalysis
                 ' A zero total for the year stops here. Exit Sub inside Try still runs Finally,
                 ' which restores the cursor and closes the connection.
                 If myChk = 0 Then
+                    mySqldr.Close()
                     MessageBox.Show(mNotFoundMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
                 End If
