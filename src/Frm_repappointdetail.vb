@@ -1186,7 +1186,7 @@ Public Class Frm_repappointdetail
     Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged
         Label1.Visible = True
         Label2.Visible = True
-        Label3.Visible = True
+        Label3.Visible = False
         Label4.Visible = False
         Label5.Visible = False
         Label6.Visible = False
