@@ -153,6 +153,7 @@ Partial Public Class Frm_reparcode
             ' ShowDialog blocks until the search dialog closes, so myFormParameterStrA is read
             ' only afterwards.
             Frm_seekarcode.ShowDialog(Me)
+            Frm_seekarcode.Dispose()
 
             ' An empty myFormParameterStrA keeps the current start code. A Nothing value would
             ' throw here, so it must hold a string.
@@ -165,6 +166,7 @@ Partial Public Class Frm_reparcode
             Dim Frm_seekarlevelcode As New Frm_seekarlevelcode
             Frm_seekarlevelcode.Location = New Point(129, 101)
             Frm_seekarlevelcode.ShowDialog(Me)
+            Frm_seekarlevelcode.Dispose()
 
             If myFormParameterStrA.Length > 0 Then
                 TxtCodebegin.Text = myFormParameterStrA
@@ -175,6 +177,7 @@ Partial Public Class Frm_reparcode
             Dim Frm_seekargroup As New Frm_seekargroup
             Frm_seekargroup.Location = New Point(129, 101)
             Frm_seekargroup.ShowDialog(Me)
+            Frm_seekargroup.Dispose()
 
             If myFormParameterStrA.Length > 0 Then
                 TxtCodebegin.Text = myFormParameterStrA
@@ -186,6 +189,7 @@ Partial Public Class Frm_reparcode
             Dim Frm_seekbusinesscode As New Frm_seekbusinesscode
             Frm_seekbusinesscode.Location = New Point(129, 101)
             Frm_seekbusinesscode.ShowDialog(Me)
+            Frm_seekbusinesscode.Dispose()
 
             If myFormParameterStrA.Length > 0 Then
                 TxtCodebegin.Text = myFormParameterStrA
@@ -197,6 +201,7 @@ Partial Public Class Frm_reparcode
             Dim Frm_seekarsectorcode As New Frm_seekarsectorcode
             Frm_seekarsectorcode.Location = New Point(129, 101)
             Frm_seekarsectorcode.ShowDialog(Me)
+            Frm_seekarsectorcode.Dispose()
 
             If myFormParameterStrA.Length > 0 Then
                 TxtCodebegin.Text = myFormParameterStrA
@@ -208,6 +213,7 @@ Partial Public Class Frm_reparcode
             Dim Frm_seeklikecode As New Frm_seeklikecode
             Frm_seeklikecode.Location = New Point(129, 101)
             Frm_seeklikecode.ShowDialog(Me)
+            Frm_seeklikecode.Dispose()
 
             If myFormParameterStrA.Length > 0 Then
                 TxtCodebegin.Text = myFormParameterStrA
@@ -219,6 +225,7 @@ Partial Public Class Frm_reparcode
             Dim Frm_seekunlikecode As New Frm_seekunlikecode
             Frm_seekunlikecode.Location = New Point(129, 101)
             Frm_seekunlikecode.ShowDialog(Me)
+            Frm_seekunlikecode.Dispose()
 
             If myFormParameterStrA.Length > 0 Then
                 TxtCodebegin.Text = myFormParameterStrA
@@ -236,6 +243,7 @@ Partial Public Class Frm_reparcode
             Dim Frm_seekarcode As New Frm_seekarcode
             Frm_seekarcode.Location = New Point(129, 101)
             Frm_seekarcode.ShowDialog(Me)
+            Frm_seekarcode.Dispose()
 
             ' This follows the same rule as the start code: an empty result leaves the end box
             ' unchanged.
