@@ -280,6 +280,7 @@ Partial Public Class Frm_repcallanalysis
                 End If
                 mySqldr.Close()
             End If
+            myConn.Close()
 
         Catch ex As Exception
             ' On any failure the message is prefixed with mErrorMsg and the connection is closed.
