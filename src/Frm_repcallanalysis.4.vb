@@ -919,7 +919,7 @@ Partial Public Class Frm_repcallanalysis
                     End If
                 Next
                 myTitle = "View_callcenter"
-                myCondition = mMedia & " : " & TxtYears.Text & " " & mRank
+                myCondition = mYearmsg & " : " & TxtYears.Text & " " & mRank
             End If
             ' Same pattern as the sector range report, filtered on Problemcode.
             If RadioButton10.Checked = True Then
@@ -1202,7 +1202,7 @@ Partial Public Class Frm_repcallanalysis
                     End If
                 Next
                 myTitle = "View_callcenter"
-                myCondition = mMedia & " : " & TxtYears.Text & " " & mRank
+                myCondition = mYearmsg & " : " & TxtYears.Text & " " & mRank
             End If
             ' Same pattern as the sector range report, filtered on Contactcode.
             If RadioButton13.Checked = True Then
