@@ -48,6 +48,10 @@ Public Class Frm_repcallcenter
         SetLanguage()
         mFormtext = MyBase.Text
         Call CleckPermission()
+        If mCanopen = "N" Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+            Exit Sub
+        End If
         Call ClearText()
        
     End Sub
@@ -408,6 +412,7 @@ Public Class Frm_repcallcenter
     ''' </summary>
     Private Sub ShowData(ByVal SeekCode As String)
         If SeekCode.Length = 0 Then Exit Sub
+        If myConn IsNot Nothing Then Call myConn.Close()
         Select Case myDatabasetype
             Case DatabaseType.Access
                 myConn = New OleDbConnection
@@ -649,6 +654,7 @@ Public Class Frm_repcallcenter
                 End If
                 Call mySqldr.Close()
             End If
+            Call myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
