@@ -253,6 +253,8 @@ Public Class Frm_repcallcenterdetail
     Private Sub ShowData(ByVal SeekCode As String)
         ' An empty code leaves the fields untouched and opens no connection.
         If SeekCode.Length = 0 Then Exit Sub
+        Dim prevConn As Object = myConn
+        Dim prevCmd As Object = myCmd
         Select Case myDatabasetype
             Case 0
                 myConn = New System.Data.OleDb.OleDbConnection
@@ -389,11 +391,14 @@ Public Class Frm_repcallcenterdetail
                 End If
                 mySqldr.Close()
             End If
+            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
         End Try
+        myConn = prevConn
+        myCmd = prevCmd
     End Sub
 
     Private Sub ToolStripExit_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripExit.Click
