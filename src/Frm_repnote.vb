@@ -412,6 +412,7 @@ Public Class Frm_repnote
                     ' Fill below opens and closes that closed connection by itself. ShowData also
                     ' rewrites TxtCode1 and LabelDes, so an unknown code becomes "" and the report
                     ' then matches no person.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -711,9 +712,7 @@ Public Class Frm_repnote
                 myReport.Load(myReportFilename)
                 myReport.Compile()
 
-                myReport("ShowCondition") = _
-                Label1.Text & ": " & Txtdaybegin.DateTime.Date & "  " & Label2.Text & ": " & Txtdayend.DateTime.Date & "  " & _
-                Label4.Text & ": " & TxtCode1.Text & " - " & LabelDes.Text & " "
+                myReport("ShowCondition") = Label5.Text & ": " & TxtYears.Text & "  "
                 myReport("Companyname") = myCompanyName
                 myReport("Companytel") = myCompanyTel
                 myReport("Printname") = myUserName
