@@ -109,7 +109,7 @@ Partial Public Class Frm_repquotation
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arsectorcode")
-                    If mySqldr.Item("Arsectordes") <> "" Then LabelDes.Text = mySqldr.Item("Arsectordes") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Arsectordes")) <> "" Then LabelDes.Text = mySqldr.Item("Arsectordes") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = "" : LabelDes.Text = ""
                 End If
@@ -127,7 +127,7 @@ Partial Public Class Frm_repquotation
                     TxtCode1.Text = mySqldr.Item("Arcode")
                     ' The label shows title and name joined by a space, for example "Mr Smith". A
                     ' blank name clears the label even when a title exists.
-                    If mySqldr.Item("Arname") <> "" Then LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then LabelDes.Text = Convert.ToString(mySqldr.Item("Artitle")) & " " & mySqldr.Item("Arname") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = "" : LabelDes.Text = ""
                 End If
@@ -145,7 +145,7 @@ Partial Public Class Frm_repquotation
                     TxtCode1.Text = mySqldr.Item("Personcode")
                     ' The person description follows the same title-plus-name rule as the customer
                     ' lookup.
-                    If mySqldr.Item("Personname") <> "" Then LabelDes.Text = mySqldr.Item("Persontitle") & " " & mySqldr.Item("Personname") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Personname")) <> "" Then LabelDes.Text = Convert.ToString(mySqldr.Item("Persontitle")) & " " & mySqldr.Item("Personname") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = "" : LabelDes.Text = ""
                 End If
@@ -161,7 +161,7 @@ Partial Public Class Frm_repquotation
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Saleteam")
-                    If mySqldr.Item("Saleteamdes") <> "" Then LabelDes.Text = mySqldr.Item("Saleteamdes") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Saleteamdes")) <> "" Then LabelDes.Text = mySqldr.Item("Saleteamdes") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = "" : LabelDes.Text = ""
                 End If
