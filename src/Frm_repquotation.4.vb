@@ -813,7 +813,7 @@ Partial Public Class Frm_repquotation
                     mSQL &= " Where (Personcode='" & SqlText(myUserCode) & "' Or Policylevel='1' ) "
                     mSQL &= " And Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
                     mSQL &= " And Presalestatus='3' "
-                    mSQL &= " And Saletype='" & Mid(ComboPaystatus.Text, 1, 1) & "' "
+                    mSQL &= " And Paystatus='" & Mid(ComboPaystatus.Text, 1, 1) & "' "
                     mSQL &= " Group by  Docno,Days,Arcode,Artitle,Arname,Arsectordes,Saletype,Taxtype,Totalamount,Totalreduce,Totaltrade,Totaltax, "
                     mSQL &= " Totalall,Presalestatus"
                     mSQL &= " Order By Days,Docno  "
@@ -917,6 +917,7 @@ Partial Public Class Frm_repquotation
                                 mRowFrom = mDataTable.NewRow
                                 mRowFrom("Docno") = mySqldr.Item("Docno")
                                 mRowFrom("Days") = mySqldr.Item("Days")
+                                mRowFrom("Arcode") = mySqldr.Item("Arcode")
                                 mRowFrom("Artitle") = mySqldr.Item("Artitle")
                                 mRowFrom("Arname") = mySqldr.Item("Arname")
                                 mRowFrom("Arsectordes") = mySqldr.Item("Arsectordes")
@@ -957,6 +958,7 @@ Partial Public Class Frm_repquotation
                             mRowFrom10 = mDataTable.NewRow
                             mRowFrom10("Docno") = mySqldr.Item("Docno")
                             mRowFrom10("Days") = mySqldr.Item("Days")
+                            mRowFrom10("Arcode") = mySqldr.Item("Arcode")
                             mRowFrom10("Artitle") = mySqldr.Item("Artitle")
                             mRowFrom10("Arname") = mySqldr.Item("Arname")
                             mRowFrom10("Arsectordes") = mySqldr.Item("Arsectordes")
@@ -990,7 +992,7 @@ Partial Public Class Frm_repquotation
 
                 myReport("ShowCondition") = Label1.Text & ": " & Txtdaybegin.DateTime.Date & "  " & Label2.Text & ": " & Txtdayend.DateTime.Date & " " _
                                                             & Label3.Text & ": " & ComboPresalestatus.Text & " " _
-                                                            & Label8.Text & ": " & ComboPaystatus.Text & " "
+                                                            & Label8.Text & ": " & TxtCode1.Text & "  " & LabelDes.Text & " "
 
                 myReport("Companyname") = myCompanyName
                 myReport("Companytel") = myCompanyTel
@@ -1057,6 +1059,7 @@ Partial Public Class Frm_repquotation
                                 mRowFrom10 = mDataTable.NewRow
                                 mRowFrom10("Docno") = mySqldr.Item("Docno")
                                 mRowFrom10("Days") = mySqldr.Item("Days")
+                                mRowFrom10("Arcode") = mySqldr.Item("Arcode")
                                 mRowFrom10("Artitle") = mySqldr.Item("Artitle")
                                 mRowFrom10("Arname") = mySqldr.Item("Arname")
                                 mRowFrom10("Arsectordes") = mySqldr.Item("Arsectordes")
@@ -1097,6 +1100,7 @@ Partial Public Class Frm_repquotation
                             mRowFrom10 = mDataTable.NewRow
                             mRowFrom10("Docno") = mySqldr.Item("Docno")
                             mRowFrom10("Days") = mySqldr.Item("Days")
+                            mRowFrom10("Arcode") = mySqldr.Item("Arcode")
                             mRowFrom10("Artitle") = mySqldr.Item("Artitle")
                             mRowFrom10("Arname") = mySqldr.Item("Arname")
                             mRowFrom10("Arsectordes") = mySqldr.Item("Arsectordes")
