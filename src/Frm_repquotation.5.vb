@@ -591,6 +591,7 @@ Partial Public Class Frm_repquotation
         ' ShowDialog blocks until the lookup form closes, so ShowData1 runs only after the dialog
         ' has finished.
         rr.ShowDialog(Me)
+        rr.Dispose()
         ShowData1(myFormParameterStrA)
         Exit Sub
       End If
