@@ -214,6 +214,7 @@ Public Class Frm_repquotationdetail
 
         ' An empty code opens no connection and changes neither TxtCode1 nor LabelDes.
         If SeekCode.Length = 0 Then Exit Sub
+        If myConn IsNot Nothing Then myConn.Close()
         ' A myDatabasetype of 0, 1 or 2 picks OleDb, SQL Server or MySQL. Every call replaces the
         ' shared myConn and myCmd with new objects.
         Select Case myDatabasetype
