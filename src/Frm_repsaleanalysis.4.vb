@@ -435,7 +435,7 @@ Partial Public Class Frm_repsaleanalysis
             myReport("Companyname") = myCompanyName
             myReport("Companytel") = myCompanyTel
             myReport("Printname") = myUserName
-            myReport("Showtitle") = RadioButton1.Text
+            myReport("Showtitle") = RadioButton3.Text
             myReport.RegData(myDs)
             If mChkprintdata = "P" Then
                myReport.Show()
@@ -804,7 +804,7 @@ Partial Public Class Frm_repsaleanalysis
             myReport("Companyname") = myCompanyName
             myReport("Companytel") = myCompanyTel
             myReport("Printname") = myUserName
-            myReport("Showtitle") = RadioButton1.Text
+            myReport("Showtitle") = RadioButton6.Text
             myReport.RegData(myDs)
             If mChkprintdata = "P" Then
                myReport.Show()
@@ -1388,7 +1388,7 @@ Partial Public Class Frm_repsaleanalysis
                      myDayfromdate = DateTime.DaysInMonth(CDate(mDays).Year, CDate(mDays).Month) - CDate(mDays).Day + myNow.Day
                      myMonthfromdate = myMonthfromdate - 1
                      If myMonthfromdate < 0 Then
-                        myMonthfromdate = 0
+                        myMonthfromdate = 11
                      End If
                   End If
 
@@ -1451,7 +1451,7 @@ Partial Public Class Frm_repsaleanalysis
             myReport("Companyname") = myCompanyName
             myReport("Companytel") = myCompanyTel
             myReport("Printname") = myUserName
-            myReport("Showtitle") = RadioButton1.Text
+            myReport("Showtitle") = RadioButton11.Text
             myReport.RegData(myDs)
             If mChkprintdata = "P" Then
                myReport.Show()
@@ -1501,7 +1501,7 @@ Partial Public Class Frm_repsaleanalysis
             myReport("Companyname") = myCompanyName
             myReport("Companytel") = myCompanyTel
             myReport("Printname") = myUserName
-            myReport("Showtitle") = RadioButton1.Text
+            myReport("Showtitle") = RadioButton12.Text
             myReport.RegData(myDs)
             If mChkprintdata = "P" Then
                myReport.Show()
