@@ -306,7 +306,7 @@ Public Class Frm_repservicecard
                 mSql2 &= " Where Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
                 mSql2 &= " Order By Days,Docno "
                 mTablename = "Servicecardhead"
-                mShowcondition = LbBegindays.Text & " : " & Txtdaybegin.Text & " " & LbTodays.Text & " : " & Txtdayend.Text & " " & LbStatus.Text & " : " & ComboStatus.Text
+                mShowcondition = LbBegindays.Text & " : " & Txtdaybegin.Text & " " & LbTodays.Text & " : " & Txtdayend.Text
             End If
             If RadioButton2.Checked = True Then
                 '--เลือกชื่อแฟ้มรายงาน
