@@ -907,10 +907,9 @@ Public Class Frm_reptaskanalysis
 
                 mSql = "Select Count(Docno) As Docnos From Taskhead "
                 mSql = mSql & " Where  Year(Dateupdate) =" & mYear & "  "
-                ' The department is matched as a substring, so any department whose name contains
-                ' the combo text is counted. With empty combo text the pattern is "%%", which
-                ' matches every non-null department.
-                mSql = mSql & " And Taskdepartment Like " & SqlValue("%" & ComboTaskdepartment.Text & "%") & " "
+                ' The department is matched by its whole name, so other departments whose names
+                ' contain the combo text are not counted.
+                mSql = mSql & " And Taskdepartment = " & SqlValue(ComboTaskdepartment.Text) & " "
 
                 SeekDr = myCmd
                 SeekDr.CommandType = CommandType.Text
@@ -956,7 +955,7 @@ Public Class Frm_reptaskanalysis
                     mSql = "Select Count(Docno) As Docnos  "
                     mSql = mSql & " From Taskhead  Where Taskstatus='" & I & "' "
                     mSql = mSql & " And Year(Dateupdate) =" & mYear & "  "
-                    mSql = mSql & " And Taskdepartment Like " & SqlValue("%" & ComboTaskdepartment.Text & "%") & " "
+                    mSql = mSql & " And Taskdepartment = " & SqlValue(ComboTaskdepartment.Text) & " "
 
                     SeekDr = myCmd
                     SeekDr.CommandType = CommandType.Text
@@ -1261,6 +1260,7 @@ Public Class Frm_reptaskanalysis
         Label5.Visible = False
 
         TxtCode1.Text = ""
+        LabelDes.Text = ""
         TxtCode1.Visible = True
         BtnSeek1.Visible = True
         ComboTaskdepartment.Visible = False
@@ -1282,6 +1282,7 @@ Public Class Frm_reptaskanalysis
         Label5.Visible = False
 
         TxtCode1.Text = ""
+        LabelDes.Text = ""
         TxtCode1.Visible = True
         BtnSeek1.Visible = True
         ComboTaskdepartment.Visible = False
@@ -1330,6 +1331,7 @@ Public Class Frm_reptaskanalysis
         Label5.Visible = True
 
         TxtCode1.Text = ""
+        LabelDes.Text = ""
         TxtCode1.Visible = True
         BtnSeek1.Visible = True
         ComboTaskdepartment.Visible = False
