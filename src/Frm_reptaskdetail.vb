@@ -524,6 +524,7 @@ Public Class Frm_reptaskdetail
                     ' new connection that it leaves closed, and Fill below opens and closes that
                     ' connection itself. It refreshes LabelDes for the heading and blanks TxtCode1
                     ' when the code is not found, so the filter then uses an empty code.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -584,6 +585,7 @@ Public Class Frm_reptaskdetail
                 Else
                     ' ShowData must run before this branch queues its parameters, since it empties
                     ' the queue.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -644,6 +646,7 @@ Public Class Frm_reptaskdetail
                 Else
                     ' ShowData must run before this branch queues its parameters, since it empties
                     ' the queue.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -765,6 +768,7 @@ Public Class Frm_reptaskdetail
                 Else
                     ' ShowData must run before this branch queues its parameters, since it empties
                     ' the queue.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
