@@ -183,6 +183,7 @@ Public Class Frm_reptrack
                 End If
                 If mCanopen = "N" Then
                     myConn.Close()
+                    Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                 End If
             End If
             myConn.Close()
