@@ -223,7 +223,7 @@ Public Class Frm_seekproblemcode
             If mySqldr.HasRows = True Then
                 ' The five solution columns are joined with CR LF, one step per line.
                 TxtProblemsol.Text = mySqldr.Item("Problemsol1") & Chr(13) & Chr(10) & mySqldr.Item("Problemsol2") & Chr(13) & Chr(10) & mySqldr.Item("Problemsol3") & Chr(13) & Chr(10) & mySqldr.Item("Problemsol4") & Chr(13) & Chr(10) & mySqldr.Item("Problemsol5")
-                TxtProblemfile.Text = mySqldr.Item("Problemfile")
+                TxtProblemfile.Text = mySqldr.Item("Problemfile").ToString()
             Else
                 TxtProblemsol.Text = ""
                 TxtProblemfile.Text = ""
