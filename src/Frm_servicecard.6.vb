@@ -120,7 +120,7 @@ Partial Public Class Frm_servicecard
         Catch ex As Exception
             exError = ex
             MessageBox.Show(mErrorMsg & exError.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
         Finally
             myConn.Close()
@@ -242,6 +242,7 @@ Partial Public Class Frm_servicecard
                 TxtArweb.Text = mySqldr.Item("Arweb")
             End If
             mySqldr.Close()
+            myConn.Close()
         Catch ex As Exception
             exError = ex
             MessageBox.Show(mErrorMsg & exError.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
