@@ -66,6 +66,7 @@ Partial Public Class Frm_servicecard
                 GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Personnameservice"), myModule.mySqldr.Item("Personname"))
             End If
             myModule.mySqldr.Close()
+            myModule.myConn.Close()
         Catch ex As Exception
             ' The mErrorMsg prefix comes before the provider's message, and the connection is
             ' closed before returning.
