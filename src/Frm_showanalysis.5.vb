@@ -118,7 +118,7 @@ Partial Public Class Frm_showanalysis
                 ' no product row exists.
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
-                    strstdes = mySqldr.Item("Stdes")
+                    strstdes = mySqldr.Item("Stdes").ToString
                 Else
                     strstdes = ""
                 End If
@@ -141,7 +141,7 @@ Partial Public Class Frm_showanalysis
                     mySqldr.Read()
                     If mySqldr.HasRows = True Then
                         ' Products whose total quantity is not above zero are not charted.
-                        If mySqldr.Item("Quans") > 0 Then
+                        If Not IsDBNull(mySqldr.Item("Quans")) AndAlso mySqldr.Item("Quans") > 0 Then
                             Dim myrow As DataRow
                             myrow = myDataTable.NewRow()
                             myrow("ShowStcode") = strstcode
