@@ -98,7 +98,7 @@ Partial Public Class Frm_showanalysis
                 ' Rows come sorted by count descending, so only the ten most frequent codes are
                 ' taken, and mSum is their total.
                 If mCount <= 10 Then
-                    If mySqldr("Contactcode") <> "" Then
+                    If Not IsDBNull(mySqldr("Contactcode")) AndAlso mySqldr("Contactcode") <> "" Then
                         mSum = mSum + mySqldr("Docnos")
                         mCode(n) = mySqldr("Contactcode")
                     End If
