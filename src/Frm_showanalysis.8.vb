@@ -266,6 +266,8 @@ Partial Public Class Frm_showanalysis
             End If
             ' With no calls this year the method returns here, and the chart gets no points.
             If mDocnos = 0 Then
+                mySqldr.Close()
+                myConn.Close()
                 Exit Sub
             End If
 
