@@ -63,7 +63,7 @@ Partial Public Class Frm_showanalysis
                     newRow("Arsectorcode") = mySqldr.Item("Arsectorcode")
                     ' A blank sector description is shown as mUnspecified, so the point still gets
                     ' a label.
-                    If Trim(mySqldr.Item("Arsectordes")).Length > 0 Then
+                    If Not IsDBNull(mySqldr.Item("Arsectordes")) AndAlso Trim(mySqldr.Item("Arsectordes")).Length > 0 Then
                         newRow("Arsectordes") = mySqldr.Item("Arsectordes")
                     Else
                         newRow("Arsectordes") = mUnspecified
