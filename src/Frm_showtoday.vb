@@ -42,6 +42,11 @@ Public Class Frm_showtoday
         ' This is read after SetLanguage, so it holds whatever caption the language file left.
         mFormtext = Me.Text
         CleckPermission()
+        If mCanopen = "N" Then
+            Cursor.Current = Cursors.Default
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+            Exit Sub
+        End If
 
         ' Now.Date has a midnight time. VB drops a midnight time when converting a Date to String,
         ' so only the date shows.
@@ -113,7 +118,7 @@ Public Class Frm_showtoday
             SendKeys.SendWait("+{Tab}")
         End If
 
-        If e.KeyCode = Keys.F5 Then OpenFastData()
+        If e.KeyCode = Keys.F5 And mCanadd <> "N" Then OpenFastData()
         If e.KeyCode = Keys.F9 Then Me.Close()
 
         If e.Control And e.KeyCode = Keys.L Then
@@ -181,8 +186,8 @@ Public Class Frm_showtoday
                 ' ToUpper makes a stored "n" act the same as "N".
                 mCanopen = mySqldr.Item("Canopen").ToString.ToUpper
                 mCanadd = mySqldr.Item("Canadd").ToString.ToUpper
-                ' Canadd "N" only disables the quick-data button. The counts below run whatever
-                ' Canopen holds.
+                ' Canadd "N" disables the quick-data button. Canopen "N" makes the load close the
+                ' form before the counts run.
                 If mCanadd = "N" Then ToolStripFast.Enabled = False
 
                 If mCanopen = "N" Then myConn.Close()
