@@ -134,6 +134,8 @@ Partial Public Class Frm_task
                     TxtArcontacttitle.Text = mySqldr.Item("Arcontacttitle")
                     TxtArcontactname.Text = mySqldr.Item("Arcontactname")
                 Else
+                    mySqldr.Close()
+                    myConn.Close()
                     Exit Sub
                 End If
                 mySqldr.Close()
