@@ -118,6 +118,8 @@ Partial Public Class Frm_task
                     TxtArmail.Text = mySqldr.Item("Armail")
                     TxtArweb.Text = mySqldr.Item("Arweb")
                 Else
+                    mySqldr.Close()
+                    myConn.Close()
                     Exit Sub
                 End If
                 mySqldr.Close()
