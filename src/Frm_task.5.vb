@@ -93,6 +93,17 @@ Partial Public Class Frm_task
 
             If myRunDoc = "Y" Then
                 If mChkrundoc = "Y" Then
+                    ' The counter is incremented before it is read, so the row stays locked by this
+                    ' transaction and a second save waits for it.
+                    sqlStr = "Update Docno Set Taskdocrun=Taskdocrun+1"
+                    With myCmd
+                        .CommandType = CommandType.Text
+                        .CommandText = sqlStr
+                        .Connection = myConn
+                        .Transaction = myTr
+                        .Parameters.Clear()
+                        .ExecuteNonQuery()
+                    End With
                     sqlStr = "Select * From Docno"
                     With myCmd
                         .CommandType = CommandType.Text
@@ -103,13 +114,27 @@ Partial Public Class Frm_task
                         mySqldr = .ExecuteReader
                     End With
                     mySqldr.Read()
-                    ' Takes the next document number. For example, if Taskdocrun is 41, the text
-                    ' becomes Taskdocref & RunDigit(42) and 42 is stored back.
+                    ' Takes the next document number. For example, if Taskdocrun was 41, the text
+                    ' becomes Taskdocref & RunDigit(42) and 42 is stored back. Numbers already used
+                    ' in Taskhead are skipped.
                     If mySqldr.HasRows = True Then
-                        TxtDocno.Text = mySqldr.Item("Taskdocref") & RunDigit(mySqldr.Item("Taskdocrun") + 1)
+                        Dim m_sDocref As String = "" & mySqldr.Item("Taskdocref")
                         Dim m_nDocrun As Integer = mySqldr.Item("Taskdocrun")
-                        m_nDocrun += 1
                         mySqldr.Close()
+                        Do
+                            sqlStr = "Select Count(*) From Taskhead Where Docno=@Docno"
+                            With myCmd
+                                .CommandType = CommandType.Text
+                                .CommandText = sqlStr
+                                .Connection = myConn
+                                .Transaction = myTr
+                                .Parameters.Clear()
+                                .Parameters.AddWithValue("@Docno", m_sDocref & RunDigit(m_nDocrun))
+                                If CInt(.ExecuteScalar()) = 0 Then Exit Do
+                            End With
+                            m_nDocrun += 1
+                        Loop
+                        TxtDocno.Text = m_sDocref & RunDigit(m_nDocrun)
                         ' Only the first row is read. The Update has no Where clause, so every row
                         ' in Docno receives the new counter.
                         sqlStr = "Update Docno Set Taskdocrun=" & m_nDocrun & ""
