@@ -130,9 +130,8 @@ Partial Public Class Frm_task
                     ' MySQL allow only one open reader per connection.
                     mySqldr.Close()
 
-                    ' This query has no Order By, so rows come in whatever order the database
-                    ' returns. The other branch sorts them by Taskitem.
-                    mq = "Select * From Taskdetail Where Docno=" & pDocno
+                    ' Steps are ordered by Taskitem, the same as in the other branch.
+                    mq = "Select * From Taskdetail Where Docno=" & pDocno & " Order By Taskitem "
                     Select Case myDatabasetype
                         Case 0 : myAdapter = New OleDb.OleDbDataAdapter
                             myAdapter.SelectCommand = New OleDb.OleDbCommand(mq, myConn)
