@@ -345,6 +345,8 @@ Partial Public Class Frm_task
                 Else
                     ' No task visible to this user matches the reference, so the form keeps its
                     ' current contents.
+                    mySqldr.Close()
+                    myConn.Close()
                     Exit Sub
                 End If
                 mySqldr.Close()
