@@ -268,9 +268,8 @@ Partial Public Class Frm_task
     Private Sub RepositoryItemButtonEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        ' The dialog result is not checked; the code tests FileName instead.
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        ' The dialog must return OK and FileName must not be empty.
+        If OpenFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' The description defaults to the full file name only when it is empty. Len of Nothing
             ' is 0, so a null cell counts as empty. The path is always overwritten.
             If Len(GridViewFile.GetFocusedRowCellValue("Taskfiledes")) = 0 Then GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfiledes"), OpenFileDialog.FileName)
