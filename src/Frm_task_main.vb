@@ -231,8 +231,8 @@ Partial Public Class Frm_task
             GridViewFile.MoveFirst()
             For i = 0 To GridViewFile.RowCount - 1
                 ' A file row is kept if either its description or its path is filled in.
-                If GridViewFile.GetFocusedRowCellValue("Taskfiledes") <> "" Or _
-                  GridViewFile.GetFocusedRowCellValue("Taskfilepath") <> "" Then
+                If Convert.ToString(GridViewFile.GetFocusedRowCellValue("Taskfiledes")) <> "" Or _
+                  Convert.ToString(GridViewFile.GetFocusedRowCellValue("Taskfilepath")) <> "" Then
                     mSQL = "Insert Into Taskfile(Docno,Taskfileitem,Taskfiledes,Taskfilepath)"
                     mSQL = mSQL + " Values (" + BindValue(TxtDocno.Text) + ","
                     mSQL = mSQL & "" & BindValue(GridViewFile.GetFocusedRowCellValue("Taskfileitem")) & ","
