@@ -54,7 +54,7 @@ Partial Public Class Frm_track
         ' row.
         GridViewDetail.MoveFirst()
         For I = 0 To Me.GridViewDetail.RowCount - 1
-            If Trim(GridViewDetail.GetFocusedRowCellValue("Part")).Length > 0 Then
+            If Trim("" & GridViewDetail.GetFocusedRowCellValue("Part")).Length > 0 Then
                 mPart = "Y"
             End If
             GridViewDetail.MoveNext()
@@ -167,7 +167,7 @@ Partial Public Class Frm_track
             GridViewDetail.MoveFirst()
             ' Add data detail ****
             For I = 0 To Me.GridViewDetail.RowCount - 1
-                If Trim(GridViewDetail.GetFocusedRowCellValue("Part")).Length > 0 Then
+                If Trim("" & GridViewDetail.GetFocusedRowCellValue("Part")).Length > 0 Then
                     myCmd.Parameters.Clear()
                     mySqlstr = "Insert Into Trackdetail(Refdoc,Item,Trackday,Tracktime,Part,Nextday)"
                     mySqlstr = mySqlstr & " Values (" & AddParam(TxtRefdoc.Text) & ","
