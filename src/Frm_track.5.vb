@@ -37,7 +37,7 @@ Partial Public Class Frm_track
         '***************************************************
         If mCanedit = "N" Then Exit Sub
         '***************************************************
-        If Trim(ComboTrackstatus.Text) = "N" Then
+        If Mid(ComboTrackstatus.Text, 1, 1) = "N" Then
             ' A status of N only accepts opportunities above zero when the track code is 01.
             If Trim(TxtTrackcode.Text) <> "01" Then
                 If TxtOpportunities.Value > 0 Then
@@ -74,7 +74,7 @@ Partial Public Class Frm_track
         ' at a time. At least one row must have a Part for the save to go ahead.
         GridViewDetail.MoveFirst()
         For i = 0 To GridViewDetail.RowCount - 1
-            If Trim(GridViewDetail.GetFocusedRowCellValue("Part")).Length > 0 Then
+            If Trim(SqlText(GridViewDetail.GetFocusedRowCellValue("Part"))).Length > 0 Then
                 myDatagrid = "Y"
             End If
             GridViewDetail.MoveNext()
@@ -189,7 +189,7 @@ Partial Public Class Frm_track
             End With
             GridViewDetail.MoveFirst()
             For j = 0 To GridViewDetail.RowCount - 1
-                If Trim(GridViewDetail.GetFocusedRowCellValue("Part")).Length > 0 Then
+                If Trim(SqlText(GridViewDetail.GetFocusedRowCellValue("Part"))).Length > 0 Then
                     '***************************************
                     '** Insert detail
                     '***************************************
