@@ -198,14 +198,15 @@ Partial Public Class Frm_track
             End With
 
             mySqldr.Read()
+            Dim mHasRows As Boolean = mySqldr.HasRows
+            mySqldr.Close()
+            myConn.Close()
             ' With no matching header row, the call-centre record is shown instead.
-            If mySqldr.HasRows = True Then
+            If mHasRows = True Then
                 ShowTrack(TxtRefdoc.Text)
             Else
                 ShowCallcenter(TxtRefdoc.Text)
             End If
-            mySqldr.Close()
-            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
