@@ -266,7 +266,7 @@ Partial Public Class Frm_arcode
             ' runs on the same connection, because the connection allows only one open reader.
             mySqldr.Read()
 
-            ' When no head is found, both grids keep the data of the previously shown customer.
+            ' When no head is found, both grids are emptied.
             If mySqldr.HasRows = True Then
                 mySqldr.Close()
                 Select Case myDatabasetype
@@ -308,6 +308,10 @@ Partial Public Class Frm_arcode
 
                 GridControlCallcenterDetail.DataSource = dsGrid.Tables("Callcenterdetail")
 
+            Else
+                mySqldr.Close()
+                GridControlCallcenter.DataSource = Nothing
+                GridControlCallcenterDetail.DataSource = Nothing
             End If
 
         Catch ex As Exception
