@@ -154,7 +154,7 @@ Partial Public Class Frm_note
                 mySqldr.Close()
             End If
         Catch ex As Exception
-            ' On error mChkPolicy keeps whatever value it held before this call.
+            mChkPolicy = False
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
         End Try

@@ -203,7 +203,7 @@ Partial Public Class Frm_quotation
 
     ''' <summary>
     ''' Sets mChkPolicy to say whether the current user may work on the quotation in TxtDocno. If a
-    ''' query throws, mChkPolicy keeps its previous value.
+    ''' query throws, mChkPolicy is False.
     ''' </summary>
     Private Sub ChkPolicy()
 
@@ -279,6 +279,7 @@ Partial Public Class Frm_quotation
             End If
 
         Catch ex As Exception
+            mChkPolicy = False
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             myConn.Close()

@@ -238,8 +238,7 @@ Partial Public Class Frm_task
             End If
 
         Catch ex As Exception
-            ' On failure mChkPolicy is not assigned, so it keeps whatever value it had before this
-            ' call.
+            mChkPolicy = False
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             myConn.Close()
