@@ -160,7 +160,7 @@ Partial Public Class Frm_arappoint
             ' first row and moves one row each pass. Rows with blank detail text are skipped.
             GridViewDetail.MoveFirst()
             For I = 0 To GridViewDetail.RowCount - 1
-                If Trim(GridViewDetail.GetFocusedRowCellValue("Appointdetail")).Length > 0 Then
+                If Trim(EscapeSqlValue(GridViewDetail.GetFocusedRowCellValue("Appointdetail"))).Length > 0 Then
                     mySql = "Insert Into Arappointdetail(Docno,AppointItem,Appointdetail)"
                     mySql = mySql & " Values ('" & EscapeSqlValue(TxtDocno.Text) & "',"
                     mySql = mySql & "" & SqlNumberValue(GridViewDetail.GetFocusedRowCellValue("AppointItem")) & ","
@@ -179,7 +179,7 @@ Partial Public Class Frm_arappoint
 
             GridViewPolicy.MoveFirst()
             For I = 0 To GridViewPolicy.RowCount - 1
-                If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
+                If EscapeSqlValue(GridViewPolicy.GetFocusedRowCellValue("Personcode")) <> "" Then
                     mySql = "Insert Into Arappointpolicy(Docno,Personcode,Personname)"
                     mySql = mySql & " Values ('" & EscapeSqlValue(TxtDocno.Text) & "',"
                     mySql = mySql & "'" & EscapeSqlValue(GridViewPolicy.GetFocusedRowCellValue("Personcode")) & "',"
@@ -201,7 +201,7 @@ Partial Public Class Frm_arappoint
             GridViewFile.MoveFirst()
             For I = 0 To GridViewFile.RowCount - 1
                 ' A file row is kept when it has either a description or a path.
-                If GridViewFile.GetFocusedRowCellValue("Attnfiledes") <> "" Or GridViewFile.GetFocusedRowCellValue("Attnfilepath") <> "" Then
+                If EscapeSqlValue(GridViewFile.GetFocusedRowCellValue("Attnfiledes")) <> "" Or EscapeSqlValue(GridViewFile.GetFocusedRowCellValue("Attnfilepath")) <> "" Then
                     mySql = "Insert Into Arappointfile(Docno,Attnfileitem,Attnfiledes,Attnfilepath)"
                     mySql = mySql & " Values ('" & EscapeSqlValue(TxtDocno.Text) & "',"
                     mySql = mySql & "" & SqlNumberValue(GridViewFile.GetFocusedRowCellValue("Attnfileitem")) & ","
@@ -210,7 +210,7 @@ Partial Public Class Frm_arappoint
                         ' MySQL reads a backslash in a string literal as an escape, so each one is
                         ' doubled before the quotes are doubled. Otherwise a path like C:\new
                         ' would be stored with a control character.
-                        myPath = Replace(GridViewFile.GetFocusedRowCellValue("Attnfilepath"), "\", "\\")
+                        myPath = Replace(Convert.ToString(GridViewFile.GetFocusedRowCellValue("Attnfilepath")), "\", "\\")
                         mySql = mySql & "'" & Replace(myPath, "'", "''") & "')"
                     Else
                         mySql = mySql & "'" & EscapeSqlValue(GridViewFile.GetFocusedRowCellValue("Attnfilepath")) & "')"
