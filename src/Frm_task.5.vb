@@ -234,7 +234,7 @@ Partial Public Class Frm_task
             GridViewDetail.MoveFirst()
             Dim I As Integer
             For I = 0 To GridViewDetail.RowCount - 1
-                If GridViewDetail.GetFocusedRowCellValue("Taskdes") <> "" Then
+                If Convert.ToString(GridViewDetail.GetFocusedRowCellValue("Taskdes")) <> "" Then
                     sqlStr = "Insert Into Taskdetail(Docno,Taskitem,Taskdes)"
                     sqlStr = sqlStr & " Values (@Docno,"
                     sqlStr = sqlStr & "@Taskitem,"
@@ -259,7 +259,7 @@ Partial Public Class Frm_task
 
             GridViewPolicy.MoveFirst()
             For I = 0 To GridViewPolicy.RowCount - 1
-                If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
+                If Convert.ToString(GridViewPolicy.GetFocusedRowCellValue("Personcode")) <> "" Then
                     sqlStr = "Insert Into Taskpolicy(Docno,Personcode,Personname)"
                     sqlStr = sqlStr & " Values (@Docno,"
                     sqlStr = sqlStr & "@Personcode,"
@@ -283,7 +283,7 @@ Partial Public Class Frm_task
             GridViewFile.MoveFirst()
             For I = 0 To GridViewFile.RowCount - 1
                 ' A file row is saved when it has either a description or a path.
-                If GridViewFile.GetFocusedRowCellValue("Taskfiledes") <> "" Or GridViewFile.GetFocusedRowCellValue("Taskfilepath") <> "" Then
+                If Convert.ToString(GridViewFile.GetFocusedRowCellValue("Taskfiledes")) <> "" Or Convert.ToString(GridViewFile.GetFocusedRowCellValue("Taskfilepath")) <> "" Then
                     sqlStr = "Insert Into Taskfile(Docno,Taskfileitem,Taskfiledes,Taskfilepath)"
                     sqlStr = sqlStr & " Values (@Docno,"
                     sqlStr = sqlStr & "@Taskfileitem,"

@@ -167,7 +167,7 @@ Partial Public Class Frm_task
             GridViewDetail.MoveFirst()
             For i = 0 To GridViewDetail.RowCount - 1
                 ' Rows with an empty description are dropped rather than saved blank.
-                If GridViewDetail.GetFocusedRowCellValue("Taskdes") <> "" Then
+                If Convert.ToString(GridViewDetail.GetFocusedRowCellValue("Taskdes")) <> "" Then
                     mSQL = "Insert Into Taskdetail(Docno,Taskitem,Taskdes)"
                     mSQL = mSQL + " Values (" + BindValue(TxtDocno.Text) + ","
                     mSQL = mSQL & "" & BindValue(GridViewDetail.GetFocusedRowCellValue("Taskitem")) & ","
@@ -199,7 +199,7 @@ Partial Public Class Frm_task
             GridViewPolicy.MoveFirst()
             For i = 0 To GridViewPolicy.RowCount - 1
                 ' A person row is saved only when it has a Personcode.
-                If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
+                If Convert.ToString(GridViewPolicy.GetFocusedRowCellValue("Personcode")) <> "" Then
                     mSQL = "Insert Into Taskpolicy(Docno,Personcode,Personname)"
                     mSQL = mSQL + " Values (" + BindValue(TxtDocno.Text) + ","
                     mSQL = mSQL & "" & BindValue(Convert.ToString(GridViewPolicy.GetFocusedRowCellValue("Personcode"))) & ","
