@@ -216,8 +216,8 @@ Partial Public Class Frm_servicecard
 
             'Begin Transaction
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
-            ' The log row is written inside the transaction and committed only after Show or
-            ' Design returns without error. On an exception there is no commit.
+            ' The log row is written inside the transaction and committed before Show or
+            ' Design opens, so no lock is held while the window is open.
             If mChkprintdata = "P" Then
                 Select Case myDatabasetype
                     Case 0
@@ -227,6 +227,7 @@ Partial Public Class Frm_servicecard
                     Case 2
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 report.Show()
             Else
                 Select Case myDatabasetype
@@ -238,9 +239,9 @@ Partial Public Class Frm_servicecard
                     Case 2
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 report.Design()
             End If
-            myTr.Commit()
             myConn.Close()
 
         Catch ex As Exception

@@ -76,9 +76,8 @@ Partial Public Class Frm_task
             ReportDoc("Companyname") = myCompanyName
             ReportDoc("Printname") = myUserName
             ReportDoc.RegData(myDataSet)
-            ' The log row is written inside this transaction and committed only after Show or
-            ' Design returns. Any exception before Commit leaves it uncommitted, and the
-            ' connection is then closed without committing.
+            ' The log row is written inside this transaction and committed before Show or
+            ' Design opens, so no lock is held while the window is open.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             ' Log action code is "P" for a print and "S" for opening the designer.
             If mChkprintdata = "P" Then
@@ -87,6 +86,7 @@ Partial Public Class Frm_task
                     Case 1 : SaveLogSQLServer(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                     Case 2 : SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 ReportDoc.Show()
             Else
                 Select Case myDatabasetype
@@ -94,9 +94,9 @@ Partial Public Class Frm_task
                     Case 1 : SaveLogSQLServer(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                     Case 2 : SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 ReportDoc.Design()
             End If
-            myTr.Commit()
             myConn.Close()
 
         Catch ex As Exception

@@ -168,8 +168,8 @@ Partial Public Class Frm_track
             myRep("Printname") = myUserName
             myRep.RegData(mydataset)
 
-            ' The log entry is written inside this transaction and committed only after Show or
-            ' Design returns, so an exception from the report skips the commit.
+            ' The log entry is written inside this transaction and committed before Show or
+            ' Design opens, so no lock is held while the window is open.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             If mChkprintdata = "P" Then
                 Select Case myDatabasetype
@@ -180,6 +180,7 @@ Partial Public Class Frm_track
                     Case 2
                         SaveLogMySQL(Me.Text, Me.Name, TxtRefdoc.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 myRep.Show()
             Else
                 Select Case myDatabasetype
@@ -190,9 +191,9 @@ Partial Public Class Frm_track
                     Case 2
                         SaveLogMySQL(Me.Text, Me.Name, TxtRefdoc.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 myRep.Design()
             End If
-            myTr.Commit()
             myConn.Close()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
