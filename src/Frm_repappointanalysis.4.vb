@@ -266,6 +266,7 @@ Partial Public Class Frm_repappointanalysis
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 myChk = 0
@@ -371,6 +372,7 @@ Partial Public Class Frm_repappointanalysis
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 myChk = 0
@@ -720,6 +722,7 @@ Partial Public Class Frm_repappointanalysis
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 myChk = 0
@@ -823,6 +826,7 @@ Partial Public Class Frm_repappointanalysis
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 myChk = 0

@@ -278,6 +278,7 @@ Partial Public Class Frm_reptask
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -408,6 +409,7 @@ Partial Public Class Frm_reptask
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -475,6 +477,7 @@ Partial Public Class Frm_reptask
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -742,6 +745,7 @@ Partial Public Class Frm_reptask
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
