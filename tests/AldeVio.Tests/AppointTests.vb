@@ -71,8 +71,13 @@ Public Class AppointTests
                    f = Child(Of Frm_arappoint)(xMain)
                    Assert.Equal("00001", f.TxtDocno.Text)
                    f.TxtSubject.Text = "Demo and contract"
+                   ' A file row with a description but no path (a null cell) is saved too.
+                   f.GridViewFile.AddNewRow()
+                   f.GridViewFile.SetFocusedRowCellValue(f.GridViewFile.Columns("Attnfileitem"), 1)
+                   f.GridViewFile.SetFocusedRowCellValue(f.GridViewFile.Columns("Attnfiledes"), "Contract")
                    Press(f, Keys.F2)
                    Assert.Equal("Demo and contract", Rows("Select Subject From Arappointhead").Rows(0)(0))
+                   Assert.Equal({"Contract", ""}, Rows("Select Attnfiledes,Attnfilepath From Arappointfile Where Docno='00001'").Rows(0).ItemArray)
                    Assert.Equal(1, Rows("Select * From Arappointdetail").Rows.Count)
                    Assert.Equal({"A", "E"}, Rows("Select Eventdata From Programlog Where Refdoc='00001' Order By Item").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
                Finally
