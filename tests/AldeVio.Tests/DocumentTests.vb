@@ -142,6 +142,12 @@ Public Class DocumentTests
                    Dim xReport As StiReport = Preview()
                    Assert.EndsWith("Rep_task.mrt", xReport.ReportFile)
                    Assert.Equal(1, TableRows(xReport, "View_task"))
+                   ' A file row with a description but no path (a null cell) is saved by the edit.
+                   f.GridViewFile.AddNewRow()
+                   f.GridViewFile.SetFocusedRowCellValue(f.GridViewFile.Columns("Taskfileitem"), 1)
+                   f.GridViewFile.SetFocusedRowCellValue(f.GridViewFile.Columns("Taskfiledes"), "Floor plan")
+                   Press(f, Keys.F2)
+                   Assert.Equal("Floor plan|", Row("Select Concat(Taskfiledes,'|',Taskfilepath) From Taskfile Where Docno='00001'"))
                Finally
                    xMain.Close()
                End Try
