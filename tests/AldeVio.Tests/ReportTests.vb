@@ -78,6 +78,9 @@ Public Class ReportTests
                    Assert.Equal("CC1", Cells(Print(xMain, xMain.mnuRepcallcenterdetail, "RadioButton1"), 0))
                    Assert.Equal("TR1", Cells(Print(xMain, xMain.mnuReptrack, "RadioButton1"), 0))
                    Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappoint, "RadioButton3", "AR1"), 0))
+                   ' The person's appointments of other days stay out of the day's range.
+                   Exec("Insert Into Arappointpolicy(Docno,Personcode) Values ('AP1','admin'),('AP2','admin')")
+                   Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappoint, "RadioButton6", "admin"), 0))
                    Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappointdetail, "RadioButton1"), 0))
                    Assert.Equal("Q1;Q3", Cells(Print(xMain, xMain.mnuRepquotation, "RadioButton1"), 0))
                    Assert.Equal("Q1", Cells(Print(xMain, xMain.mnuRepquotationdetail, "RadioButton2", "ST1"), 0))
