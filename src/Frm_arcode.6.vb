@@ -136,19 +136,19 @@ Partial Public Class Frm_arcode
                     Sql = "  INSERT INTO Arhistory ( HistorylinkID , Arcode , Sex , Marrystatus , ChildNo , Education , Incomepermonth , Nationality , "
                     Sql &= " Origin , Relegation , Occupation , IDCardNo , VisaNo , Hobby )  "
                     Sql &= " Values (" & LoopConV & ","
-                    Sql &= "'" & TxtArcode.Text & "',"
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Sex") & "',"
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Marrystatus") & "',"
+                    Sql &= "'" & SqlText(TxtArcode.Text) & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("Sex")) & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("Marrystatus")) & "',"
                     Sql &= "" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("ChildNo") & ","
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Education") & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("Education")) & "',"
                     Sql &= "" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Incomepermonth") & ","
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Nationality") & "',"
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Origin") & "',"
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Relegation") & "',"
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Occupation") & "',"
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("IDCardNo") & "',"
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("VisaNo") & "',"
-                    Sql &= "'" & dsHistoryMain.Tables("Arhistory").Rows(0).Item("Hobby") & "')"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("Nationality")) & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("Origin")) & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("Relegation")) & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("Occupation")) & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("IDCardNo")) & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("VisaNo")) & "',"
+                    Sql &= "'" & SqlText(dsHistoryMain.Tables("Arhistory").Rows(0).Item("Hobby")) & "')"
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = Sql
@@ -205,7 +205,7 @@ Partial Public Class Frm_arcode
             End With
             'Delete Arcontact
             Sql = "Delete From Arcontact "
-            Sql &= "Where Arcode='" & TxtArcode.Text & "' "
+            Sql &= "Where Arcode='" & SqlText(TxtArcode.Text) & "' "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -245,19 +245,19 @@ Partial Public Class Frm_arcode
                                 Sql = "  INSERT INTO Arhistory ( HistorylinkID , Arcode , Sex , Marrystatus , ChildNo , Education , Incomepermonth , Nationality , "
                                 Sql &= " Origin , Relegation , Occupation , IDCardNo , VisaNo , Hobby )  "
                                 Sql &= " Values ('" & HistoryID & "',"
-                                Sql &= "'" & TxtArcode.Text & "',"
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Sex") & "',"
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Marrystatus") & "',"
+                                Sql &= "'" & SqlText(TxtArcode.Text) & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Sex")) & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Marrystatus")) & "',"
                                 Sql &= "" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("ChildNo") & ","
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Education") & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Education")) & "',"
                                 Sql &= "" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Incomepermonth") & ","
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Nationality") & "',"
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Origin") & "',"
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Relegation") & "',"
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Occupation") & "',"
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("IDCardNo") & "',"
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("VisaNo") & "',"
-                                Sql &= "'" & dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Hobby") & "')"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Nationality")) & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Origin")) & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Relegation")) & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Occupation")) & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("IDCardNo")) & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("VisaNo")) & "',"
+                                Sql &= "'" & SqlText(dsHistory.Tables("Arhistory").Rows(LoopHis).Item("Hobby")) & "')"
                                 With myCmd
                                     .CommandType = CommandType.Text
                                     .CommandText = Sql
@@ -304,7 +304,7 @@ Partial Public Class Frm_arcode
             GridViewContact.MoveFirst()
             'Delete Arlike
             Sql = "Delete From Arlike "
-            Sql &= "Where Arcode='" & TxtArcode.Text & "' "
+            Sql &= "Where Arcode='" & SqlText(TxtArcode.Text) & "' "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -320,10 +320,10 @@ Partial Public Class Frm_arcode
             For Loop1 = 0 To CInt(GridViewLike.RowCount) - 1
                 If GridViewLike.GetFocusedRowCellValue("Likecode") <> "" Or GridViewLike.GetFocusedRowCellValue("Likedes") <> "" Then
                     Sql = "INSERT INTO Arlike ( Arcode , Likecode , Likedes , Likecomments)"
-                    Sql &= " Values ('" & TxtArcode.Text & "',"
-                    Sql &= "'" & GridViewLike.GetFocusedRowCellValue("Likecode") & "',"
-                    Sql &= "'" & GridViewLike.GetFocusedRowCellValue("Likedes") & "',"
-                    Sql &= "'" & GridViewLike.GetFocusedRowCellValue("Likecomments") & "')"
+                    Sql &= " Values ('" & SqlText(TxtArcode.Text) & "',"
+                    Sql &= "'" & SqlText(GridViewLike.GetFocusedRowCellValue("Likecode")) & "',"
+                    Sql &= "'" & SqlText(GridViewLike.GetFocusedRowCellValue("Likedes")) & "',"
+                    Sql &= "'" & SqlText(GridViewLike.GetFocusedRowCellValue("Likecomments")) & "')"
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = Sql
@@ -337,7 +337,7 @@ Partial Public Class Frm_arcode
             GridViewLike.MoveFirst()
             'Delete Arunlike
             Sql = "Delete From  Arunlike "
-            Sql &= "Where Arcode='" & TxtArcode.Text & "' "
+            Sql &= "Where Arcode='" & SqlText(TxtArcode.Text) & "' "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -351,10 +351,10 @@ Partial Public Class Frm_arcode
             For Loop1 = 0 To CInt(GridViewUnlike.RowCount) - 1
                 If GridViewUnlike.GetFocusedRowCellValue("Unlikecode") <> "" Or GridViewUnlike.GetFocusedRowCellValue("Unlikedes") <> "" Then
                     Sql = "INSERT INTO Arunlike (Arcode , Unlikecode , Unlikedes , Unlikecomments)"
-                    Sql &= " Values ('" & TxtArcode.Text & "',"
-                    Sql &= "'" & GridViewUnlike.GetFocusedRowCellValue("Unlikecode") & "',"
-                    Sql &= "'" & GridViewUnlike.GetFocusedRowCellValue("Unlikedes") & "',"
-                    Sql &= "'" & GridViewUnlike.GetFocusedRowCellValue("Unlikecomments") & "')"
+                    Sql &= " Values ('" & SqlText(TxtArcode.Text) & "',"
+                    Sql &= "'" & SqlText(GridViewUnlike.GetFocusedRowCellValue("Unlikecode")) & "',"
+                    Sql &= "'" & SqlText(GridViewUnlike.GetFocusedRowCellValue("Unlikedes")) & "',"
+                    Sql &= "'" & SqlText(GridViewUnlike.GetFocusedRowCellValue("Unlikecomments")) & "')"
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = Sql
@@ -368,7 +368,7 @@ Partial Public Class Frm_arcode
             GridViewUnlike.MoveFirst()
             'Delete Arcomments
             Sql = "Delete From  Arcomments  "
-            Sql &= "Where Arcode='" & TxtArcode.Text & "' "
+            Sql &= "Where Arcode='" & SqlText(TxtArcode.Text) & "' "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -381,9 +381,9 @@ Partial Public Class Frm_arcode
             For Loop1 = 0 To CInt(GridViewComments.RowCount) - 1
                 If GridViewComments.GetFocusedRowCellValue("Arcomments") <> "" Then
                     Sql = "INSERT INTO Arcomments  (Arcode , Arcommentsitem , Arcomments)"
-                    Sql &= " Values ('" & TxtArcode.Text & "',"
+                    Sql &= " Values ('" & SqlText(TxtArcode.Text) & "',"
                     Sql &= "" & Loop1 + 1 & ","
-                    Sql &= "'" & GridViewComments.GetFocusedRowCellValue("Arcomments") & "')"
+                    Sql &= "'" & SqlText(GridViewComments.GetFocusedRowCellValue("Arcomments")) & "')"
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = Sql
@@ -397,7 +397,7 @@ Partial Public Class Frm_arcode
             GridViewComments.MoveFirst()
             'Delete Ardoclink
             Sql = "Delete From  Ardoclink  "
-            Sql &= "Where Arcode='" & TxtArcode.Text & "' "
+            Sql &= "Where Arcode='" & SqlText(TxtArcode.Text) & "' "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -411,14 +411,14 @@ Partial Public Class Frm_arcode
             For Loop1 = 0 To CInt(GridViewDoclink.RowCount) - 1
                 If GridViewDoclink.GetFocusedRowCellValue("Doclinkdes") <> "" Or GridViewDoclink.GetFocusedRowCellValue("Doclinkfilepath") <> "" Then
                     Sql = "INSERT INTO Ardoclink ( Arcode , Ardoclinkitem , Doclinkdes , Doclinkfilepath ) "
-                    Sql &= " Values ('" & TxtArcode.Text & "',"
+                    Sql &= " Values ('" & SqlText(TxtArcode.Text) & "',"
                     Sql &= "" & Loop1 + 1 & ","
-                    Sql &= "'" & GridViewDoclink.GetFocusedRowCellValue("Doclinkdes") & "',"
+                    Sql &= "'" & SqlText(GridViewDoclink.GetFocusedRowCellValue("Doclinkdes")) & "',"
                     If myDatabasetype = 2 Then
                         Doclinkfilepath = Replace(GridViewDoclink.GetFocusedRowCellValue("Doclinkfilepath"), "\", "\\")
-                        Sql &= "'" & Doclinkfilepath & "')"
+                        Sql &= "'" & Replace(Doclinkfilepath, "'", "''") & "')"
                     Else
-                        Sql &= "'" & GridViewDoclink.GetFocusedRowCellValue("Doclinkfilepath") & "')"
+                        Sql &= "'" & SqlText(GridViewDoclink.GetFocusedRowCellValue("Doclinkfilepath")) & "')"
                     End If
 
                     With myCmd
@@ -434,7 +434,7 @@ Partial Public Class Frm_arcode
             GridViewDoclink.MoveFirst()
             'Delete Arpolicy
             Sql = "Delete From  Arpolicy "
-            Sql &= " Where Arcode='" & TxtArcode.Text & "' "
+            Sql &= " Where Arcode='" & SqlText(TxtArcode.Text) & "' "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = Sql
@@ -447,9 +447,9 @@ Partial Public Class Frm_arcode
             For Loop1 = 0 To CInt(GridViewPolicy.RowCount) - 1
                 If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
                     Sql = "INSERT INTO Arpolicy ( Arcode , Personcode , Personname ) "
-                    Sql &= " Values ('" & TxtArcode.Text & "',"
-                    Sql &= "'" & GridViewPolicy.GetFocusedRowCellValue("Personcode") & "',"
-                    Sql &= "'" & GridViewPolicy.GetFocusedRowCellValue("Personname") & "')"
+                    Sql &= " Values ('" & SqlText(TxtArcode.Text) & "',"
+                    Sql &= "'" & SqlText(GridViewPolicy.GetFocusedRowCellValue("Personcode")) & "',"
+                    Sql &= "'" & SqlText(GridViewPolicy.GetFocusedRowCellValue("Personname")) & "')"
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = Sql
