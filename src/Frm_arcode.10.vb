@@ -85,6 +85,7 @@ Partial Public Class Frm_arcode
                                                          mySqldr.Item("Likedes"))
                 mChkLoop = True
             End If
+            mChkLoop = True
 
             mySqldr.Close()
             myConn.Close()
@@ -94,6 +95,7 @@ Partial Public Class Frm_arcode
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
             mySqldr.Close()
             myConn.Close()
+            mChkLoop = True
             Exit Sub
         End Try
 
@@ -182,6 +184,7 @@ Partial Public Class Frm_arcode
                                                          mySqldr.Item("Unlikedes"))
                 mChkLoop = True
             End If
+            mChkLoop = True
 
             mySqldr.Close()
             myConn.Close()
@@ -190,6 +193,7 @@ Partial Public Class Frm_arcode
             MessageBox.Show(mErrorMsg & ex.Message, "Message",
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
+            mChkLoop = True
             Exit Sub
         End Try
 
@@ -199,8 +203,7 @@ Partial Public Class Frm_arcode
 
         Dim SeekCode As String
 
-        ' Skips changes made by a lookup in progress. It also skips all typed changes until a
-        ' lookup has matched.
+        ' Skips changes made by a lookup in progress.
         If mChkLoop = False Then Exit Sub
 
         If e.Column.Name = "Unlikecode" Then

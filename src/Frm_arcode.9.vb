@@ -388,7 +388,7 @@ Partial Public Class Frm_arcode
 
         ' The column is matched by its Name property, not by its FieldName.
         If e.Column.Name = "Likecode" Then
-            mItemcode = e.Value
+            mItemcode = If(e.Value Is Nothing OrElse IsDBNull(e.Value), "", CStr(e.Value))
             ShowLikecode(mItemcode)
         End If
     End Sub
