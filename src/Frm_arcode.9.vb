@@ -346,8 +346,7 @@ Partial Public Class Frm_arcode
     Private Sub RepositoryItemButtonEdit5_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit5.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             If Len(GridViewDoclink.GetFocusedRowCellValue("Doclinkdes")) = 0 Then
                 GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Doclinkdes"), OpenFileDialog.FileName)
             End If
