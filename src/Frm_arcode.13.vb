@@ -4,8 +4,8 @@ Partial Public Class Frm_arcode
 
     ''' <summary>
     ''' Loads the appointment headers for one customer into the upper grid and clears the detail
-    ''' grid to an empty table with the detail columns. With no matching rows, neither grid is
-    ''' rebound.
+    ''' grid to an empty table with the detail columns. With no matching rows, both grids are
+    ''' emptied.
     ''' </summary>
     Private Sub ShowArappoint(ByVal SeekCode As String)
         ' The provider follows myDatabasetype, and the shared myConn and myCmd are replaced on
@@ -99,6 +99,10 @@ Partial Public Class Frm_arcode
                 ' name.
                 myAdapter.Fill(ds, "Arappointdetail")
                 GridControlArappointDetail.DataSource = ds.Tables("Arappointdetail")
+            Else
+                mySqldr.Close()
+                GridControlArappoint.DataSource = Nothing
+                GridControlArappointDetail.DataSource = Nothing
             End If
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -258,6 +262,10 @@ Partial Public Class Frm_arcode
                 End Select
                 myAdapter.Fill(ds, "Quotationdetail")
                 GridControlQuotationDetail.DataSource = ds.Tables("Quotationdetail")
+            Else
+                mySqldr.Close()
+                GridControlQuotation.DataSource = Nothing
+                GridControlQuotationDetail.DataSource = Nothing
             End If
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
