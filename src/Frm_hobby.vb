@@ -462,6 +462,7 @@ Public Class Frm_hobby
             End With
 
             myTr.Commit()
+            myConn.Close()
 
             Call ClearText()
         Catch ex As Exception

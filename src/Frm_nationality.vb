@@ -603,6 +603,7 @@ Public Class Frm_nationality
             End With
 
             myTr.Commit()
+            myConn.Close()
             ClearText()
 
         Catch ex As Exception

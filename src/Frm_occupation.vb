@@ -232,6 +232,7 @@ Public Class Frm_occupation
                 Exit Sub
             End If
             myTr.Commit()
+            myConn.Close()
             ClearText()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)

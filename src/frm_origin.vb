@@ -503,6 +503,7 @@ Public Class Frm_origin
             '----------------------------------------------------------------------------
             'Commit Transaction
             myTr.Commit()
+            myConn.Close()
             Call ClearText()
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
