@@ -912,6 +912,7 @@ Public Class Frm_personcode
 
                 If TxtPersonpictpath.TextLength > 0 Then
                     If File.Exists(TxtPersonpictpath.Text) Then
+                        ClearPicture()
                         Picture.Image = Image.FromFile(TxtPersonpictpath.Text)
                     Else
                         If Picture.Image IsNot Nothing Then
