@@ -182,6 +182,23 @@ Public Class CodeTableTests
     End Sub
 
     <Fact>
+    Public Sub DepartmentListEditedAfterTheFirstSaveIsSavedWhenTheScreenIsNotReloaded()
+        Run(Of Frm_department)(Function(m) m.mnuDepartment,
+            Sub(f)
+                myClearText = "N"
+                Try
+                    f.GridView.SetFocusedRowCellValue(f.GridView.Columns("Department"), "Sales")
+                    f.ToolStripSave.PerformClick()
+                    f.GridView.MoveFirst() : f.GridView.SetFocusedRowCellValue(f.GridView.Columns("Department"), "Marketing")
+                    f.ToolStripSave.PerformClick()
+                    Assert.Equal("Marketing", Table("Select * From Department"))
+                Finally
+                    myClearText = "Y"
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub StaffGetsAnAutoNumberIsEditedDeletedPrintedAndNotDuplicated()
         Run(Of Frm_personcode)(Function(m) m.mnuPersoncode,
             Sub(f)
@@ -217,6 +234,11 @@ Public Class CodeTableTests
                 Messages.Clear()
                 f.TxtPersoncode.Text = "admin" : f.ToolStripSave.PerformClick()
                 Assert.Contains("ช้อมูลซ้ำ โปรดตรวจสอบ !", Messages)
+                Exec("Insert Into Personcode(Personcode,Personname) Values ('S1','Somsri')")
+                f.TxtPersoncode.Text = "admin" : Leave(f.TxtPersoncode)
+                f.TxtPersoncode.Text = "S1" : Leave(f.TxtPersoncode)
+                f.TxtTarget_month.Value = 500 : f.ToolStripSave.PerformClick()
+                Assert.Equal("S1/Somsri/500.00", Table("Select Personcode, Personname, Target_month From Persontarget Where Personcode='S1'"))
             End Sub)
     End Sub
 End Class

@@ -56,6 +56,9 @@ Public Class CustomerTests
                    Assert.Equal({"Acme Ltd", "E"}, {f.TxtArname.Text, ChkMode(f.Text)})
                    Assert.Equal("Suda", f.GridViewContact.GetRowCellValue(1, "Arcontactname"))
                    Assert.Equal("Pays on time", f.GridViewComments.GetRowCellValue(0, "Arcomments"))
+                   f.TxtArname.Text = "O'Neil Co"
+                   Press(f, Keys.F2)
+                   Assert.Equal({"O'Neil Co", "C:\Docs\contract.pdf"}, {Rows("Select Arname From Arcode").Rows(0)(0), Rows("Select Doclinkfilepath From Ardoclink").Rows(0)(0)})
                Finally
                    xMain.Close()
                End Try
