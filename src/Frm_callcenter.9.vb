@@ -271,7 +271,7 @@ Partial Public Class Frm_callcenter
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
         End Try
 
