@@ -181,6 +181,7 @@ Partial Public Class Frm_callcenter
         Dim Frm_seekcontactcode As New Frm_seekcontactcode
         Frm_seekcontactcode.Location = New Point(129, 101)
         Frm_seekcontactcode.ShowDialog(Me)
+        Frm_seekcontactcode.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowContactcode(myFormParameterStrA)
         End If
@@ -237,6 +238,7 @@ Partial Public Class Frm_callcenter
         Dim Frm_seekproblemcode As New Frm_seekproblemcode
         Frm_seekproblemcode.Location = New Point(129, 101)
         Frm_seekproblemcode.ShowDialog(Me)
+        Frm_seekproblemcode.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowProblemcode(myFormParameterStrA)
         End If
