@@ -826,7 +826,7 @@ Partial Public Class Frm_repcallanalysis
                     End If
                 Next
                 myTitle = "View_callcenter"
-                myCondition = mMedia & " : " & TxtYears.Text & " " & mRank
+                myCondition = mYearmsg & " : " & TxtYears.Text & " " & mRank
             End If
             ' Top ten provinces for the year. Arprovince is shown as stored, and there is no
             ' description lookup.
