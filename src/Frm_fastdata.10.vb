@@ -193,10 +193,10 @@ Partial Public Class Frm_fastdata
                     myAdapter.SelectCommand = New MySqlCommand(mySearch, myConn)
             End Select
             If Trim(mSeek).Length <> 0 Then
-                ' The text is wrapped as given, so "ab" becomes "%ab%" and matches any Docno or
+                ' The text is trimmed and wrapped, so " ab" becomes "%ab%" and matches any Docno or
                 ' subject containing it.
-                myAdapter.SelectCommand.Parameters.AddWithValue("@Seek1", "%" & mSeek & "%")
-                myAdapter.SelectCommand.Parameters.AddWithValue("@Seek2", "%" & mSeek & "%")
+                myAdapter.SelectCommand.Parameters.AddWithValue("@Seek1", "%" & Trim(mSeek) & "%")
+                myAdapter.SelectCommand.Parameters.AddWithValue("@Seek2", "%" & Trim(mSeek) & "%")
             End If
             ' A new DataSet keeps Messagehead out of the set already bound to the detail grid.
             myTable = New DataSet

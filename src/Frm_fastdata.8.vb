@@ -184,7 +184,7 @@ Partial Public Class Frm_fastdata
                 For i As Integer = 1 To If(myDatabasetype = 0, 7, 1)
                     ' Text is wrapped for a contains match, so "081" becomes "%081%". Any % or _
                     ' typed by the user still acts as a wildcard.
-                    myAdapter.SelectCommand.Parameters.AddWithValue(mSeekParam, "%" & mSeek & "%")
+                    myAdapter.SelectCommand.Parameters.AddWithValue(mSeekParam, "%" & Trim(mSeek) & "%")
                 Next
             End If
             myDs = New DataSet
