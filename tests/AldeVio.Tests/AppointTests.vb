@@ -158,4 +158,21 @@ Public Class AppointTests
                End Try
            End Sub)
     End Sub
+
+    <Fact>
+    Public Sub TodaysItemsStayClosedWithoutTheOpenRight()
+        Ui(Sub()
+               Fresh()
+               Exec("Update Company Set Showtoday='Y'")
+               Exec("Insert Into Permission(Personcode,Formname,Canopen) Values ('admin','Frm_showtoday','N')")
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   Wait(1000)
+                   Assert.StartsWith("C-Database Status", xMain.DataStatus.Text)
+                   Assert.Empty(xMain.MdiChildren.OfType(Of Frm_showtoday)())
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
 End Class
