@@ -115,6 +115,26 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub CallCenterAndTrackReportsOpenOnceBesideTheirScreens()
+        Ui(Sub()
+               Fresh()
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.BtnQ2.PerformClick()
+                   xMain.BtnQ3.PerformClick()
+                   For i = 1 To 2
+                       xMain.mnuRepcallcenter.PerformClick()
+                       xMain.mnuReptrack.PerformClick()
+                   Next
+                   Assert.Single(xMain.MdiChildren.OfType(Of Frm_repcallcenter)())
+                   Assert.Single(xMain.MdiChildren.OfType(Of Frm_reptrack)())
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnalysisReportsHoldTheCountsAndSumsOfThePeriod()
         Ui(Sub()
                Fresh()
