@@ -311,7 +311,7 @@ Public Class Frm_repquotationdetail
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = ""
                     LabelDes.Text = ""
