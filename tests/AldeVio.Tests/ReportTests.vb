@@ -69,7 +69,7 @@ Public Class ReportTests
     Public Sub ReportScreensPreviewTheRowsTheirConditionsSelect()
         Ui(Sub()
                Fresh()
-               Seed()
+               Seed("Insert Into Personcode(Personcode,Personname) Values ('P1','Pim');Update Quotationhead Set Salecode='P1' Where Docno='Q1';Update Quotationdetail Set Commission='Y' Where Docno='Q1'")
                Dim xMain As Frm_main = StartMain()
                Try
                    Assert.Equal("AR1;AR3", Cells(Print(xMain, xMain.mnuReparcode, "RadioButton7", "S1"), 0))
@@ -83,6 +83,8 @@ Public Class ReportTests
                    Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappoint, "RadioButton6", "admin"), 0))
                    Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappointdetail, "RadioButton1"), 0))
                    Assert.Equal("Q1;Q3", Cells(Print(xMain, xMain.mnuRepquotation, "RadioButton1"), 0))
+                   ' The commission report by sales code keeps each row's customer code.
+                   Assert.Equal("Q1|AR1", Cells(Print(xMain, xMain.mnuRepquotation, "RadioButton11", "P1"), "Docno", "Arcode"))
                    Assert.Equal("Q1", Cells(Print(xMain, xMain.mnuRepquotationdetail, "RadioButton2", "ST1"), 0))
                    Assert.Equal("TK1", Cells(Print(xMain, xMain.mnuReptask, "RadioButton1"), 0))
                    Assert.Equal("TK1", Cells(Print(xMain, xMain.mnuReptaskdetail, "RadioButton1"), 0))
