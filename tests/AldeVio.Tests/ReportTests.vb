@@ -140,7 +140,7 @@ Public Class ReportTests
     Public Sub AnalysisReportsHoldTheCountsAndSumsOfThePeriod()
         Ui(Sub()
                Fresh()
-               Seed()
+               Seed("Insert Into Quotationhead(Docno,Days,Arcode,Arname,Totalall,Presalestatus) Values ('Q4',CURDATE()-INTERVAL 2 YEAR+INTERVAL 1 DAY,'AR3','Coco',100,'3')")
                Dim xMain As Frm_main = StartMain()
                Try
                    Assert.Equal("S1|2;S2|1", Cells(Print(xMain, xMain.mnuReparcodeanalysis, "RadioButton6"), "Arsectorcodes", "Totalcount"))
@@ -148,6 +148,16 @@ Public Class ReportTests
                    Assert.Equal(ThisMonth("1"), Cells(Print(xMain, xMain.mnuRepappointanalysis, "RadioButton2"), "Totalcount"))
                    Assert.Equal(ThisMonth("1250.00"), Cells(Print(xMain, xMain.mnuRepquotationanalysis, "RadioButton4"), "ShowTotalall"))
                    Assert.Equal("1;0;0;0;0", Cells(Print(xMain, xMain.mnuReptaskanalysis, "RadioButton1"), "Showquan"))
+
+                   ' The last purchase, two years less a day ago, is 1 year and 11 months old.
+                   xMain.mnuRepquotationanalysis.PerformClick()
+                   Dim s As Frm_repsaleanalysis = xMain.MdiChildren.OfType(Of Frm_repsaleanalysis)().Single()
+                   s.RadioButton11.PerformClick()
+                   s.TxtCode1.Text = "AR3"
+                   s.TxtCode2.Text = "AR3"
+                   Press(s, Keys.F5)
+                   s.Close()
+                   Assert.Equal("AR3|1|11", Cells(Preview(), "ShowArcode", "ShowYearCal", "ShowMonthCal"))
                Finally
                    xMain.Close()
                End Try
