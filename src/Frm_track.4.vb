@@ -19,7 +19,7 @@ Partial Public Class Frm_track
             Exit Sub
         End If
         ' Status "N" with a track code other than "01" may not carry opportunities above zero.
-        If Trim(ComboTrackstatus.Text) = "N" Then
+        If Mid(ComboTrackstatus.Text, 1, 1) = "N" Then
             If Trim(TxtTrackcode.Text) <> "01" Then
                 If TxtOpportunities.Value > 0 Then
                     MessageBox.Show(mNotContactMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
