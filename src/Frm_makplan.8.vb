@@ -237,8 +237,12 @@ Partial Public Class Frm_makplan
 
     Private Sub BtnAdditemfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditemfile.Click
         mChkLoop = False
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Makplanfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Makplanfileitem"), CType(GridViewFile.RowCount, Object))
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Makplanfileitem"), CType(mMaxItem + 1, Object))
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Makplanfiledes"), CType("", Object))
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Makplanfilepath"), CType("", Object))
         mChkLoop = True

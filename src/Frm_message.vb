@@ -964,13 +964,17 @@ Public Class Frm_message
         TxtDocno.Focus()
     End Sub
     ''' <summary>
-    ''' A line added here takes its Messageitem from RowCount, so it continues the numbering after
-    ''' the existing lines.
+    ''' A line added here takes its Messageitem one above the highest existing one, so it
+    ''' continues the numbering after the existing lines.
     ''' </summary>
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
         mChkLoop = False
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridView.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridView.GetRowCellValue(i, "Messageitem")))))
+        Next
         GridView.AddNewRow()
-        GridView.SetFocusedRowCellValue(GridView.Columns("Messageitem"), GridView.RowCount)
+        GridView.SetFocusedRowCellValue(GridView.Columns("Messageitem"), mMaxItem + 1)
         GridView.SetFocusedRowCellValue(GridView.Columns("Messagedes"), "")
         mChkLoop = True
     End Sub

@@ -144,10 +144,14 @@ Partial Public Class Frm_note
         ' mChkLoop is False while cells are filled in code, so that CellValueChanged does not
         ' react to these values.
         mChkLoop = False
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Noteitem")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The item number comes from the row count at the moment of adding. After a deletion,
-        ' numbers can repeat or leave gaps until BtmAdj renumbers them.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Noteitem"), GridViewDetail.RowCount)
+        ' The item number is one above the highest existing item number. After a deletion,
+        ' numbers can leave gaps until BtmAdj renumbers them.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Noteitem"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Notedes"), "")
         mChkLoop = True
     End Sub
@@ -183,8 +187,12 @@ Partial Public Class Frm_note
 
     Private Sub BtnAdditemfile_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnAdditemfile.Click
         mChkLoop = False
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Notefileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Notefileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Notefileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Notefiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Notefilepath"), "")
         mChkLoop = True

@@ -209,10 +209,14 @@ Partial Public Class Frm_track
         Me.Close()
     End Sub
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Item")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The line number is taken from the grid's row count when the row is added, so numbering
-        ' follows the order of adding.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), GridViewDetail.RowCount)
+        ' The line number is one above the highest existing line number, so numbering follows
+        ' the order of adding.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Trackday"), Date.Now)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Tracktime"), Timenow())
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Part"), "")
