@@ -172,6 +172,9 @@ Public Class DocumentTests
                    Assert.Equal(50D, f.TxtOpportunities.Value)
                    f.GridViewDetail.FocusedRowHandle = 0
                    f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Part"), "Called, will order")
+                   ' A line added in the grid with its date only has no Part and is not saved.
+                   f.GridViewDetail.AddNewRow()
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Trackday"), Date.Today)
                    Press(f, Keys.F2)
                    Assert.Equal("ไม่มีการป้อนมูลค่า โปรดตรวจสอบ ! ", Messages.Last())
                    Assert.Equal(0, Rows("Select * From Trackhead").Rows.Count)

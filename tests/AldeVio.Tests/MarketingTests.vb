@@ -98,6 +98,11 @@ Public Class MarketingTests
                    Assert.Equal({"DM1", "Catalogue"}, {f.TxtDirectmailcode.Text, f.TxtDirectmaildes.Text})
                    Assert.Equal(2, f.GridViewDetail.RowCount)
                    Assert.Equal("Rep_directmail.mrt:2", Print(f))
+
+                   ' A cleared customer cell holds no value: nothing is looked up.
+                   f.GridViewDetail.FocusedRowHandle = 0
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Arcode"), Nothing)
+                   Assert.Equal("", f.GridViewDetail.GetFocusedRowCellValue("Arcode") & "")
                Finally
                    xMain.Close()
                End Try
@@ -167,6 +172,14 @@ Public Class MarketingTests
                    Assert.Equal({"00001", "Visit"}, {f.TxtDocno.Text, f.TxtNotesubject.Text})
                    Assert.Equal(2, f.GridViewDetail.RowCount)
                    Assert.Equal("Rep_note.mrt:2", Print(f))
+
+                   ' After the first line is removed, a line added takes the next number, not one in use.
+                   f.GridViewDetail.FocusedRowHandle = 0
+                   f.BtnRemoveItem.PerformClick()
+                   f.BtnAddItem.PerformClick()
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Notedes"), "Send the quote")
+                   Press(f, Keys.F2)
+                   Assert.Equal("2:Ask for a quote|3:Send the quote", Row("Select GROUP_CONCAT(Noteitem,':',Notedes Order By Noteitem Separator '|') From Notedetail"))
                Finally
                    xMain.Close()
                End Try
