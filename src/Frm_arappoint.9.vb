@@ -154,10 +154,14 @@ Partial Public Class Frm_arappoint
     End Sub
 
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "AppointItem")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The item number comes from RowCount read after the new row is added. After deletes it
-        ' can repeat, so use the adjust button to renumber.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("AppointItem"), GridViewDetail.RowCount)
+        ' The item number is one above the highest existing one. After deletes it can leave gaps,
+        ' so use the adjust button to renumber.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("AppointItem"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Appointdetail"), "")
     End Sub
 
@@ -194,8 +198,12 @@ Partial Public Class Frm_arappoint
     End Sub
 
     Private Sub BtnAdditemfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditemfile.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Attnfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfilepath"), "")
     End Sub

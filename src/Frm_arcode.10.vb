@@ -219,10 +219,14 @@ Partial Public Class Frm_arcode
 
     Private Sub BtnAdditemcomment_Click(sender As Object, e As EventArgs) Handles BtnAdditemcomment.Click
 
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewComments.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewComments.GetRowCellValue(i, "Arcommentsitem")))))
+        Next
         GridViewComments.AddNewRow()
-        ' The item number is the row count read after AddNewRow. After deletes, numbers can repeat
-        ' or leave gaps until the rows are renumbered.
-        GridViewComments.SetFocusedRowCellValue(GridViewComments.Columns("Arcommentsitem"), GridViewComments.RowCount)
+        ' The item number is one above the highest existing one. After deletes, numbers can leave
+        ' gaps until the rows are renumbered.
+        GridViewComments.SetFocusedRowCellValue(GridViewComments.Columns("Arcommentsitem"), mMaxItem + 1)
         GridViewComments.SetFocusedRowCellValue(GridViewComments.Columns("Arcomments"), "")
 
     End Sub
@@ -253,10 +257,14 @@ Partial Public Class Frm_arcode
 
     Private Sub BtnAdditemdoc_Click(sender As Object, e As EventArgs) Handles BtnAdditemdoc.Click
 
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDoclink.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDoclink.GetRowCellValue(i, "Ardoclinkitem")))))
+        Next
         GridViewDoclink.AddNewRow()
 
         ' Same numbering rule as comment rows: the row count taken right after AddNewRow.
-        GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Ardoclinkitem"), GridViewDoclink.RowCount)
+        GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Ardoclinkitem"), mMaxItem + 1)
         GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Doclinkdes"), "")
         GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Doclinkfilepath"), "")
     End Sub

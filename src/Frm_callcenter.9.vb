@@ -147,10 +147,14 @@ Partial Public Class Frm_callcenter
     End Sub
 
     Private Sub BtnAddItem_Click(sender As Object, e As EventArgs) Handles BtnAddItem.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "CallItem")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The new line's number is taken from the current row count. After deletions the numbers
-        ' can repeat or skip until BtmAdj renumbers them.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("CallItem"), GridViewDetail.RowCount)
+        ' The new line's number is one above the highest existing one. After deletions the numbers
+        ' can skip until BtmAdj renumbers them.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("CallItem"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Calldes"), "")
     End Sub
 
@@ -182,8 +186,12 @@ Partial Public Class Frm_callcenter
     End Sub
 
     Private Sub BtnAdditemfile_Click(sender As Object, e As EventArgs) Handles BtnAdditemfile.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Attnfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfilepath"), "")
     End Sub

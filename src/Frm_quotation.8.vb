@@ -184,10 +184,14 @@ Partial Public Class Frm_quotation
 
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
         mChkLoop = False
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Item")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The new line is numbered from the row count, so after deletions numbers can repeat until
-        ' they are renumbered.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), GridViewDetail.RowCount)
+        ' The new line is numbered one above the highest existing one, so after deletions numbers
+        ' can skip until they are renumbered.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Stcode"), "")
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Stdes"), "")
         ' Commission starts as "1" while the other text cells start blank and the numbers start at
@@ -242,8 +246,12 @@ Partial Public Class Frm_quotation
     End Sub
 
     Private Sub BtnAdditemfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditemfile.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Qfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Qfileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Qfileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Qfiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Qfilepath"), "")
     End Sub

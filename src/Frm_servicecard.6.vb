@@ -11,8 +11,12 @@ Partial Public Class Frm_servicecard
         ' The second AddNewRow ends editing of the row filled in above so it is committed, and
         ' deleting the focused row then discards the blank row that call just opened. Without
         ' these two lines the new item stays an uncommitted new row.
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Item")))))
+        Next
         GridViewDetail.AddNewRow()
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), GridViewDetail.RowCount)
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Dayappoint"), Date.Now())
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Dayservice"), Date.Now())
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Description"), "")

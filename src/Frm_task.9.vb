@@ -124,10 +124,14 @@ Partial Public Class Frm_task
     End Sub
 
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Taskitem")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The new item number comes from the current row count. After deletes, numbers can repeat
-        ' or leave gaps until BtmAdj renumbers the rows.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Taskitem"), GridViewDetail.RowCount)
+        ' The new item number is one above the highest existing one. After deletes, numbers can
+        ' leave gaps until BtmAdj renumbers the rows.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Taskitem"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Taskdes"), "")
     End Sub
 
@@ -160,8 +164,12 @@ Partial Public Class Frm_task
     End Sub
 
     Private Sub BtnAdditemfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditemfile.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Taskfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfilepath"), "")
     End Sub
