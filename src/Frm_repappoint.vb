@@ -301,7 +301,7 @@ Public Class Frm_repappoint
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -330,7 +330,7 @@ Public Class Frm_repappoint
                     ' customer name, not the code, into TxtCode1. MaxLength only limits typing, so
                     ' a longer name set here is kept whole.
                     TxtCode1.Text = mySqldr.Item("Arname")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""

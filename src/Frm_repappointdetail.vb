@@ -291,7 +291,7 @@ Public Class Frm_repappointdetail
                 '---------------------------------
                 If myModule.mySqldr.HasRows = True Then
                     TxtCode1.Text = myModule.mySqldr.Item("Arcode")
-                    If myModule.mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(myModule.mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = myModule.mySqldr.Item("Artitle") & " " & myModule.mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -318,7 +318,7 @@ Public Class Frm_repappointdetail
                     ' TxtCode1 gets the name here, not the code, because the name report filters
                     ' with Arname Like on the text of TxtCode1.
                     TxtCode1.Text = myModule.mySqldr.Item("Arname")
-                    If myModule.mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(myModule.mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = myModule.mySqldr.Item("Artitle") & " " & myModule.mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""

@@ -470,7 +470,7 @@ Public Class Frm_repcallcenter
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arcode")
 
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -497,7 +497,7 @@ Public Class Frm_repcallcenter
                     ' because that report filters on Arname.
                     TxtCode1.Text = mySqldr.Item("Arname")
 
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""

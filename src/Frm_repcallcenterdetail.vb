@@ -355,7 +355,7 @@ Public Class Frm_repcallcenterdetail
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -380,7 +380,7 @@ Public Class Frm_repcallcenterdetail
                     ' For the customer-name report, TxtCode1 receives Arname rather than Arcode,
                     ' because that report filters on the name.
                     TxtCode1.Text = mySqldr.Item("Arname")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
