@@ -185,6 +185,7 @@ Partial Public Class Frm_arcode
 
                 '-----------------------------
                 '14. Print Document
+                myTr.Commit()
                 myReport.Show()
             Else
                 Select Case myDatabasetype
@@ -198,11 +199,9 @@ Partial Public Class Frm_arcode
 
                 '-----------------------------
                 '14. Design Document
+                myTr.Commit()
                 myReport.Design()
             End If
-
-            '15. Commit Transaction
-            myTr.Commit()
 
             '15. Close Connect
             myConn.Close()

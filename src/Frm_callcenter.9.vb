@@ -96,8 +96,8 @@ Partial Public Class Frm_callcenter
             rpt("Printname") = myUserName
             rpt.RegData(rptDs)
 
-            ' The log entry is written inside this transaction and committed only after Show or
-            ' Design returns. An exception before that leaves it uncommitted.
+            ' The log entry is written inside this transaction and committed before Show or
+            ' Design opens.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             If mChkprintdata = "P" Then
                 Select Case myDatabasetype
@@ -108,6 +108,7 @@ Partial Public Class Frm_callcenter
                     Case 2
                         Call SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 rpt.Show()
             Else
                 Select Case myDatabasetype
@@ -118,9 +119,9 @@ Partial Public Class Frm_callcenter
                     Case 2
                         Call SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 rpt.Design()
             End If
-            myTr.Commit()
             myConn.Close()
 
         Catch ex As Exception

@@ -135,9 +135,8 @@ Partial Public Class Frm_quotation
             myReport.RegData(Ds)
             myReport.RegData(Ds1)
 
-            ' The log row is written in a transaction that stays open while the report is shown or
-            ' designed, and it is committed only after that call returns. An exception before
-            ' Commit leaves it uncommitted when Finally closes the connection.
+            ' The log row is written in a transaction that is committed before the report is shown
+            ' or designed.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             If mChkprintdata = "P" Then
                 Select Case myDatabasetype
@@ -148,6 +147,7 @@ Partial Public Class Frm_quotation
                     Case DbType.MySQL
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 myReport.Show()
             Else
                 Select Case myDatabasetype
@@ -159,9 +159,9 @@ Partial Public Class Frm_quotation
                     Case DbType.MySQL
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 myReport.Design()
             End If
-            myTr.Commit()
             myConn.Close()
 
         Catch ex As Exception
