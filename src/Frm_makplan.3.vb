@@ -231,6 +231,7 @@ Partial Public Class Frm_makplan
             End If
             myConn.Close()
         Catch ex As Exception
+            mChkPolicy = False
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
         End Try
