@@ -93,7 +93,7 @@ Partial Public Class Frm_arcode
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message",
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
             mChkLoop = True
             Exit Sub
