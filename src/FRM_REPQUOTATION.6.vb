@@ -97,6 +97,7 @@ Partial Public Class Frm_repquotation
             myCuspoint = New Point(129, 101)
             FormSeek.Location = myCuspoint
             FormSeek.ShowDialog(Me)
+            FormSeek.Dispose()
             ' ShowDialog is modal, so this lookup runs only after the dialog closes.
             ShowData2(myFormParameterStrA)
         End If

@@ -243,6 +243,7 @@ Partial Public Class Frm_quotation
         Dim MyForm As Frm_seekpersoncode = New Frm_seekpersoncode
         MyForm.Location = New Point(129, 101)
         MyForm.ShowDialog(Me)
+        MyForm.Dispose()
         ' The search dialog hands back its choice through myFormParameterStrA. A blank or
         ' all-space value skips the lookup, but a non-blank value is passed untrimmed.
         If Trim(myFormParameterStrA).Length > 0 Then Call ShowPersoncode(myFormParameterStrA)
@@ -262,6 +263,7 @@ Partial Public Class Frm_quotation
         Dim MyForm As Frm_seeksaleteam = New Frm_seeksaleteam
         MyForm.Location = New Point(129, 101)
         MyForm.ShowDialog(Me)
+        MyForm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then Call ShowSaleteam(myFormParameterStrA)
         TxtSaleteam.Focus()
     End Sub

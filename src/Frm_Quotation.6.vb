@@ -176,6 +176,7 @@ Partial Public Class Frm_quotation
         Dim Frm_seekquotation As New Frm_seekquotation
         Frm_seekquotation.Location = New Point(129, 101)
         Frm_seekquotation.ShowDialog(Me)
+        Frm_seekquotation.Dispose()
         ' A blank or all-space value loads nothing.
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowQuotation(myFormParameterStrA)

@@ -293,6 +293,7 @@ Public Class Frm_appointcode
         Dim myFormSeek As New Frm_seekappointcode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowAppointcode(myFormParameterStrA)
     End Sub
 

@@ -75,6 +75,7 @@ Partial Public Class Frm_arappoint
         Dim MyForm As New Frm_seekappointcode
         MyForm.Location = New Point(129, 101)
         MyForm.ShowDialog(Me)
+        MyForm.Dispose()
         ShowAppointcode(myFormParameterStrA)
         Me.TxtAppointcode.Focus()
     End Sub
@@ -286,6 +287,7 @@ Partial Public Class Frm_arappoint
         Dim MyForm As New Frm_seekarcode
         MyForm.Location = New Point(129, 101)
         MyForm.ShowDialog(Me)
+        MyForm.Dispose()
         ' A blank or all-space choice from the dialog is skipped, so the current code stays.
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArcode(myFormParameterStrA)

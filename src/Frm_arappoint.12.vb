@@ -94,6 +94,7 @@ Partial Public Class Frm_arappoint
             Dim SB_Frm As New Frm_seekarcontact
             SB_Frm.Location = New Point(129, 101)
             SB_Frm.ShowDialog(Me)
+            SB_Frm.Dispose()
 
             ' An empty name means nothing was picked, so the current contact stays.
             If Trim(myFormParameterStrB).Length > 0 Then

@@ -168,6 +168,7 @@ Partial Public Class Frm_arappoint
         Dim myFrm As Frm_seekarappoint = New Frm_seekarappoint
         myFrm.Location = New System.Drawing.Point(129, 101)
         myFrm.ShowDialog(Me)
+        myFrm.Dispose()
         ' Only a non-blank value from the search dialog loads a document.
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArappoint(myFormParameterStrA)

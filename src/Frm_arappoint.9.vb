@@ -229,6 +229,7 @@ Partial Public Class Frm_arappoint
         Dim myFrm As New Frm_seekpersoncode
         myFrm.Location = New Point(129, 101)
         myFrm.ShowDialog(Me)
+        myFrm.Dispose()
         ' The seek form hands back its choice through myFormParameterStrA. An empty or
         ' whitespace-only value means nothing was picked.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -345,6 +346,7 @@ Partial Public Class Frm_arappoint
         Dim myFrm As New Frm_seekarsectorcode
         myFrm.Location = New Point(129, 101)
         myFrm.ShowDialog(Me)
+        myFrm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArsectorcode(myFormParameterStrA)
         End If

@@ -110,6 +110,7 @@ Partial Public Class Frm_arcode
         Dim F001 As New Frm_seekunlikecode
         F001.Location = New Point(129, 101)
         F001.ShowDialog(Me)
+        F001.Dispose()
         Me.KeyPreview = False
 
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -316,6 +317,7 @@ Partial Public Class Frm_arcode
         Dim F002 As New Frm_seekpersoncode
         F002.Location = New Point(129, 101)
         F002.ShowDialog(Me)
+        F002.Dispose()
         Me.KeyPreview = False
 
         If Trim(myFormParameterStrA).Length > 0 Then

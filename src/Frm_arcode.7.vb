@@ -260,6 +260,7 @@ Partial Public Class Frm_arcode
         Dim vFrm_seekarcode As New Frm_seekarcode
         vFrm_seekarcode.Location = New Point(129, 101)
         vFrm_seekarcode.ShowDialog(Me)
+        vFrm_seekarcode.Dispose()
         ' The lookup dialog returns its choice through myFormParameterStrA; a blank value leaves
         ' the form unchanged.
         If Trim(myFormParameterStrA).Length > 0 Then ShowArcode(myFormParameterStrA)

@@ -369,6 +369,7 @@ Partial Public Class Frm_arcode
         Dim SearchForm As New Frm_seeklikecode
         SearchForm.Location = New Point(129, 101)
         SearchForm.ShowDialog(Me)
+        SearchForm.Dispose()
 
         ' The chosen code is read from myFormParameterStrA after the dialog closes. KeyPreview is
         ' turned off again because focus goes back to the like grid.

@@ -293,6 +293,7 @@ Public Class Frm_argroup
         Dim myFormSeek As New Frm_seekargroup
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowArgroup(myFormParameterStrA)
     End Sub
 

@@ -293,6 +293,7 @@ Public Class Frm_arlevelcode
         Dim myFormSeek As New Frm_seekarlevelcode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowArlevelcode(myFormParameterStrA)
     End Sub
 

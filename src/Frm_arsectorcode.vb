@@ -293,6 +293,7 @@ Public Class Frm_arsectorcode
         Dim myFormSeek As New Frm_seekarsectorcode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowArsectorcode(myFormParameterStrA)
     End Sub
 

@@ -293,6 +293,7 @@ Public Class Frm_businesscode
         Dim myFormSeek As New Frm_seekbusinesscode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowBusinesscode(myFormParameterStrA)
     End Sub
 

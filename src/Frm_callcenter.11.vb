@@ -87,6 +87,7 @@ Partial Public Class Frm_callcenter
         FSeek = New Frm_seekpersoncode()
         FSeek.Location = New Point(129, 101)
         FSeek.ShowDialog(Me)
+        FSeek.Dispose()
         ' The seek dialog returns its choice through myFormParameterStrA. A blank or
         ' whitespace-only value means nothing is looked up.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -303,6 +304,7 @@ Partial Public Class Frm_callcenter
         FSeek.Location = New Point(129, 101)
         ' The dialog is modal, so myFormParameterStrA is read only after it closes.
         FSeek.ShowDialog(Me)
+        FSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArcode(myFormParameterStrA)
         End If

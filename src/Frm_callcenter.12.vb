@@ -212,6 +212,7 @@ Partial Public Class Frm_callcenter
             frm = New Frm_seekarcontact
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
 
             ' A non-blank StrB means a contact was picked. Otherwise the current contact fields
             ' are left as they are.
@@ -255,6 +256,7 @@ Partial Public Class Frm_callcenter
             frm.TxtSeek.Text = mySeekText
 
             frm.ShowDialog(Me)
+            frm.Dispose()
         End If
     End Sub
 

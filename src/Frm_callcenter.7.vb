@@ -198,6 +198,7 @@ Partial Public Class Frm_callcenter
         Dim FrmSeek As New Frm_seekcallcenter
         FrmSeek.Location = New Point(129, 101)
         FrmSeek.ShowDialog(Me)
+        FrmSeek.Dispose()
 
         ' A blank result skips loading.
         If Trim(myFormParameterStrA).Length > 0 Then

@@ -216,6 +216,7 @@ Partial Public Class Frm_callcenter
         Dim frm As New Frm_seekpersoncode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' myFormParameterStrA holds the code chosen in the lookup dialog. Blank or whitespace
         ' means nothing was chosen.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -345,6 +346,7 @@ Partial Public Class Frm_callcenter
         Dim frm As New Frm_seekarsectorcode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             Call ShowArsectorcode(myFormParameterStrA)
         End If

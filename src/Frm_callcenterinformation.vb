@@ -515,6 +515,7 @@ Public Class Frm_callcenterinformation
         Dim MyFrm_seekcallcenterinformation As New Frm_seekcallcenterinformation
         MyFrm_seekcallcenterinformation.Location = New Point(129, 101)
         MyFrm_seekcallcenterinformation.ShowDialog(Me)
+        MyFrm_seekcallcenterinformation.Dispose()
         ' An empty slot means the seek dialog returned no choice.
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowCallcenterinformation(myFormParameterStrA)

@@ -277,6 +277,7 @@ Partial Public Class Frm_directmail
         Dim myfrm As New Frm_seekdirectmail
         myfrm.Location = New System.Drawing.Point(129, 101)
         myfrm.ShowDialog(Me)
+        myfrm.Dispose()
         ' The dialog returns its choice through myFormParameterStrA. A blank value means nothing
         ' was picked.
         If Trim(myFormParameterStrA).Length > 0 Then

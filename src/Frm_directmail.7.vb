@@ -274,6 +274,7 @@ Partial Public Class Frm_directmail
         ' ShowDialog blocks until the search form closes, so myFormParameterStrA is read only
         ' after the pick is made.
         myFormSearch.ShowDialog(Me)
+        myFormSearch.Dispose()
 
         ' The result is copied even when it is blank, which clears the begin bound.
         Me.TxtBegin.Text = myFormParameterStrA        'myFormParameterStrA chứa kết quả trả về
@@ -284,6 +285,7 @@ Partial Public Class Frm_directmail
         myFormSearch = New Frm_seekarcode()
         myFormSearch.Location = New Point(129, 101)
         myFormSearch.ShowDialog(Me)
+        myFormSearch.Dispose()
 
         ' The result is copied even when it is blank, which clears the end bound.
         Me.TxtEnd.Text = myFormParameterStrA        'myFormParameterStrA chứa kết quả trả về
@@ -294,6 +296,7 @@ Partial Public Class Frm_directmail
         myFormSearch = New Frm_seekarcode()
         myFormSearch.Location = New Point(129, 101)
         myFormSearch.ShowDialog(Me)
+        myFormSearch.Dispose()
         ' Unlike the range buttons, a blank or all-space result is ignored here and ShowDataArcode
         ' is not called.
         If Trim(myFormParameterStrA).Length > 0 Then

@@ -293,6 +293,7 @@ Public Class Frm_likecode
         Dim myFormSeek As New Frm_seeklikecode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowLikecode(myFormParameterStrA)
     End Sub
 

@@ -151,6 +151,7 @@ Partial Public Class Frm_makplan
         Dim frm As New Frm_seekmakplan
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' An empty value means nothing was picked in the search form.
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowMakplan(myFormParameterStrA)

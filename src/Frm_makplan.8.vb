@@ -306,6 +306,7 @@ Partial Public Class Frm_makplan
         Dim mSeekform As New Frm_seekpersoncode
         mSeekform.Location = New Point(129, 101)
         mSeekform.ShowDialog(Me)
+        mSeekform.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowPerson(myFormParameterStrA)
         End If

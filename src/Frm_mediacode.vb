@@ -293,6 +293,7 @@ Public Class Frm_mediacode
         Dim myFormSeek As New Frm_seekmediacode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowMediacode(myFormParameterStrA)
     End Sub
 

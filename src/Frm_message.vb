@@ -765,6 +765,7 @@ Public Class Frm_message
         ' The seek form returns its choice in myFormParameterStrA, and an empty value means
         ' nothing was picked.
         OFrm.ShowDialog(Me)
+        OFrm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowMessage(myFormParameterStrA)
         End If

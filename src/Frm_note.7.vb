@@ -195,6 +195,7 @@ Partial Public Class Frm_note
         Dim CallForm As New Frm_seeknote
         CallForm.Location = New Point(129, 101)
         CallForm.ShowDialog(Me)
+        CallForm.Dispose()
         ' The seek dialog returns its choice in myFormParameterStrA; a blank or whitespace-only
         ' value means nothing was picked.
         If Trim(myFormParameterStrA).Length > 0 Then Call ShowNote(myFormParameterStrA)

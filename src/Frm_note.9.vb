@@ -215,6 +215,7 @@ Partial Public Class Frm_note
         Dim frm As New Frm_seekpersoncode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' The picker hands back its choice through myFormParameterStrA. A blank or all-space value
         ' means nothing was chosen.
         If Trim(myFormParameterStrA).Length > 0 Then Call ShowPerson(myFormParameterStrA)

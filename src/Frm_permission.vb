@@ -397,6 +397,7 @@ Public Class Frm_permission
         Dim MyForm As New Frm_seekpersoncode
         MyForm.Location = New Point(129, 101)
         MyForm.ShowDialog(Me)
+        MyForm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             Call ShowPersoncode(myFormParameterStrA)
         End If

@@ -833,6 +833,7 @@ Public Class Frm_personcode
         With objForm
             .Location = New Point(129, 101)
             objForm.ShowDialog(Me)
+            objForm.Dispose()
         End With
 
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -1127,6 +1128,7 @@ Public Class Frm_personcode
         With objForm
             .Location = New Point(129, 101)
             objForm.ShowDialog(Me)
+            objForm.Dispose()
         End With
 
         If Trim(myFormParameterStrA).Length > 0 Then

@@ -594,6 +594,7 @@ Public Class Frm_persontarget
         Dim MyForm As New Frm_seekpersoncode
         MyForm.Location = New System.Drawing.Point(129, 101)
         MyForm.ShowDialog(Me)
+        MyForm.Dispose()
         ' An empty or whitespace value means nothing to look up. myFormParameterStrA is shared:
         ' the Ctrl+L handler also writes the form name into it.
         If Trim(myFormParameterStrA).Length > 0 Then

@@ -590,6 +590,7 @@ Public Class Frm_problemcode
         Dim myFormSeek As New Frm_seekproblemcode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         ' The seek form returns the chosen code through the shared myFormParameterStrA. An empty
         ' or blank value means nothing was picked.
         If Trim(myFormParameterStrA).Length > 0 Then

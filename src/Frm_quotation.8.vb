@@ -301,6 +301,7 @@ Partial Public Class Frm_quotation
         Dim frm As New Frm_seekpersoncode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' The lookup form returns its choice through myFormParameterStrA; a blank or whitespace
         ' value skips the lookup.
         If Trim(myFormParameterStrA).Length > 0 Then

@@ -175,6 +175,7 @@ Public Class Frm_repappoint
             mForm1 = New Frm_seekarsectorcode
             mForm1.Location = New Point(129, 101)
             mForm1.ShowDialog(Me)
+            mForm1.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '----------------------------------
@@ -182,6 +183,7 @@ Public Class Frm_repappoint
             mForm2 = New Frm_seekarcode
             mForm2.Location = New Point(129, 101)
             mForm2.ShowDialog(Me)
+            mForm2.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '----------------------------------
@@ -189,6 +191,7 @@ Public Class Frm_repappoint
             mForm3 = New Frm_seekarcode
             mForm3.Location = New Point(129, 101)
             mForm3.ShowDialog(Me)
+            mForm3.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '----------------------------------
@@ -196,6 +199,7 @@ Public Class Frm_repappoint
             mForm4 = New Frm_seekappointcode
             mForm4.Location = New Point(129, 101)
             mForm4.ShowDialog(Me)
+            mForm4.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '-----------------------------------
@@ -203,6 +207,7 @@ Public Class Frm_repappoint
             mForm5 = New Frm_seekpersoncode
             mForm5.Location = New Point(129, 101)
             mForm5.ShowDialog(Me)
+            mForm5.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '-----------------------------------
@@ -210,6 +215,7 @@ Public Class Frm_repappoint
             mForm6 = New Frm_seekpersoncode
             mForm6.Location = New Point(129, 101)
             mForm6.ShowDialog(Me)
+            mForm6.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
     End Sub

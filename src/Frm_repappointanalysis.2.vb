@@ -198,6 +198,7 @@ Partial Public Class Frm_repappointanalysis
             Dim myfrm As New Frm_seekarsectorcode
             myfrm.Location = New Point(129, 101)
             myfrm.ShowDialog(Me)
+            myfrm.Dispose()
             ShowData(myFormParameterStrA)
         End If
 
@@ -206,6 +207,7 @@ Partial Public Class Frm_repappointanalysis
             Dim myfrm As New Frm_seekappointcode
             myfrm.Location = New Point(129, 101)
             myfrm.ShowDialog(Me)
+            myfrm.Dispose()
             ShowData(myFormParameterStrA)
         End If
 
@@ -213,6 +215,7 @@ Partial Public Class Frm_repappointanalysis
             Dim myFrm As New Frm_seekappointcode
             myFrm.Location = New Point(129, 101)
             myFrm.ShowDialog(Me)
+            myFrm.Dispose()
             ShowData(myFormParameterStrA)
         End If
     End Sub

@@ -190,30 +190,35 @@ Public Class Frm_repappointdetail
             Dim frm As New Frm_seekarsectorcode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
         If RadioButton3.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
         If RadioButton4.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim frm As New Frm_seekappointcode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim frm As New Frm_seekpersoncode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
     End Sub

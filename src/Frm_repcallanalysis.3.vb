@@ -97,6 +97,7 @@ Partial Public Class Frm_repcallanalysis
                 .Location = New Point(129, 101)
             End With
             _Frm_Seekarsectorcode.ShowDialog(Me)
+            _Frm_Seekarsectorcode.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Or RadioButton7.Checked = True Then
@@ -105,6 +106,7 @@ Partial Public Class Frm_repcallanalysis
                 .Location = New Point(129, 101)
             End With
             _Frm_seekmediacode.ShowDialog(Me)
+            _Frm_seekmediacode.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton10.Checked = True Or RadioButton11.Checked = True Then
@@ -113,6 +115,7 @@ Partial Public Class Frm_repcallanalysis
                 .Location = New Point(129, 101)
             End With
             _Frm_seekproblemcode.ShowDialog(Me)
+            _Frm_seekproblemcode.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton13.Checked = True Or RadioButton14.Checked = True Then
@@ -121,6 +124,7 @@ Partial Public Class Frm_repcallanalysis
                 .Location = New Point(129, 101)
             End With
             _Frm_seekcontactcode.ShowDialog(Me)
+            _Frm_seekcontactcode.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
 

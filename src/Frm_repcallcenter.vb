@@ -353,54 +353,63 @@ Public Class Frm_repcallcenter
             Dim X As New Frm_seekarsectorcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton3.Checked = True Then
             Dim X As New Frm_seekarcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton4.Checked = True Then
             Dim X As New Frm_seekarcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim X As New Frm_seekcontactcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim X As New Frm_seekmediacode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked = True Then
             Dim X As New Frm_seekpersoncode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton9.Checked = True Then
             Dim X As New Frm_seekpersoncode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton10.Checked = True Then
             Dim X As New Frm_seekproblemcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton11.Checked = True Then
             Dim X As New Frm_seekarlevelcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
 

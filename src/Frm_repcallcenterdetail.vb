@@ -217,6 +217,7 @@ Public Class Frm_repcallcenterdetail
             Dim frm As New Frm_seekarsectorcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ' ShowData takes the code left in myFormParameterStrA by the search dialog. If the
             ' value is empty, nothing changes.
             ShowData(myFormParameterStrA)
@@ -225,24 +226,28 @@ Public Class Frm_repcallcenterdetail
             Dim frm As New Frm_seekpersoncode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim frm As New Frm_seekmediacode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton8.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ShowData(myFormParameterStrA)
         End If
     End Sub

@@ -147,6 +147,7 @@ Public Class Frm_repnote
             Dim frmC As New Frm_seekpersoncode
             frmC.Location = New Point(129, 101)
             frmC.ShowDialog(Me)
+            frmC.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
     End Sub

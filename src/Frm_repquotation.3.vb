@@ -42,12 +42,14 @@ Partial Public Class Frm_repquotation
             f = New Frm_seekarsectorcode
             f.Location = New System.Drawing.Point(129, 101)
             f.ShowDialog(Me)
+            f.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked Then
             f1 = New Frm_seekarcode
             f1.Location = New System.Drawing.Point(129, 101)
             f1.ShowDialog(Me)
+            f1.Dispose()
             ShowData(myFormParameterStrA)
         End If
         ' RadioButton8 and RadioButton11 share the person lookup, and RadioButton9 and
@@ -56,12 +58,14 @@ Partial Public Class Frm_repquotation
             f2 = New Frm_seekpersoncode
             f2.Location = New System.Drawing.Point(129, 101)
             f2.ShowDialog(Me)
+            f2.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton9.Checked Or RadioButton12.Checked Then
             f3 = New Frm_seeksaleteam
             f3.Location = New System.Drawing.Point(129, 101)
             f3.ShowDialog(Me)
+            f3.Dispose()
             ShowData(myFormParameterStrA)
         End If
     End Sub

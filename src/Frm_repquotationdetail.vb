@@ -173,6 +173,7 @@ Public Class Frm_repquotationdetail
             Dim frm As New Frm_seekstcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         ' Reports 3 and 4 both filter on Salecode, so they share the person lookup.
@@ -180,24 +181,28 @@ Public Class Frm_repquotationdetail
             Dim frm As New Frm_seekpersoncode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim frm As New Frm_seeksaleteam
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked = True Then
             Dim frm As New Frm_seekarsectorcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
     End Sub

@@ -17,6 +17,7 @@ Partial Public Class Frm_repsaleanalysis
             Dim myForm As New Frm_seekpersoncode
             myForm.Location = New System.Drawing.Point(129, 101)
             myForm.ShowDialog(Me)
+            myForm.Dispose()
             ' The dialog is modal, so myFormParameterStrA is read only after it has closed.
             ShowData(myFormParameterStrA)
         End If
@@ -24,6 +25,7 @@ Partial Public Class Frm_repsaleanalysis
             Dim myForm As New Frm_seekpersoncode
             myForm.Location = New System.Drawing.Point(129, 101)
             myForm.ShowDialog(Me)
+            myForm.Dispose()
             ' Range mode puts the pick straight into the first box with no lookup, and an empty
             ' result clears the box.
             TxtCode1.Text = myFormParameterStrA
@@ -32,18 +34,21 @@ Partial Public Class Frm_repsaleanalysis
             Dim myForm As New Frm_seekstcode
             myForm.Location = New System.Drawing.Point(129, 101)
             myForm.ShowDialog(Me)
+            myForm.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton9.Checked = True Then                             ' Arcode
             Dim myForm As New Frm_seekarcode
             myForm.Location = New System.Drawing.Point(129, 101)
             myForm.ShowDialog(Me)
+            myForm.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton11.Checked = True Then                             ' Arcode
             Dim myForm As New Frm_seekarcode
             myForm.Location = New System.Drawing.Point(129, 101)
             myForm.ShowDialog(Me)
+            myForm.Dispose()
             ' The box changes only when the dialog returned a code, so a cancelled pick keeps the
             ' earlier entry.
             If myFormParameterStrA.Length > 0 Then
@@ -62,12 +67,14 @@ Partial Public Class Frm_repsaleanalysis
             Dim myForm As New Frm_seekpersoncode
             myForm.Location = New System.Drawing.Point(129, 101)
             myForm.ShowDialog(Me)
+            myForm.Dispose()
             TxtCode2.Text = myFormParameterStrA
         End If
         If RadioButton11.Checked = True Then                             ' Arcode
             Dim myForm As New Frm_seekarcode
             myForm.Location = New System.Drawing.Point(129, 101)
             myForm.ShowDialog(Me)
+            myForm.Dispose()
             If myFormParameterStrA.Length > 0 Then
                 TxtCode2.Text = myFormParameterStrA
             End If

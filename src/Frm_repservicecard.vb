@@ -997,11 +997,13 @@ Public Class Frm_repservicecard
             Dim frmseekarcode As New Frm_seekarcode
             frmseekarcode.Location = New System.Drawing.Point(129, 101)
             frmseekarcode.ShowDialog(Me)
+            frmseekarcode.Dispose()
         ElseIf RadioButton3.Checked = True Or RadioButton4.Checked = True Or _
         RadioButton8.Checked = True Or RadioButton9.Checked = True Then
             Dim frmseekpersoncode As New Frm_seekpersoncode
             frmseekpersoncode.Location = New System.Drawing.Point(129, 101)
             frmseekpersoncode.ShowDialog(Me)
+            frmseekpersoncode.Dispose()
         End If
         If Microsoft.VisualBasic.Trim(myFormParameterStrA).Length > 0 Then
             TxtCode1.Text = myFormParameterStrA
@@ -1015,10 +1017,12 @@ Public Class Frm_repservicecard
             Dim frmseekarcode As New Frm_seekarcode
             frmseekarcode.Location = New System.Drawing.Point(129, 101)
             frmseekarcode.ShowDialog(Me)
+            frmseekarcode.Dispose()
         ElseIf RadioButton3.Checked = True Or RadioButton4.Checked = True Then
             Dim frmseekpersoncode As New Frm_seekpersoncode
             frmseekpersoncode.Location = New System.Drawing.Point(129, 101)
             frmseekpersoncode.ShowDialog(Me)
+            frmseekpersoncode.Dispose()
         End If
         If Microsoft.VisualBasic.Trim(myFormParameterStrA).Length > 0 Then
             TxtCode2.Text = myFormParameterStrA

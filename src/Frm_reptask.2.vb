@@ -121,21 +121,25 @@ Partial Public Class Frm_reptask
         If RadioButton4.Checked = True Then
             Dim myform01 = New Frm_seekarsectorcode With {.Location = New Point(129, 101)}
             myform01.ShowDialog(Me)
+            myform01.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim myform01 = New Frm_seektaskcode With {.Location = New Point(129, 101)}
             myform01.ShowDialog(Me)
+            myform01.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked = True Then
             Dim myform02 = New Frm_seekpersoncode With {.Location = New Point(129, 101)}
             myform02.ShowDialog(Me)
+            myform02.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton11.Checked = True Then
             Dim myform02 = New Frm_seekpersoncode With {.Location = New Point(129, 101)}
             myform02.ShowDialog(Me)
+            myform02.Dispose()
             ShowData(myFormParameterStrA)
         End If
     End Sub

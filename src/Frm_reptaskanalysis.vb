@@ -202,6 +202,7 @@ Public Class Frm_reptaskanalysis
             Dim ShowForm As New Frm_seekpersoncode
             ShowForm.Location = New System.Drawing.Point(129, 101)
             ShowForm.ShowDialog(Me)
+            ShowForm.Dispose()
             ShowData(myFormParameterStrA)
         End If
 
@@ -209,6 +210,7 @@ Public Class Frm_reptaskanalysis
             Dim ShowForm As New Frm_seektaskcode
             ShowForm.Location = New System.Drawing.Point(129, 101)
             ShowForm.ShowDialog(Me)
+            ShowForm.Dispose()
             ShowData(myFormParameterStrA)
         End If
 
@@ -216,6 +218,7 @@ Public Class Frm_reptaskanalysis
             Dim ShowForm As New Frm_seekarsectorcode
             ShowForm.Location = New System.Drawing.Point(129, 101)
             ShowForm.ShowDialog(Me)
+            ShowForm.Dispose()
             ShowData(myFormParameterStrA)
         End If
 

@@ -192,24 +192,28 @@ Public Class Frm_reptaskdetail
             Dim GetData As New Frm_seekarsectorcode
             GetData.Location = New Point(129, 101)
             GetData.ShowDialog(Me)
+            GetData.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton4.Checked = True Then
             Dim GetData As New Frm_seektaskcode
             GetData.Location = New Point(129, 101)
             GetData.ShowDialog(Me)
+            GetData.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim GetData As New Frm_seekpersoncode
             GetData.Location = New Point(129, 101)
             GetData.ShowDialog(Me)
+            GetData.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked = True Then
             Dim GetData As New Frm_seekpersoncode
             GetData.Location = New Point(129, 101)
             GetData.ShowDialog(Me)
+            GetData.Dispose()
             ShowData(myFormParameterStrA)
         End If
     End Sub

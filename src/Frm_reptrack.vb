@@ -305,6 +305,7 @@ Public Class Frm_reptrack
         Dim mySeekpersoncode As New Frm_seekpersoncode()
         mySeekpersoncode.Location = New Point(129, 101)
         mySeekpersoncode.ShowDialog(Me)
+        mySeekpersoncode.Dispose()
         ' The seek dialog returns its choice through the shared myFormParameterStrA. An empty
         ' value leaves the current code untouched.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -652,6 +653,7 @@ Public Class Frm_reptrack
         Dim mySeekpersoncode As New Frm_seekpersoncode()
         mySeekpersoncode.Location = New Point(129, 101)
         mySeekpersoncode.ShowDialog(Me)
+        mySeekpersoncode.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             TxtCode2.Text = myFormParameterStrA
         End If

@@ -293,6 +293,7 @@ Public Class Frm_saleteam
         Dim myFormSeek As New Frm_seeksaleteam
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowSaleteam(myFormParameterStrA)
     End Sub
 

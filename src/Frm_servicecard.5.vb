@@ -9,6 +9,7 @@ Partial Public Class Frm_servicecard
         Dim myFrmList As New Frm_seekservicecard
         myFrmList.Location = New Point(129, 101)
         myFrmList.ShowDialog(Me)
+        myFrmList.Dispose()
         ' Trim makes a whitespace-only value count as blank, which skips the lookup.
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowServicecard(myFormParameterStrA)

@@ -53,6 +53,7 @@ Partial Public Class Frm_servicecard
         Dim frm As New Frm_seekpersoncode
         frm.Location = New System.Drawing.Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowPersoncode(myFormParameterStrA)
         End If
@@ -173,6 +174,7 @@ Partial Public Class Frm_servicecard
         Dim frm As New Frm_seekarcode
         frm.Location = New System.Drawing.Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArcode(myFormParameterStrA)
         End If
@@ -297,6 +299,7 @@ Partial Public Class Frm_servicecard
         End If
         frm.TxtSeek.Text = str
         frm.ShowDialog(Me)
+        frm.Dispose()
     End Sub
 
 
@@ -318,6 +321,7 @@ Partial Public Class Frm_servicecard
         Dim frm As New Frm_seekpersoncode
         frm.Location = New System.Drawing.Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowPersoncodeservice(myFormParameterStrA)
         End If

@@ -302,6 +302,7 @@ Public Class Frm_stcode
         Dim myFormSeek As New Frm_seekstcode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowStcode(myFormParameterStrA)
     End Sub
 

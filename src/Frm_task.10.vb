@@ -151,6 +151,7 @@ Partial Public Class Frm_task
         Dim dForm As New Frm_seektaskcode
         dForm.Location = New Point(129, 101)
         dForm.ShowDialog(Me)
+        dForm.Dispose()
         ' The search dialog is modal and returns the chosen code in myFormParameterStrA, so this
         ' read must come after ShowDialog returns.
         ShowTaskcode(myFormParameterStrA)
@@ -265,11 +266,13 @@ Partial Public Class Frm_task
             Dim dForm As New Frm_seekcallcenter
             dForm.Location = New Point(129, 101)
             dForm.ShowDialog(Me)
+            dForm.Dispose()
             ShowCallcenter(myFormParameterStrA)
         Else
             Dim dForm As New Frm_seekarappoint
             dForm.Location = New Point(129, 101)
             dForm.ShowDialog(Me)
+            dForm.Dispose()
             ShowArappoint(myFormParameterStrA)
         End If
         TxtRefdoc.Focus()

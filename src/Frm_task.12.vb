@@ -140,6 +140,7 @@ Partial Public Class Frm_task
         Dim myfrm As New Frm_seekarcode
         myfrm.Location = New System.Drawing.Point(129, 101)
         myfrm.ShowDialog(Me)
+        myfrm.Dispose()
 
         ' The search dialog is modal, so myFormParameterStrA is read only after it closes.
         ShowArcode(myFormParameterStrA)

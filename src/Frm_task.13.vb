@@ -190,6 +190,7 @@ Partial Public Class Frm_task
             mFrm = New Frm_seekarcontact
             mFrm.Location = New System.Drawing.Point(129, 101)
             mFrm.ShowDialog(Me)
+            mFrm.Dispose()
 
             ' An empty name after the dialog leaves the current contact untouched.
             If Trim(myFormParameterStrB).Length > 0 Then

@@ -184,6 +184,7 @@ Partial Public Class Frm_task
         Dim objForm As New Frm_seektask
         objForm.Location = New Point(129, 101)
         objForm.ShowDialog(Me)
+        objForm.Dispose()
         ' Only a non-blank value loads a task.
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowTask(myFormParameterStrA)

@@ -193,6 +193,7 @@ Partial Public Class Frm_task
         Dim frm = New Frm_seekpersoncode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' The lookup form returns its choice in the shared myFormParameterStrA. A blank or
         ' whitespace-only value means nothing was picked.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -303,6 +304,7 @@ Partial Public Class Frm_task
         Dim frm = New Frm_seekarsectorcode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArsectorcode(myFormParameterStrA)
         End If

@@ -293,6 +293,7 @@ Public Class Frm_taskcode
         Dim myFormSeek As New Frm_seektaskcode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowTaskcode(myFormParameterStrA)
     End Sub
 

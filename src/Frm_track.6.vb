@@ -144,6 +144,7 @@ Partial Public Class Frm_track
         f_seek = New Frm_seektrack
         f_seek.Location = New Point(129, 101)
         f_seek.ShowDialog(Me)
+        f_seek.Dispose()
 
         ' A record is loaded only when myFormParameterStrA is non-blank after the dialog closes.
         If Trim(myModule.myFormParameterStrA).Length > 0 Then

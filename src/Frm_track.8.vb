@@ -27,6 +27,7 @@ Partial Public Class Frm_track
         Dim mFrm As New Frm_seektrackcode
         mFrm.Location = New Point(129, 101)
         mFrm.ShowDialog(Me)
+        mFrm.Dispose()
         ' Only a non-blank result left in myFormParameterStrA after the dialog closes is looked
         ' up; otherwise the current fields stay as they are.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -110,6 +111,7 @@ Partial Public Class Frm_track
 
         mFrm.Location = New Point(129, 101)
         mFrm.ShowDialog(Me)
+        mFrm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             TxtQuotationdoc.Text = myFormParameterStrA
         End If
@@ -121,6 +123,7 @@ Partial Public Class Frm_track
 
         mFrm.Location = New Point(129, 101)
         mFrm.ShowDialog(Me)
+        mFrm.Dispose()
         ' ShowContactcode returns at once for an empty string, so no blank check is done here.
         ShowContactcode(myFormParameterStrA)
         TxtContactcode.Focus()
@@ -243,6 +246,7 @@ Partial Public Class Frm_track
 
         mFrm.Location = New Point(129, 101)
         mFrm.ShowDialog(Me)
+        mFrm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArcode(myFormParameterStrA)
         End If

@@ -126,6 +126,7 @@ Partial Public Class Frm_track
         frmD = New Frm_seekpersoncode
         frmD.Location = New Point(129, 101)
         frmD.ShowDialog(Me)
+        frmD.Dispose()
         ' The dialog returns its choice through myFormParameterStrA. A blank or whitespace value
         ' means nothing was picked.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -197,6 +198,7 @@ Partial Public Class Frm_track
 
         frmD.Location = New Point(129, 101)
         frmD.ShowDialog(Me)
+        frmD.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowCallcenter(myFormParameterStrA)
         End If

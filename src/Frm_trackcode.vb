@@ -296,6 +296,7 @@ Public Class Frm_trackcode
         Dim myFormSeek As New Frm_seektrackcode
         myFormSeek.Location = New Point(129, 101)
         myFormSeek.ShowDialog(Me)
+        myFormSeek.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then ShowTrackcode(myFormParameterStrA)
     End Sub
 

@@ -18,6 +18,7 @@ Partial Public Class Frm_quotation
         Dim f As New Frm_seekstcode
         f.Location = New System.Drawing.Point(129, 101)
         f.ShowDialog(Me)
+        f.Dispose()
         Call ShowStcode(myFormParameterStrA)
 
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -343,6 +344,7 @@ Partial Public Class Frm_quotation
         Dim f As New Frm_seekarsectorcode
         f.Location = New System.Drawing.Point(129, 101)
         f.ShowDialog(Me)
+        f.Dispose()
 
         If Trim(myFormParameterStrA).Length > 0 Then
             Call ShowArsector(myFormParameterStrA)
@@ -424,6 +426,7 @@ Partial Public Class Frm_quotation
         Dim f As New Frm_seekarcode
         f.Location = New System.Drawing.Point(129, 101)
         f.ShowDialog(Me)
+        f.Dispose()
 
         If Trim(myFormParameterStrA).Length > 0 Then
             Call ShowArcode(myFormParameterStrA)
