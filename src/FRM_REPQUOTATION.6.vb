@@ -68,7 +68,7 @@ Partial Public Class Frm_repquotation
                     ' The code is written back as stored in Arcode, which can differ from what was
                     ' typed.
                     TxtCode2.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Not IsDBNull(mySqldr.Item("Arname")) AndAlso mySqldr.Item("Arname") <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -97,6 +97,7 @@ Partial Public Class Frm_repquotation
             myCuspoint = New Point(129, 101)
             FormSeek.Location = myCuspoint
             FormSeek.ShowDialog(Me)
+            FormSeek.Dispose()
             ' ShowDialog is modal, so this lookup runs only after the dialog closes.
             ShowData2(myFormParameterStrA)
         End If
@@ -148,7 +149,7 @@ Partial Public Class Frm_repquotation
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode3.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Not IsDBNull(mySqldr.Item("Arname")) AndAlso mySqldr.Item("Arname") <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""

@@ -99,7 +99,7 @@ Partial Public Class Frm_arappoint
             Report.RegData(DaReport)
 
             ' The log is written inside this transaction on the same connection as the report
-            ' query. Both branches reach Commit below.
+            ' query. Each branch commits before opening the viewer or designer.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             If mChkprintdata = "P" Then
                 '//-------------- save log print
@@ -111,6 +111,7 @@ Partial Public Class Frm_arappoint
                     Case 2
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 Report.Show()
             Else
                 Select Case myDatabasetype
@@ -121,13 +122,12 @@ Partial Public Class Frm_arappoint
                     Case 2
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 Report.Design()
             End If
 
-            ' Commit comes after Show or Design returns, so the log row is kept only if opening
-            ' the viewer or designer does not throw. On an exception the Catch runs without
-            ' Commit.
-            myTr.Commit()
+            ' Commit comes before Show or Design, so the log row is kept even if opening the
+            ' viewer or designer throws.
             myConn.Close()
             myConn.Close()
         Catch ex As Exception
@@ -154,10 +154,14 @@ Partial Public Class Frm_arappoint
     End Sub
 
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "AppointItem")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The item number comes from RowCount read after the new row is added. After deletes it
-        ' can repeat, so use the adjust button to renumber.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("AppointItem"), GridViewDetail.RowCount)
+        ' The item number is one above the highest existing one. After deletes it can leave gaps,
+        ' so use the adjust button to renumber.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("AppointItem"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Appointdetail"), "")
     End Sub
 
@@ -194,8 +198,12 @@ Partial Public Class Frm_arappoint
     End Sub
 
     Private Sub BtnAdditemfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditemfile.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Attnfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfilepath"), "")
     End Sub
@@ -221,6 +229,7 @@ Partial Public Class Frm_arappoint
         Dim myFrm As New Frm_seekpersoncode
         myFrm.Location = New Point(129, 101)
         myFrm.ShowDialog(Me)
+        myFrm.Dispose()
         ' The seek form hands back its choice through myFormParameterStrA. An empty or
         ' whitespace-only value means nothing was picked.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -309,8 +318,7 @@ Partial Public Class Frm_arappoint
     Private Sub RepositoryItemButtonEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' Len treats an empty cell (Nothing) as 0. A description the user already typed is
             ' kept, and only the path is replaced.
             If Len(GridViewFile.GetFocusedRowCellValue("Attnfiledes")) = 0 Then
@@ -338,6 +346,7 @@ Partial Public Class Frm_arappoint
         Dim myFrm As New Frm_seekarsectorcode
         myFrm.Location = New Point(129, 101)
         myFrm.ShowDialog(Me)
+        myFrm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArsectorcode(myFormParameterStrA)
         End If

@@ -85,6 +85,7 @@ Partial Public Class Frm_arcode
                                                          mySqldr.Item("Likedes"))
                 mChkLoop = True
             End If
+            mChkLoop = True
 
             mySqldr.Close()
             myConn.Close()
@@ -92,8 +93,9 @@ Partial Public Class Frm_arcode
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message",
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
+            mChkLoop = True
             Exit Sub
         End Try
 
@@ -108,6 +110,7 @@ Partial Public Class Frm_arcode
         Dim F001 As New Frm_seekunlikecode
         F001.Location = New Point(129, 101)
         F001.ShowDialog(Me)
+        F001.Dispose()
         Me.KeyPreview = False
 
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -182,6 +185,7 @@ Partial Public Class Frm_arcode
                                                          mySqldr.Item("Unlikedes"))
                 mChkLoop = True
             End If
+            mChkLoop = True
 
             mySqldr.Close()
             myConn.Close()
@@ -190,6 +194,7 @@ Partial Public Class Frm_arcode
             MessageBox.Show(mErrorMsg & ex.Message, "Message",
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
+            mChkLoop = True
             Exit Sub
         End Try
 
@@ -199,15 +204,14 @@ Partial Public Class Frm_arcode
 
         Dim SeekCode As String
 
-        ' Skips changes made by a lookup in progress. It also skips all typed changes until a
-        ' lookup has matched.
+        ' Skips changes made by a lookup in progress.
         If mChkLoop = False Then Exit Sub
 
         If e.Column.Name = "Unlikecode" Then
 
             ' The new cell value is used directly as the search code. An empty value ends the
             ' lookup without a query.
-            SeekCode = e.Value
+            SeekCode = If(e.Value Is Nothing OrElse IsDBNull(e.Value), "", CStr(e.Value))
             ShowUnLikecode(SeekCode)
 
         End If
@@ -216,10 +220,14 @@ Partial Public Class Frm_arcode
 
     Private Sub BtnAdditemcomment_Click(sender As Object, e As EventArgs) Handles BtnAdditemcomment.Click
 
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewComments.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewComments.GetRowCellValue(i, "Arcommentsitem")))))
+        Next
         GridViewComments.AddNewRow()
-        ' The item number is the row count read after AddNewRow. After deletes, numbers can repeat
-        ' or leave gaps until the rows are renumbered.
-        GridViewComments.SetFocusedRowCellValue(GridViewComments.Columns("Arcommentsitem"), GridViewComments.RowCount)
+        ' The item number is one above the highest existing one. After deletes, numbers can leave
+        ' gaps until the rows are renumbered.
+        GridViewComments.SetFocusedRowCellValue(GridViewComments.Columns("Arcommentsitem"), mMaxItem + 1)
         GridViewComments.SetFocusedRowCellValue(GridViewComments.Columns("Arcomments"), "")
 
     End Sub
@@ -250,10 +258,14 @@ Partial Public Class Frm_arcode
 
     Private Sub BtnAdditemdoc_Click(sender As Object, e As EventArgs) Handles BtnAdditemdoc.Click
 
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDoclink.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDoclink.GetRowCellValue(i, "Ardoclinkitem")))))
+        Next
         GridViewDoclink.AddNewRow()
 
         ' Same numbering rule as comment rows: the row count taken right after AddNewRow.
-        GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Ardoclinkitem"), GridViewDoclink.RowCount)
+        GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Ardoclinkitem"), mMaxItem + 1)
         GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Doclinkdes"), "")
         GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Doclinkfilepath"), "")
     End Sub
@@ -305,6 +317,7 @@ Partial Public Class Frm_arcode
         Dim F002 As New Frm_seekpersoncode
         F002.Location = New Point(129, 101)
         F002.ShowDialog(Me)
+        F002.Dispose()
         Me.KeyPreview = False
 
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -380,6 +393,7 @@ Partial Public Class Frm_arcode
                                                          mySqldr.Item("Personname"))
                 mChkLoop = True
             End If
+            mChkLoop = True
 
             mySqldr.Close()
             myConn.Close()
@@ -388,6 +402,7 @@ Partial Public Class Frm_arcode
             MessageBox.Show(mErrorMsg & ex.Message, "Message",
                         MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
+            mChkLoop = True
             Exit Sub
         End Try
 
@@ -402,7 +417,7 @@ Partial Public Class Frm_arcode
         ' Only edits to the Personcode column start a lookup. Writing Personname never does.
         If e.Column.Name = "Personcode" Then
 
-            SeekCode = e.Value
+            SeekCode = If(e.Value Is Nothing OrElse IsDBNull(e.Value), "", CStr(e.Value))
             ShowPersoncode(SeekCode)
 
         End If

@@ -185,6 +185,7 @@ Partial Public Class Frm_arcode
 
                 '-----------------------------
                 '14. Print Document
+                myTr.Commit()
                 myReport.Show()
             Else
                 Select Case myDatabasetype
@@ -198,11 +199,9 @@ Partial Public Class Frm_arcode
 
                 '-----------------------------
                 '14. Design Document
+                myTr.Commit()
                 myReport.Design()
             End If
-
-            '15. Commit Transaction
-            myTr.Commit()
 
             '15. Close Connect
             myConn.Close()
@@ -274,7 +273,9 @@ Partial Public Class Frm_arcode
     Private Sub RepositoryItemButtonEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
+        If OpenFileDialog.ShowDialog() <> DialogResult.OK Then
+            Exit Sub
+        End If
 
         GridViewContact.SetFocusedRowCellValue(GridViewContact.Columns("Makplanfilepath"), OpenFileDialog.FileName)
 
@@ -344,8 +345,7 @@ Partial Public Class Frm_arcode
     Private Sub RepositoryItemButtonEdit5_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit5.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             If Len(GridViewDoclink.GetFocusedRowCellValue("Doclinkdes")) = 0 Then
                 GridViewDoclink.SetFocusedRowCellValue(GridViewDoclink.Columns("Doclinkdes"), OpenFileDialog.FileName)
             End If
@@ -369,6 +369,7 @@ Partial Public Class Frm_arcode
         Dim SearchForm As New Frm_seeklikecode
         SearchForm.Location = New Point(129, 101)
         SearchForm.ShowDialog(Me)
+        SearchForm.Dispose()
 
         ' The chosen code is read from myFormParameterStrA after the dialog closes. KeyPreview is
         ' turned off again because focus goes back to the like grid.
@@ -386,7 +387,7 @@ Partial Public Class Frm_arcode
 
         ' The column is matched by its Name property, not by its FieldName.
         If e.Column.Name = "Likecode" Then
-            mItemcode = e.Value
+            mItemcode = If(e.Value Is Nothing OrElse IsDBNull(e.Value), "", CStr(e.Value))
             ShowLikecode(mItemcode)
         End If
     End Sub

@@ -96,8 +96,8 @@ Partial Public Class Frm_callcenter
             rpt("Printname") = myUserName
             rpt.RegData(rptDs)
 
-            ' The log entry is written inside this transaction and committed only after Show or
-            ' Design returns. An exception before that leaves it uncommitted.
+            ' The log entry is written inside this transaction and committed before Show or
+            ' Design opens.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             If mChkprintdata = "P" Then
                 Select Case myDatabasetype
@@ -108,6 +108,7 @@ Partial Public Class Frm_callcenter
                     Case 2
                         Call SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 rpt.Show()
             Else
                 Select Case myDatabasetype
@@ -118,9 +119,9 @@ Partial Public Class Frm_callcenter
                     Case 2
                         Call SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 rpt.Design()
             End If
-            myTr.Commit()
             myConn.Close()
 
         Catch ex As Exception
@@ -147,10 +148,14 @@ Partial Public Class Frm_callcenter
     End Sub
 
     Private Sub BtnAddItem_Click(sender As Object, e As EventArgs) Handles BtnAddItem.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "CallItem")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The new line's number is taken from the current row count. After deletions the numbers
-        ' can repeat or skip until BtmAdj renumbers them.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("CallItem"), GridViewDetail.RowCount)
+        ' The new line's number is one above the highest existing one. After deletions the numbers
+        ' can skip until BtmAdj renumbers them.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("CallItem"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Calldes"), "")
     End Sub
 
@@ -182,8 +187,12 @@ Partial Public Class Frm_callcenter
     End Sub
 
     Private Sub BtnAdditemfile_Click(sender As Object, e As EventArgs) Handles BtnAdditemfile.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Attnfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Attnfilepath"), "")
     End Sub
@@ -207,6 +216,7 @@ Partial Public Class Frm_callcenter
         Dim frm As New Frm_seekpersoncode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' myFormParameterStrA holds the code chosen in the lookup dialog. Blank or whitespace
         ' means nothing was chosen.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -271,7 +281,7 @@ Partial Public Class Frm_callcenter
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
         End Try
 
@@ -307,8 +317,7 @@ Partial Public Class Frm_callcenter
     Private Sub RepositoryItemButtonEdit1_ButtonClick(sender As System.Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' Len of Nothing is 0, so an empty or unset description defaults to the file name. A
             ' description already typed is kept, while the path is always replaced.
             If Len(GridViewFile.GetFocusedRowCellValue("Attnfiledes")) = 0 Then
@@ -337,6 +346,7 @@ Partial Public Class Frm_callcenter
         Dim frm As New Frm_seekarsectorcode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             Call ShowArsectorcode(myFormParameterStrA)
         End If

@@ -429,8 +429,7 @@ Public Class Frm_callcenterinformation
 
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        TxtInfofilepath.Text = OpenFileDialog.FileName
+        If OpenFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then TxtInfofilepath.Text = OpenFileDialog.FileName
     End Sub
 
 #Region "DeleteData"
@@ -485,7 +484,7 @@ Public Class Frm_callcenterinformation
             mySqldr.Close()
 
             mSQL = "Delete From Callcenterinformation "
-            mSQL = mSQL & "Where InfoID='" & TxtInfoID.Value & "' "
+            mSQL = mSQL & "Where InfoID=" & TxtInfoID.Value & " "
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = mSQL
@@ -516,6 +515,7 @@ Public Class Frm_callcenterinformation
         Dim MyFrm_seekcallcenterinformation As New Frm_seekcallcenterinformation
         MyFrm_seekcallcenterinformation.Location = New Point(129, 101)
         MyFrm_seekcallcenterinformation.ShowDialog(Me)
+        MyFrm_seekcallcenterinformation.Dispose()
         ' An empty slot means the seek dialog returned no choice.
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowCallcenterinformation(myFormParameterStrA)

@@ -229,7 +229,9 @@ Partial Public Class Frm_makplan
                 End If
                 mySqldr.Close()
             End If
+            myConn.Close()
         Catch ex As Exception
+            mChkPolicy = False
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
         End Try

@@ -135,9 +135,8 @@ Partial Public Class Frm_quotation
             myReport.RegData(Ds)
             myReport.RegData(Ds1)
 
-            ' The log row is written in a transaction that stays open while the report is shown or
-            ' designed, and it is committed only after that call returns. An exception before
-            ' Commit leaves it uncommitted when Finally closes the connection.
+            ' The log row is written in a transaction that is committed before the report is shown
+            ' or designed.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             If mChkprintdata = "P" Then
                 Select Case myDatabasetype
@@ -148,6 +147,7 @@ Partial Public Class Frm_quotation
                     Case DbType.MySQL
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 myReport.Show()
             Else
                 Select Case myDatabasetype
@@ -159,9 +159,9 @@ Partial Public Class Frm_quotation
                     Case DbType.MySQL
                         SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 myReport.Design()
             End If
-            myTr.Commit()
             myConn.Close()
 
         Catch ex As Exception
@@ -184,10 +184,14 @@ Partial Public Class Frm_quotation
 
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
         mChkLoop = False
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Item")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The new line is numbered from the row count, so after deletions numbers can repeat until
-        ' they are renumbered.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), GridViewDetail.RowCount)
+        ' The new line is numbered one above the highest existing one, so after deletions numbers
+        ' can skip until they are renumbered.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Stcode"), "")
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Stdes"), "")
         ' Commission starts as "1" while the other text cells start blank and the numbers start at
@@ -242,8 +246,12 @@ Partial Public Class Frm_quotation
     End Sub
 
     Private Sub BtnAdditemfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditemfile.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Qfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Qfileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Qfileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Qfiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Qfilepath"), "")
     End Sub
@@ -278,8 +286,7 @@ Partial Public Class Frm_quotation
     Private Sub BtnQfilepath_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles BtnQfilepath.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        If OpenFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' A description the user already typed is kept; only an empty one is filled with the
             ' full path.
             If Len(GridViewFile.GetFocusedRowCellValue("Qfiledes")) = 0 Then
@@ -294,6 +301,7 @@ Partial Public Class Frm_quotation
         Dim frm As New Frm_seekpersoncode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' The lookup form returns its choice through myFormParameterStrA; a blank or whitespace
         ' value skips the lookup.
         If Trim(myFormParameterStrA).Length > 0 Then

@@ -175,6 +175,7 @@ Public Class Frm_repappoint
             mForm1 = New Frm_seekarsectorcode
             mForm1.Location = New Point(129, 101)
             mForm1.ShowDialog(Me)
+            mForm1.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '----------------------------------
@@ -182,6 +183,7 @@ Public Class Frm_repappoint
             mForm2 = New Frm_seekarcode
             mForm2.Location = New Point(129, 101)
             mForm2.ShowDialog(Me)
+            mForm2.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '----------------------------------
@@ -189,6 +191,7 @@ Public Class Frm_repappoint
             mForm3 = New Frm_seekarcode
             mForm3.Location = New Point(129, 101)
             mForm3.ShowDialog(Me)
+            mForm3.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '----------------------------------
@@ -196,6 +199,7 @@ Public Class Frm_repappoint
             mForm4 = New Frm_seekappointcode
             mForm4.Location = New Point(129, 101)
             mForm4.ShowDialog(Me)
+            mForm4.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '-----------------------------------
@@ -203,6 +207,7 @@ Public Class Frm_repappoint
             mForm5 = New Frm_seekpersoncode
             mForm5.Location = New Point(129, 101)
             mForm5.ShowDialog(Me)
+            mForm5.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         '-----------------------------------
@@ -210,6 +215,7 @@ Public Class Frm_repappoint
             mForm6 = New Frm_seekpersoncode
             mForm6.Location = New Point(129, 101)
             mForm6.ShowDialog(Me)
+            mForm6.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
     End Sub
@@ -301,7 +307,7 @@ Public Class Frm_repappoint
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -330,7 +336,7 @@ Public Class Frm_repappoint
                     ' customer name, not the code, into TxtCode1. MaxLength only limits typing, so
                     ' a longer name set here is kept whole.
                     TxtCode1.Text = mySqldr.Item("Arname")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -534,6 +540,7 @@ Public Class Frm_repappoint
                     ' ShowData assigns its own connection to the shared myConn and closes it
                     ' before returning, so the adapter below is built on that connection.
                     ' DbDataAdapter.Fill opens a closed connection and closes it again.
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -594,6 +601,7 @@ Public Class Frm_repappoint
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -713,6 +721,7 @@ Public Class Frm_repappoint
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -773,16 +782,17 @@ Public Class Frm_repappoint
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
                     mSQL = "Select * From Arappointhead "
-                    mSQL = mSQL & " Where ( Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
-                    mSQL = mSQL & " And  Usercode=" & ParamText("code") & ") "
+                    mSQL = mSQL & " Where Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
+                    mSQL = mSQL & " And ( Usercode=" & ParamText("code") & " "
                     ' The same code is bound twice under two names because OleDb needs one value
-                    ' per "?" marker. The Docno subquery sits outside the parenthesized date test,
-                    ' so rows reached through it are not limited by the date range.
-                    mSQL = mSQL & " Or Docno in(Select Docno From Arappointpolicy Where Personcode=" & ParamText("code2") & " ) "
+                    ' per "?" marker. The Docno subquery is grouped with the Usercode test, so
+                    ' rows reached through it are limited by the date range as well.
+                    mSQL = mSQL & " Or Docno in(Select Docno From Arappointpolicy Where Personcode=" & ParamText("code2") & " ) ) "
                     mSQL = mSQL & " Order By Docno"
                 Else
                     mSQL = "Select Docno,Days,Times,Arcode,Artitle,Arname,Appointdes,Subject,Location,Arsectordes,Appointstatus,Appointlevel From View_arappointpolicy "
@@ -1153,7 +1163,7 @@ Public Class Frm_repappoint
     Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged
         Label1.Visible = True
         Label2.Visible = True
-        Label3.Visible = True
+        Label3.Visible = False
         Label4.Visible = False
         Label5.Visible = False
         Label6.Visible = False

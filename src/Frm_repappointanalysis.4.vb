@@ -195,6 +195,7 @@ Partial Public Class Frm_repappointanalysis
                 ' A zero total for the year stops here. Exit Sub inside Try still runs Finally,
                 ' which restores the cursor and closes the connection.
                 If myChk = 0 Then
+                    mySqldr.Close()
                     MessageBox.Show(mNotFoundMsg, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     Exit Sub
                 End If
@@ -265,6 +266,7 @@ Partial Public Class Frm_repappointanalysis
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 myChk = 0
@@ -370,6 +372,7 @@ Partial Public Class Frm_repappointanalysis
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 myChk = 0
@@ -719,6 +722,7 @@ Partial Public Class Frm_repappointanalysis
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 myChk = 0
@@ -822,6 +826,7 @@ Partial Public Class Frm_repappointanalysis
                 If TxtCode1.Text = "" Then
                     LabelDes.Text = ""
                 Else
+                    myConn.Close()
                     Call ShowData(TxtCode1.Text)
                 End If
                 myChk = 0

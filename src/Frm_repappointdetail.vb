@@ -190,30 +190,35 @@ Public Class Frm_repappointdetail
             Dim frm As New Frm_seekarsectorcode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
         If RadioButton3.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
         If RadioButton4.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim frm As New Frm_seekappointcode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim frm As New Frm_seekpersoncode
             frm.Location = New System.Drawing.Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myModule.myFormParameterStrA)
         End If
     End Sub
@@ -291,7 +296,7 @@ Public Class Frm_repappointdetail
                 '---------------------------------
                 If myModule.mySqldr.HasRows = True Then
                     TxtCode1.Text = myModule.mySqldr.Item("Arcode")
-                    If myModule.mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(myModule.mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = myModule.mySqldr.Item("Artitle") & " " & myModule.mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -318,7 +323,7 @@ Public Class Frm_repappointdetail
                     ' TxtCode1 gets the name here, not the code, because the name report filters
                     ' with Arname Like on the text of TxtCode1.
                     TxtCode1.Text = myModule.mySqldr.Item("Arname")
-                    If myModule.mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(myModule.mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = myModule.mySqldr.Item("Artitle") & " " & myModule.mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -1186,7 +1191,7 @@ Public Class Frm_repappointdetail
     Private Sub RadioButton7_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton7.CheckedChanged
         Label1.Visible = True
         Label2.Visible = True
-        Label3.Visible = True
+        Label3.Visible = False
         Label4.Visible = False
         Label5.Visible = False
         Label6.Visible = False

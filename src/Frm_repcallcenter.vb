@@ -48,6 +48,10 @@ Public Class Frm_repcallcenter
         SetLanguage()
         mFormtext = MyBase.Text
         Call CleckPermission()
+        If mCanopen = "N" Then
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
+            Exit Sub
+        End If
         Call ClearText()
        
     End Sub
@@ -349,54 +353,63 @@ Public Class Frm_repcallcenter
             Dim X As New Frm_seekarsectorcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton3.Checked = True Then
             Dim X As New Frm_seekarcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton4.Checked = True Then
             Dim X As New Frm_seekarcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim X As New Frm_seekcontactcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim X As New Frm_seekmediacode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked = True Then
             Dim X As New Frm_seekpersoncode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton9.Checked = True Then
             Dim X As New Frm_seekpersoncode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton10.Checked = True Then
             Dim X As New Frm_seekproblemcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton11.Checked = True Then
             Dim X As New Frm_seekarlevelcode
             X.Location = New Point(129, 101)
             X.ShowDialog(Me)
+            X.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
 
@@ -408,6 +421,7 @@ Public Class Frm_repcallcenter
     ''' </summary>
     Private Sub ShowData(ByVal SeekCode As String)
         If SeekCode.Length = 0 Then Exit Sub
+        If myConn IsNot Nothing Then Call myConn.Close()
         Select Case myDatabasetype
             Case DatabaseType.Access
                 myConn = New OleDbConnection
@@ -465,7 +479,7 @@ Public Class Frm_repcallcenter
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arcode")
 
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -492,7 +506,7 @@ Public Class Frm_repcallcenter
                     ' because that report filters on Arname.
                     TxtCode1.Text = mySqldr.Item("Arname")
 
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -649,6 +663,7 @@ Public Class Frm_repcallcenter
                 End If
                 Call mySqldr.Close()
             End If
+            Call myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)

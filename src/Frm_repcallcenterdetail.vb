@@ -217,6 +217,7 @@ Public Class Frm_repcallcenterdetail
             Dim frm As New Frm_seekarsectorcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ' ShowData takes the code left in myFormParameterStrA by the search dialog. If the
             ' value is empty, nothing changes.
             ShowData(myFormParameterStrA)
@@ -225,24 +226,28 @@ Public Class Frm_repcallcenterdetail
             Dim frm As New Frm_seekpersoncode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim frm As New Frm_seekmediacode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton8.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             ShowData(myFormParameterStrA)
         End If
     End Sub
@@ -253,6 +258,8 @@ Public Class Frm_repcallcenterdetail
     Private Sub ShowData(ByVal SeekCode As String)
         ' An empty code leaves the fields untouched and opens no connection.
         If SeekCode.Length = 0 Then Exit Sub
+        Dim prevConn As Object = myConn
+        Dim prevCmd As Object = myCmd
         Select Case myDatabasetype
             Case 0
                 myConn = New System.Data.OleDb.OleDbConnection
@@ -353,7 +360,7 @@ Public Class Frm_repcallcenterdetail
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -378,7 +385,7 @@ Public Class Frm_repcallcenterdetail
                     ' For the customer-name report, TxtCode1 receives Arname rather than Arcode,
                     ' because that report filters on the name.
                     TxtCode1.Text = mySqldr.Item("Arname")
-                    If mySqldr.Item("Arname") <> "" Then
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then
                         LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname")
                     Else
                         LabelDes.Text = ""
@@ -389,11 +396,14 @@ Public Class Frm_repcallcenterdetail
                 End If
                 mySqldr.Close()
             End If
+            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             myConn.Close()
         End Try
+        myConn = prevConn
+        myCmd = prevCmd
     End Sub
 
     Private Sub ToolStripExit_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripExit.Click

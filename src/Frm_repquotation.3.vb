@@ -42,12 +42,14 @@ Partial Public Class Frm_repquotation
             f = New Frm_seekarsectorcode
             f.Location = New System.Drawing.Point(129, 101)
             f.ShowDialog(Me)
+            f.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked Then
             f1 = New Frm_seekarcode
             f1.Location = New System.Drawing.Point(129, 101)
             f1.ShowDialog(Me)
+            f1.Dispose()
             ShowData(myFormParameterStrA)
         End If
         ' RadioButton8 and RadioButton11 share the person lookup, and RadioButton9 and
@@ -56,12 +58,14 @@ Partial Public Class Frm_repquotation
             f2 = New Frm_seekpersoncode
             f2.Location = New System.Drawing.Point(129, 101)
             f2.ShowDialog(Me)
+            f2.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton9.Checked Or RadioButton12.Checked Then
             f3 = New Frm_seeksaleteam
             f3.Location = New System.Drawing.Point(129, 101)
             f3.ShowDialog(Me)
+            f3.Dispose()
             ShowData(myFormParameterStrA)
         End If
     End Sub
@@ -109,7 +113,7 @@ Partial Public Class Frm_repquotation
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arsectorcode")
-                    If mySqldr.Item("Arsectordes") <> "" Then LabelDes.Text = mySqldr.Item("Arsectordes") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Arsectordes")) <> "" Then LabelDes.Text = mySqldr.Item("Arsectordes") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = "" : LabelDes.Text = ""
                 End If
@@ -127,7 +131,7 @@ Partial Public Class Frm_repquotation
                     TxtCode1.Text = mySqldr.Item("Arcode")
                     ' The label shows title and name joined by a space, for example "Mr Smith". A
                     ' blank name clears the label even when a title exists.
-                    If mySqldr.Item("Arname") <> "" Then LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then LabelDes.Text = Convert.ToString(mySqldr.Item("Artitle")) & " " & mySqldr.Item("Arname") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = "" : LabelDes.Text = ""
                 End If
@@ -145,7 +149,7 @@ Partial Public Class Frm_repquotation
                     TxtCode1.Text = mySqldr.Item("Personcode")
                     ' The person description follows the same title-plus-name rule as the customer
                     ' lookup.
-                    If mySqldr.Item("Personname") <> "" Then LabelDes.Text = mySqldr.Item("Persontitle") & " " & mySqldr.Item("Personname") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Personname")) <> "" Then LabelDes.Text = Convert.ToString(mySqldr.Item("Persontitle")) & " " & mySqldr.Item("Personname") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = "" : LabelDes.Text = ""
                 End If
@@ -161,7 +165,7 @@ Partial Public Class Frm_repquotation
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Saleteam")
-                    If mySqldr.Item("Saleteamdes") <> "" Then LabelDes.Text = mySqldr.Item("Saleteamdes") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Saleteamdes")) <> "" Then LabelDes.Text = mySqldr.Item("Saleteamdes") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = "" : LabelDes.Text = ""
                 End If

@@ -173,6 +173,7 @@ Public Class Frm_repquotationdetail
             Dim frm As New Frm_seekstcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         ' Reports 3 and 4 both filter on Salecode, so they share the person lookup.
@@ -180,24 +181,28 @@ Public Class Frm_repquotationdetail
             Dim frm As New Frm_seekpersoncode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim frm As New Frm_seeksaleteam
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton6.Checked = True Then
             Dim frm As New Frm_seekarcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked = True Then
             Dim frm As New Frm_seekarsectorcode
             frm.Location = New Point(129, 101)
             frm.ShowDialog(Me)
+            frm.Dispose()
             Call ShowData(myFormParameterStrA)
         End If
     End Sub
@@ -214,6 +219,7 @@ Public Class Frm_repquotationdetail
 
         ' An empty code opens no connection and changes neither TxtCode1 nor LabelDes.
         If SeekCode.Length = 0 Then Exit Sub
+        If myConn IsNot Nothing Then myConn.Close()
         ' A myDatabasetype of 0, 1 or 2 picks OleDb, SQL Server or MySQL. Every call replaces the
         ' shared myConn and myCmd with new objects.
         Select Case myDatabasetype
@@ -310,7 +316,7 @@ Public Class Frm_repquotationdetail
                 mySqldr.Read()
                 If mySqldr.HasRows = True Then
                     TxtCode1.Text = mySqldr.Item("Arcode")
-                    If mySqldr.Item("Arname") <> "" Then LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname") Else LabelDes.Text = ""
+                    If Convert.ToString(mySqldr.Item("Arname")) <> "" Then LabelDes.Text = mySqldr.Item("Artitle") & " " & mySqldr.Item("Arname") Else LabelDes.Text = ""
                 Else
                     TxtCode1.Text = ""
                     LabelDes.Text = ""

@@ -192,24 +192,28 @@ Public Class Frm_reptaskdetail
             Dim GetData As New Frm_seekarsectorcode
             GetData.Location = New Point(129, 101)
             GetData.ShowDialog(Me)
+            GetData.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton4.Checked = True Then
             Dim GetData As New Frm_seektaskcode
             GetData.Location = New Point(129, 101)
             GetData.ShowDialog(Me)
+            GetData.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton5.Checked = True Then
             Dim GetData As New Frm_seekpersoncode
             GetData.Location = New Point(129, 101)
             GetData.ShowDialog(Me)
+            GetData.Dispose()
             ShowData(myFormParameterStrA)
         End If
         If RadioButton7.Checked = True Then
             Dim GetData As New Frm_seekpersoncode
             GetData.Location = New Point(129, 101)
             GetData.ShowDialog(Me)
+            GetData.Dispose()
             ShowData(myFormParameterStrA)
         End If
     End Sub
@@ -524,6 +528,7 @@ Public Class Frm_reptaskdetail
                     ' new connection that it leaves closed, and Fill below opens and closes that
                     ' connection itself. It refreshes LabelDes for the heading and blanks TxtCode1
                     ' when the code is not found, so the filter then uses an empty code.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -584,6 +589,7 @@ Public Class Frm_reptaskdetail
                 Else
                     ' ShowData must run before this branch queues its parameters, since it empties
                     ' the queue.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -644,6 +650,7 @@ Public Class Frm_reptaskdetail
                 Else
                     ' ShowData must run before this branch queues its parameters, since it empties
                     ' the queue.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then
@@ -765,6 +772,7 @@ Public Class Frm_reptaskdetail
                 Else
                     ' ShowData must run before this branch queues its parameters, since it empties
                     ' the queue.
+                    myConn.Close()
                     ShowData(TxtCode1.Text)
                 End If
                 If myUserLevel = "A" Then

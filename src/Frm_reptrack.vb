@@ -183,6 +183,7 @@ Public Class Frm_reptrack
                 End If
                 If mCanopen = "N" Then
                     myConn.Close()
+                    Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
                 End If
             End If
             myConn.Close()
@@ -304,6 +305,7 @@ Public Class Frm_reptrack
         Dim mySeekpersoncode As New Frm_seekpersoncode()
         mySeekpersoncode.Location = New Point(129, 101)
         mySeekpersoncode.ShowDialog(Me)
+        mySeekpersoncode.Dispose()
         ' The seek dialog returns its choice through the shared myFormParameterStrA. An empty
         ' value leaves the current code untouched.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -651,6 +653,7 @@ Public Class Frm_reptrack
         Dim mySeekpersoncode As New Frm_seekpersoncode()
         mySeekpersoncode.Location = New Point(129, 101)
         mySeekpersoncode.ShowDialog(Me)
+        mySeekpersoncode.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             TxtCode2.Text = myFormParameterStrA
         End If

@@ -11,8 +11,12 @@ Partial Public Class Frm_servicecard
         ' The second AddNewRow ends editing of the row filled in above so it is committed, and
         ' deleting the focused row then discards the blank row that call just opened. Without
         ' these two lines the new item stays an uncommitted new row.
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Item")))))
+        Next
         GridViewDetail.AddNewRow()
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), GridViewDetail.RowCount)
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Item"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Dayappoint"), Date.Now())
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Dayservice"), Date.Now())
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Description"), "")
@@ -49,6 +53,7 @@ Partial Public Class Frm_servicecard
         Dim frm As New Frm_seekpersoncode
         frm.Location = New System.Drawing.Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowPersoncode(myFormParameterStrA)
         End If
@@ -120,7 +125,7 @@ Partial Public Class Frm_servicecard
         Catch ex As Exception
             exError = ex
             MessageBox.Show(mErrorMsg & exError.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-            mySqldr.Close()
+            If mySqldr IsNot Nothing Then mySqldr.Close()
             myConn.Close()
         Finally
             myConn.Close()
@@ -169,6 +174,7 @@ Partial Public Class Frm_servicecard
         Dim frm As New Frm_seekarcode
         frm.Location = New System.Drawing.Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArcode(myFormParameterStrA)
         End If
@@ -242,6 +248,7 @@ Partial Public Class Frm_servicecard
                 TxtArweb.Text = mySqldr.Item("Arweb")
             End If
             mySqldr.Close()
+            myConn.Close()
         Catch ex As Exception
             exError = ex
             MessageBox.Show(mErrorMsg & exError.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
@@ -292,6 +299,7 @@ Partial Public Class Frm_servicecard
         End If
         frm.TxtSeek.Text = str
         frm.ShowDialog(Me)
+        frm.Dispose()
     End Sub
 
 
@@ -313,6 +321,7 @@ Partial Public Class Frm_servicecard
         Dim frm As New Frm_seekpersoncode
         frm.Location = New System.Drawing.Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowPersoncodeservice(myFormParameterStrA)
         End If

@@ -93,6 +93,17 @@ Partial Public Class Frm_task
 
             If myRunDoc = "Y" Then
                 If mChkrundoc = "Y" Then
+                    ' The counter is incremented before it is read, so the row stays locked by this
+                    ' transaction and a second save waits for it.
+                    sqlStr = "Update Docno Set Taskdocrun=Taskdocrun+1"
+                    With myCmd
+                        .CommandType = CommandType.Text
+                        .CommandText = sqlStr
+                        .Connection = myConn
+                        .Transaction = myTr
+                        .Parameters.Clear()
+                        .ExecuteNonQuery()
+                    End With
                     sqlStr = "Select * From Docno"
                     With myCmd
                         .CommandType = CommandType.Text
@@ -103,13 +114,27 @@ Partial Public Class Frm_task
                         mySqldr = .ExecuteReader
                     End With
                     mySqldr.Read()
-                    ' Takes the next document number. For example, if Taskdocrun is 41, the text
-                    ' becomes Taskdocref & RunDigit(42) and 42 is stored back.
+                    ' Takes the next document number. For example, if Taskdocrun was 41, the text
+                    ' becomes Taskdocref & RunDigit(42) and 42 is stored back. Numbers already used
+                    ' in Taskhead are skipped.
                     If mySqldr.HasRows = True Then
-                        TxtDocno.Text = mySqldr.Item("Taskdocref") & RunDigit(mySqldr.Item("Taskdocrun") + 1)
+                        Dim m_sDocref As String = "" & mySqldr.Item("Taskdocref")
                         Dim m_nDocrun As Integer = mySqldr.Item("Taskdocrun")
-                        m_nDocrun += 1
                         mySqldr.Close()
+                        Do
+                            sqlStr = "Select Count(*) From Taskhead Where Docno=@Docno"
+                            With myCmd
+                                .CommandType = CommandType.Text
+                                .CommandText = sqlStr
+                                .Connection = myConn
+                                .Transaction = myTr
+                                .Parameters.Clear()
+                                .Parameters.AddWithValue("@Docno", m_sDocref & RunDigit(m_nDocrun))
+                                If CInt(.ExecuteScalar()) = 0 Then Exit Do
+                            End With
+                            m_nDocrun += 1
+                        Loop
+                        TxtDocno.Text = m_sDocref & RunDigit(m_nDocrun)
                         ' Only the first row is read. The Update has no Where clause, so every row
                         ' in Docno receives the new counter.
                         sqlStr = "Update Docno Set Taskdocrun=" & m_nDocrun & ""
@@ -209,7 +234,7 @@ Partial Public Class Frm_task
             GridViewDetail.MoveFirst()
             Dim I As Integer
             For I = 0 To GridViewDetail.RowCount - 1
-                If GridViewDetail.GetFocusedRowCellValue("Taskdes") <> "" Then
+                If Convert.ToString(GridViewDetail.GetFocusedRowCellValue("Taskdes")) <> "" Then
                     sqlStr = "Insert Into Taskdetail(Docno,Taskitem,Taskdes)"
                     sqlStr = sqlStr & " Values (@Docno,"
                     sqlStr = sqlStr & "@Taskitem,"
@@ -234,7 +259,7 @@ Partial Public Class Frm_task
 
             GridViewPolicy.MoveFirst()
             For I = 0 To GridViewPolicy.RowCount - 1
-                If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
+                If Convert.ToString(GridViewPolicy.GetFocusedRowCellValue("Personcode")) <> "" Then
                     sqlStr = "Insert Into Taskpolicy(Docno,Personcode,Personname)"
                     sqlStr = sqlStr & " Values (@Docno,"
                     sqlStr = sqlStr & "@Personcode,"
@@ -258,7 +283,7 @@ Partial Public Class Frm_task
             GridViewFile.MoveFirst()
             For I = 0 To GridViewFile.RowCount - 1
                 ' A file row is saved when it has either a description or a path.
-                If GridViewFile.GetFocusedRowCellValue("Taskfiledes") <> "" Or GridViewFile.GetFocusedRowCellValue("Taskfilepath") <> "" Then
+                If Convert.ToString(GridViewFile.GetFocusedRowCellValue("Taskfiledes")) <> "" Or Convert.ToString(GridViewFile.GetFocusedRowCellValue("Taskfilepath")) <> "" Then
                     sqlStr = "Insert Into Taskfile(Docno,Taskfileitem,Taskfiledes,Taskfilepath)"
                     sqlStr = sqlStr & " Values (@Docno,"
                     sqlStr = sqlStr & "@Taskfileitem,"

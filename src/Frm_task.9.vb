@@ -76,9 +76,8 @@ Partial Public Class Frm_task
             ReportDoc("Companyname") = myCompanyName
             ReportDoc("Printname") = myUserName
             ReportDoc.RegData(myDataSet)
-            ' The log row is written inside this transaction and committed only after Show or
-            ' Design returns. Any exception before Commit leaves it uncommitted, and the
-            ' connection is then closed without committing.
+            ' The log row is written inside this transaction and committed before Show or
+            ' Design opens, so no lock is held while the window is open.
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
             ' Log action code is "P" for a print and "S" for opening the designer.
             If mChkprintdata = "P" Then
@@ -87,6 +86,7 @@ Partial Public Class Frm_task
                     Case 1 : SaveLogSQLServer(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                     Case 2 : SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "P", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 ReportDoc.Show()
             Else
                 Select Case myDatabasetype
@@ -94,9 +94,9 @@ Partial Public Class Frm_task
                     Case 1 : SaveLogSQLServer(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                     Case 2 : SaveLogMySQL(Me.Text, Me.Name, TxtDocno.Text, "S", "", myConn, myCmd, myTr)
                 End Select
+                myTr.Commit()
                 ReportDoc.Design()
             End If
-            myTr.Commit()
             myConn.Close()
 
         Catch ex As Exception
@@ -124,10 +124,14 @@ Partial Public Class Frm_task
     End Sub
 
     Private Sub BtnAddItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddItem.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewDetail.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewDetail.GetRowCellValue(i, "Taskitem")))))
+        Next
         GridViewDetail.AddNewRow()
-        ' The new item number comes from the current row count. After deletes, numbers can repeat
-        ' or leave gaps until BtmAdj renumbers the rows.
-        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Taskitem"), GridViewDetail.RowCount)
+        ' The new item number is one above the highest existing one. After deletes, numbers can
+        ' leave gaps until BtmAdj renumbers the rows.
+        GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Taskitem"), mMaxItem + 1)
         GridViewDetail.SetFocusedRowCellValue(GridViewDetail.Columns("Taskdes"), "")
     End Sub
 
@@ -160,8 +164,12 @@ Partial Public Class Frm_task
     End Sub
 
     Private Sub BtnAdditemfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdditemfile.Click
+        Dim mMaxItem As Integer = 0
+        For i As Integer = 0 To GridViewFile.RowCount - 1
+            mMaxItem = Math.Max(mMaxItem, CInt(Val(Convert.ToString(GridViewFile.GetRowCellValue(i, "Taskfileitem")))))
+        Next
         GridViewFile.AddNewRow()
-        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfileitem"), GridViewFile.RowCount)
+        GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfileitem"), mMaxItem + 1)
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfiledes"), "")
         GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfilepath"), "")
     End Sub
@@ -185,6 +193,7 @@ Partial Public Class Frm_task
         Dim frm = New Frm_seekpersoncode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         ' The lookup form returns its choice in the shared myFormParameterStrA. A blank or
         ' whitespace-only value means nothing was picked.
         If Trim(myFormParameterStrA).Length > 0 Then
@@ -268,9 +277,8 @@ Partial Public Class Frm_task
     Private Sub RepositoryItemButtonEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles RepositoryItemButtonEdit1.ButtonClick
         OpenFileDialog.Filter = "All files (*.*)|*.*"
         OpenFileDialog.FilterIndex = 1
-        ' The dialog result is not checked; the code tests FileName instead.
-        OpenFileDialog.ShowDialog()
-        If OpenFileDialog.FileName.Length > 0 Then
+        ' The dialog must return OK and FileName must not be empty.
+        If OpenFileDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK AndAlso OpenFileDialog.FileName.Length > 0 Then
             ' The description defaults to the full file name only when it is empty. Len of Nothing
             ' is 0, so a null cell counts as empty. The path is always overwritten.
             If Len(GridViewFile.GetFocusedRowCellValue("Taskfiledes")) = 0 Then GridViewFile.SetFocusedRowCellValue(GridViewFile.Columns("Taskfiledes"), OpenFileDialog.FileName)
@@ -296,6 +304,7 @@ Partial Public Class Frm_task
         Dim frm = New Frm_seekarsectorcode
         frm.Location = New Point(129, 101)
         frm.ShowDialog(Me)
+        frm.Dispose()
         If Trim(myFormParameterStrA).Length > 0 Then
             ShowArsectorcode(myFormParameterStrA)
         End If

@@ -167,7 +167,7 @@ Partial Public Class Frm_task
             GridViewDetail.MoveFirst()
             For i = 0 To GridViewDetail.RowCount - 1
                 ' Rows with an empty description are dropped rather than saved blank.
-                If GridViewDetail.GetFocusedRowCellValue("Taskdes") <> "" Then
+                If Convert.ToString(GridViewDetail.GetFocusedRowCellValue("Taskdes")) <> "" Then
                     mSQL = "Insert Into Taskdetail(Docno,Taskitem,Taskdes)"
                     mSQL = mSQL + " Values (" + BindValue(TxtDocno.Text) + ","
                     mSQL = mSQL & "" & BindValue(GridViewDetail.GetFocusedRowCellValue("Taskitem")) & ","
@@ -199,7 +199,7 @@ Partial Public Class Frm_task
             GridViewPolicy.MoveFirst()
             For i = 0 To GridViewPolicy.RowCount - 1
                 ' A person row is saved only when it has a Personcode.
-                If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
+                If Convert.ToString(GridViewPolicy.GetFocusedRowCellValue("Personcode")) <> "" Then
                     mSQL = "Insert Into Taskpolicy(Docno,Personcode,Personname)"
                     mSQL = mSQL + " Values (" + BindValue(TxtDocno.Text) + ","
                     mSQL = mSQL & "" & BindValue(Convert.ToString(GridViewPolicy.GetFocusedRowCellValue("Personcode"))) & ","
@@ -231,8 +231,8 @@ Partial Public Class Frm_task
             GridViewFile.MoveFirst()
             For i = 0 To GridViewFile.RowCount - 1
                 ' A file row is kept if either its description or its path is filled in.
-                If GridViewFile.GetFocusedRowCellValue("Taskfiledes") <> "" Or _
-                  GridViewFile.GetFocusedRowCellValue("Taskfilepath") <> "" Then
+                If Convert.ToString(GridViewFile.GetFocusedRowCellValue("Taskfiledes")) <> "" Or _
+                  Convert.ToString(GridViewFile.GetFocusedRowCellValue("Taskfilepath")) <> "" Then
                     mSQL = "Insert Into Taskfile(Docno,Taskfileitem,Taskfiledes,Taskfilepath)"
                     mSQL = mSQL + " Values (" + BindValue(TxtDocno.Text) + ","
                     mSQL = mSQL & "" & BindValue(GridViewFile.GetFocusedRowCellValue("Taskfileitem")) & ","

@@ -144,6 +144,7 @@ Partial Public Class Frm_track
         f_seek = New Frm_seektrack
         f_seek.Location = New Point(129, 101)
         f_seek.ShowDialog(Me)
+        f_seek.Dispose()
 
         ' A record is loaded only when myFormParameterStrA is non-blank after the dialog closes.
         If Trim(myModule.myFormParameterStrA).Length > 0 Then
@@ -198,14 +199,15 @@ Partial Public Class Frm_track
             End With
 
             mySqldr.Read()
+            Dim mHasRows As Boolean = mySqldr.HasRows
+            mySqldr.Close()
+            myConn.Close()
             ' With no matching header row, the call-centre record is shown instead.
-            If mySqldr.HasRows = True Then
+            If mHasRows = True Then
                 ShowTrack(TxtRefdoc.Text)
             Else
                 ShowCallcenter(TxtRefdoc.Text)
             End If
-            mySqldr.Close()
-            myConn.Close()
 
         Catch ex As Exception
             MessageBox.Show(mErrorMsg & ex.Message, "Message", MessageBoxButtons.OK, MessageBoxIcon.Warning)

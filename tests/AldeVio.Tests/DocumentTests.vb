@@ -142,6 +142,12 @@ Public Class DocumentTests
                    Dim xReport As StiReport = Preview()
                    Assert.EndsWith("Rep_task.mrt", xReport.ReportFile)
                    Assert.Equal(1, TableRows(xReport, "View_task"))
+                   ' A file row with a description but no path (a null cell) is saved by the edit.
+                   f.GridViewFile.AddNewRow()
+                   f.GridViewFile.SetFocusedRowCellValue(f.GridViewFile.Columns("Taskfileitem"), 1)
+                   f.GridViewFile.SetFocusedRowCellValue(f.GridViewFile.Columns("Taskfiledes"), "Floor plan")
+                   Press(f, Keys.F2)
+                   Assert.Equal("Floor plan|", Row("Select Concat(Taskfiledes,'|',Taskfilepath) From Taskfile Where Docno='00001'"))
                Finally
                    xMain.Close()
                End Try
@@ -166,6 +172,9 @@ Public Class DocumentTests
                    Assert.Equal(50D, f.TxtOpportunities.Value)
                    f.GridViewDetail.FocusedRowHandle = 0
                    f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Part"), "Called, will order")
+                   ' A line added in the grid with its date only has no Part and is not saved.
+                   f.GridViewDetail.AddNewRow()
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Trackday"), Date.Today)
                    Press(f, Keys.F2)
                    Assert.Equal("ไม่มีการป้อนมูลค่า โปรดตรวจสอบ ! ", Messages.Last())
                    Assert.Equal(0, Rows("Select * From Trackhead").Rows.Count)

@@ -69,7 +69,7 @@ Public Class ReportTests
     Public Sub ReportScreensPreviewTheRowsTheirConditionsSelect()
         Ui(Sub()
                Fresh()
-               Seed()
+               Seed("Insert Into Personcode(Personcode,Personname) Values ('P1','Pim');Update Quotationhead Set Salecode='P1' Where Docno='Q1';Update Quotationdetail Set Commission='Y' Where Docno='Q1'")
                Dim xMain As Frm_main = StartMain()
                Try
                    Assert.Equal("AR1;AR3", Cells(Print(xMain, xMain.mnuReparcode, "RadioButton7", "S1"), 0))
@@ -78,8 +78,13 @@ Public Class ReportTests
                    Assert.Equal("CC1", Cells(Print(xMain, xMain.mnuRepcallcenterdetail, "RadioButton1"), 0))
                    Assert.Equal("TR1", Cells(Print(xMain, xMain.mnuReptrack, "RadioButton1"), 0))
                    Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappoint, "RadioButton3", "AR1"), 0))
+                   ' The person's appointments of other days stay out of the day's range.
+                   Exec("Insert Into Arappointpolicy(Docno,Personcode) Values ('AP1','admin'),('AP2','admin')")
+                   Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappoint, "RadioButton6", "admin"), 0))
                    Assert.Equal("AP1", Cells(Print(xMain, xMain.mnuRepappointdetail, "RadioButton1"), 0))
                    Assert.Equal("Q1;Q3", Cells(Print(xMain, xMain.mnuRepquotation, "RadioButton1"), 0))
+                   ' The commission report by sales code keeps each row's customer code.
+                   Assert.Equal("Q1|AR1", Cells(Print(xMain, xMain.mnuRepquotation, "RadioButton11", "P1"), "Docno", "Arcode"))
                    Assert.Equal("Q1", Cells(Print(xMain, xMain.mnuRepquotationdetail, "RadioButton2", "ST1"), 0))
                    Assert.Equal("TK1", Cells(Print(xMain, xMain.mnuReptask, "RadioButton1"), 0))
                    Assert.Equal("TK1", Cells(Print(xMain, xMain.mnuReptaskdetail, "RadioButton1"), 0))
@@ -112,10 +117,30 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub CallCenterAndTrackReportsOpenOnceBesideTheirScreens()
+        Ui(Sub()
+               Fresh()
+               Dim xMain As Frm_main = StartMain()
+               Try
+                   xMain.BtnQ2.PerformClick()
+                   xMain.BtnQ3.PerformClick()
+                   For i = 1 To 2
+                       xMain.mnuRepcallcenter.PerformClick()
+                       xMain.mnuReptrack.PerformClick()
+                   Next
+                   Assert.Single(xMain.MdiChildren.OfType(Of Frm_repcallcenter)())
+                   Assert.Single(xMain.MdiChildren.OfType(Of Frm_reptrack)())
+               Finally
+                   xMain.Close()
+               End Try
+           End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AnalysisReportsHoldTheCountsAndSumsOfThePeriod()
         Ui(Sub()
                Fresh()
-               Seed()
+               Seed("Insert Into Quotationhead(Docno,Days,Arcode,Arname,Totalall,Presalestatus) Values ('Q4',CURDATE()-INTERVAL 2 YEAR+INTERVAL 1 DAY,'AR3','Coco',100,'3')")
                Dim xMain As Frm_main = StartMain()
                Try
                    Assert.Equal("S1|2;S2|1", Cells(Print(xMain, xMain.mnuReparcodeanalysis, "RadioButton6"), "Arsectorcodes", "Totalcount"))
@@ -123,6 +148,16 @@ Public Class ReportTests
                    Assert.Equal(ThisMonth("1"), Cells(Print(xMain, xMain.mnuRepappointanalysis, "RadioButton2"), "Totalcount"))
                    Assert.Equal(ThisMonth("1250.00"), Cells(Print(xMain, xMain.mnuRepquotationanalysis, "RadioButton4"), "ShowTotalall"))
                    Assert.Equal("1;0;0;0;0", Cells(Print(xMain, xMain.mnuReptaskanalysis, "RadioButton1"), "Showquan"))
+
+                   ' The last purchase, two years less a day ago, is 1 year and 11 months old.
+                   xMain.mnuRepquotationanalysis.PerformClick()
+                   Dim s As Frm_repsaleanalysis = xMain.MdiChildren.OfType(Of Frm_repsaleanalysis)().Single()
+                   s.RadioButton11.PerformClick()
+                   s.TxtCode1.Text = "AR3"
+                   s.TxtCode2.Text = "AR3"
+                   Press(s, Keys.F5)
+                   s.Close()
+                   Assert.Equal("AR3|1|11", Cells(Preview(), "ShowArcode", "ShowYearCal", "ShowMonthCal"))
                Finally
                    xMain.Close()
                End Try
