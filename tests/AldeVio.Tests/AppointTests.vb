@@ -4,7 +4,7 @@ Imports System.Threading
 Imports MySql.Data.MySqlClient
 Imports Stimulsoft.Report
 
-''' <summary>Appointments (jobs 4, 89-93): an appointment, the calendar, the search and today's items.</summary>
+''' <summary>Appointments: an appointment, the calendar, the search and today's items.</summary>
 Public Class AppointTests
 
     ''' <summary>An appointment of 'admin' at 09:00 on the day, with one item.</summary>

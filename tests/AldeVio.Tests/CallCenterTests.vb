@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Stimulsoft.Report
 
-''' <summary>Call-center tickets, phone list and product/service information (jobs 78-88), from the main window.</summary>
+''' <summary>Call-center tickets, phone list and product/service information, from the main window.</summary>
 Public Class CallCenterTests
 
     ''' <summary>Focuses the first row of a grid view and double-clicks it.</summary>

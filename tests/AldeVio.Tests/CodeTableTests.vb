@@ -1,5 +1,5 @@
 ''' <summary>
-''' The code-table screens (jobs 24-55), each started from its main-window menu item. The thirteen
+''' The code-table screens, each started from its main-window menu item. The thirteen
 ''' code + description editors share one path: Frm_mediacode's test walks it all by its keys, a Theory
 ''' takes each other one from its menu item; Frm_stcode adds its numbers. The one-column lists likewise.
 ''' </summary>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports MySql.Data.MySqlClient
 Imports Stimulsoft.Report
 
-''' <summary>Customers and quick search (jobs 5, 71-77): Frm_arcode, Frm_arhistory, Frm_seekarcode, Frm_fastdata.</summary>
+''' <summary>Customers and quick search: Frm_arcode, Frm_arhistory, Frm_seekarcode, Frm_fastdata.</summary>
 Public Class CustomerTests
 
     ''' <summary>The main window with customer C01 "Acme Ltd" and its customer screen showing it.</summary>

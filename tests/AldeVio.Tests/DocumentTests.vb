@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports MySql.Data.MySqlClient
 Imports Stimulsoft.Report
 
-''' <summary>Quotations, tasks, tracks and service cards (jobs 94-105), from the main window.</summary>
+''' <summary>Quotations, tasks, tracks and service cards, from the main window.</summary>
 Public Class DocumentTests
 
     ''' <summary>Picks the first row of a seek dialog after its search button, as a double-click does.</summary>

@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 Imports Stimulsoft.Report
 Imports DevExpress.XtraGrid.Views.Grid
 
-''' <summary>Marketing plans, direct mail, messages and notes (jobs 106-117), from the main window.</summary>
+''' <summary>Marketing plans, direct mail, messages and notes, from the main window.</summary>
 Public Class MarketingTests
 
     ''' <summary>The one row of a query, its values joined by "|".</summary>

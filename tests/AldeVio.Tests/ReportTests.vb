@@ -2,7 +2,7 @@ Imports MySql.Data.MySqlClient
 Imports Stimulsoft.Report
 
 ''' <summary>
-''' Report screens and analysis charts (jobs 118-136), opened from the main window's report
+''' Report screens and analysis charts, opened from the main window's report
 ''' drop-downs: the conditions select rows into the preview, the analyses hold the sums.
 ''' </summary>
 Public Class ReportTests

@@ -1,6 +1,6 @@
 Imports MySql.Data.MySqlClient
 
-''' <summary>The seek dialogs (jobs 56-70, 77, 99), each through a screen that opens it.</summary>
+''' <summary>The seek dialogs, each through a screen that opens it.</summary>
 Public Class SeekTests
 
     ''' <summary>The values of the picked column that the last dialog listed, joined by "|".</summary>

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-''' <summary>Jobs 16-22: caption editor, permissions, company, document numbering, program log.</summary>
+''' <summary>Settings screens: caption editor, permissions, company, document numbering, program log.</summary>
 Public Class SettingsTests
 
     Private Function Screen(Of T As Form)(ByVal xMain As Frm_main) As T
