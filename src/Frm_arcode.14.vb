@@ -186,7 +186,7 @@ Partial Public Class Frm_arcode
             End Select
             ' Prefixing "" turns a null or missing Docno into an empty string, so the query finds
             ' no lines instead of failing on the parameter value.
-            myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", CStr("" & GridViewTask.GetFocusedRowCellValue("Docno")))
+            myAdapter.SelectCommand.Parameters.AddWithValue("@Docno", "" & GridViewTask.GetFocusedRowCellValue("Docno"))
 
             Dim myDataSetp As New DataSet
             myAdapter.Fill(myDataSetp, "Taskdetail")

@@ -72,7 +72,7 @@ Partial Public Class Frm_fastdata
                 .Connection = myConn
                 ' Appending an empty string turns a Nothing cell value into an empty string before
                 ' CStr.
-                AddSeekParam(myCmd, "Docno", CStr(GridViewCallcenter.GetFocusedRowCellValue("Docno") & ""))
+                AddSeekParam(myCmd, "Docno", GridViewCallcenter.GetFocusedRowCellValue("Docno") & "")
                 mySqldr = .ExecuteReader
             End With
 
@@ -105,7 +105,7 @@ Partial Public Class Frm_fastdata
 
             ' The adapter's command is new, so the Docno parameter set on myCmd does not carry
             ' over and has to be added again.
-            AddSeekParam(myAdapter.SelectCommand, "Docno", CStr(GridViewCallcenter.GetFocusedRowCellValue("Docno") & ""))
+            AddSeekParam(myAdapter.SelectCommand, "Docno", GridViewCallcenter.GetFocusedRowCellValue("Docno") & "")
 
             myDs = New DataSet
             myAdapter.Fill(myDs, "Callcenterdetail")
