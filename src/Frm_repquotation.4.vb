@@ -1190,7 +1190,7 @@ Partial Public Class Frm_repquotation
                     End With
 
                     Dim XX(500), X(500), YY(500) As Decimal
-                    Dim Azarcode(500), Azarname(500) As String
+                    Dim Azsalecode(500), Azsalename(500) As String
                     Dim I, J As Integer
 
                     I = 0
@@ -1198,8 +1198,8 @@ Partial Public Class Frm_repquotation
                     While mySqldr.Read = True
                         X(I) = mySqldr.Item("Amounts")
 
-                        Azarcode(I) = mySqldr.Item("Salecode")
-                        Azarname(I) = mySqldr.Item("Salename")
+                        Azsalecode(I) = mySqldr.Item("Salecode")
+                        Azsalename(I) = mySqldr.Item("Salename")
                         I = I + 1
                     End While
 
@@ -1207,7 +1207,7 @@ Partial Public Class Frm_repquotation
                         mySqldr.Close()
                         mSQL = "Select Sum(Totalall) As Totalalls, Sum(Remain) As Remains From Quotationhead "
                         mSQL &= " Where Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
-                        mSQL &= " And  Salecode='" & SqlText(Azarcode(J)) & "' "
+                        mSQL &= " And  Salecode='" & SqlText(Azsalecode(J)) & "' "
                         With myCmd
                             .CommandType = CommandType.Text
                             .CommandText = mSQL
@@ -1233,13 +1233,13 @@ Partial Public Class Frm_repquotation
 
                     For J = 0 To I
                         If mySqldr.HasRows = True Then
-                            If Trim(Azarcode(J)).Length <> 0 Then
+                            If Trim(Azsalecode(J)).Length <> 0 Then
                                 mRowFrom = mDataTable.NewRow
                                 mRowFrom.Item("Totalall") = XX(J)
                                 mRowFrom.Item("Amount") = X(J)
                                 mRowFrom.Item("Remain") = YY(J)
-                                mRowFrom.Item("Salecode") = Azarcode(J)
-                                mRowFrom.Item("Salename") = Azarname(J)
+                                mRowFrom.Item("Salecode") = Azsalecode(J)
+                                mRowFrom.Item("Salename") = Azsalename(J)
                                 mDataTable.Rows.Add(mRowFrom)
                             End If
                         End If
@@ -1263,7 +1263,7 @@ Partial Public Class Frm_repquotation
                     End With
 
                     Dim XTotal(500), Xamount(500), XRemain(500) As Decimal
-                    Dim Xarcode(500), Xarname(500) As String
+                    Dim Xsalecode(500), Xsalename(500) As String
                     Dim I, J As Integer
 
                     I = 0
@@ -1271,8 +1271,8 @@ Partial Public Class Frm_repquotation
                     While mySqldr.Read = True
                         Xamount(I) = mySqldr.Item("Amounts")
 
-                        Xarcode(I) = mySqldr.Item("Salecode")
-                        Xarname(I) = mySqldr.Item("Salename")
+                        Xsalecode(I) = mySqldr.Item("Salecode")
+                        Xsalename(I) = mySqldr.Item("Salename")
                         I = I + 1
                     End While
 
@@ -1280,7 +1280,7 @@ Partial Public Class Frm_repquotation
                         mySqldr.Close()
                         mSQL = "Select Sum(Totalall) As Totalalls, Sum(Remain) As Remains From Quotationhead "
                         mSQL &= " Where Days Between" & SeekDate(Txtdaybegin.DateTime) & " And " & SeekDate(Txtdayend.DateTime) & " "
-                        mSQL &= " And  Salecode='" & SqlText(Xarcode(J)) & "' "
+                        mSQL &= " And  Salecode='" & SqlText(Xsalecode(J)) & "' "
                         With myCmd
                             .CommandType = CommandType.Text
                             .CommandText = mSQL
@@ -1306,13 +1306,13 @@ Partial Public Class Frm_repquotation
 
                     For J = 0 To I
                         If mySqldr.HasRows = True Then
-                            If Trim(Xarcode(J)).Length <> 0 Then
+                            If Trim(Xsalecode(J)).Length <> 0 Then
                                 mRowFrom = mDataTable.NewRow
                                 mRowFrom.Item("Totalall") = XTotal(J)
                                 mRowFrom.Item("Amount") = Xamount(J)
                                 mRowFrom.Item("Remain") = XRemain(J)
-                                mRowFrom.Item("Salecode") = Xarcode(J)
-                                mRowFrom.Item("Salename") = Xarname(J)
+                                mRowFrom.Item("Salecode") = Xsalecode(J)
+                                mRowFrom.Item("Salename") = Xsalename(J)
                                 mDataTable.Rows.Add(mRowFrom)
                             End If
                         End If

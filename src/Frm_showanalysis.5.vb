@@ -70,7 +70,7 @@ Partial Public Class Frm_showanalysis
                 .Connection = myConn
                 mySqldr = .ExecuteReader()
             End With
-            Dim myselectterritory(100) As String
+            Dim myselectstcode(100) As String
 
             Dim u_Maxncount As Integer = 0
             Dim u_count As Integer
@@ -82,7 +82,7 @@ Partial Public Class Frm_showanalysis
                 If u_count <= 10 Then
                     If mySqldr.Item("Stcode") <> "" Then
                         strdiv = strdiv + mySqldr.Item("Totalamount")
-                        myselectterritory(u_Maxncount) = mySqldr.Item("Stcode")
+                        myselectstcode(u_Maxncount) = mySqldr.Item("Stcode")
                     End If
                     ' The slot advances even for an empty Stcode, so slot positions follow rank
                     ' and that slot stays unset.
@@ -102,7 +102,7 @@ Partial Public Class Frm_showanalysis
                 strparam = "@Stcode"
             End If
             For u_i As Integer = 0 To 9
-                strstcode = myselectterritory(u_i)
+                strstcode = myselectstcode(u_i)
                 strsql1 = "Select *  From Stcode "
                 strsql1 = strsql1 & " Where Stcode=" & strparam & " "
                 With myCmd

@@ -15,7 +15,7 @@ Partial Public Class Frm_showanalysis
         Dim myMySQ As MySql.Data.MySqlClient.MySqlDataReader
 
         Dim myDr As DataRow
-        Dim myDescrip, mDocno1 As String
+        Dim myDescrip, mArsectorcode1 As String
         Dim myz, a, Docnos As Integer
         Dim mParamName As String
         Select Case myDatabasetype
@@ -77,7 +77,7 @@ Partial Public Class Frm_showanalysis
                 mySqldr = .ExecuteReader
             End With
 
-            Dim mDocno(100) As String
+            Dim mArsectorcode(100) As String
             myz = 0
             Docnos = 0
             Do While mySqldr.Read()
@@ -87,7 +87,7 @@ Partial Public Class Frm_showanalysis
                 If z <= 10 Then
                     If mySqldr.Item("Arsectorcode") <> "" Then
                         Docnos = Docnos + mySqldr.Item("Docnos")
-                        mDocno(myz) = mySqldr.Item("Arsectorcode")
+                        mArsectorcode(myz) = mySqldr.Item("Arsectorcode")
                     End If
                     myz = myz + 1
                 End If
@@ -96,7 +96,7 @@ Partial Public Class Frm_showanalysis
 
             ' This fills at most five chart rows, from the busiest slots downward.
             For i = 0 To 4
-                mDocno1 = mDocno(i)
+                mArsectorcode1 = mArsectorcode(i)
                 myStr = "Select *  From Arsectorcode "
                 myStr = myStr & " Where Arsectorcode=" & mParamName & " "
 
@@ -104,7 +104,7 @@ Partial Public Class Frm_showanalysis
                     .CommandType = CommandType.Text
                     .CommandText = myStr  'Set   CommandText
                     .Connection = myConn   'Set   Connection
-                    AddSectorParam(mDocno1)
+                    AddSectorParam(mArsectorcode1)
                     mySqldr = .ExecuteReader
                 End With
 
@@ -118,7 +118,7 @@ Partial Public Class Frm_showanalysis
                 End If
                 mySqldr.Close()
 
-                If mDocno1 <> "" Then
+                If mArsectorcode1 <> "" Then
                     myStr = "Select  Count(Docno) As Docnos  From Callcenterhead "
                     myStr = myStr & " Where Year(Days) =" & mYear & "  "
                     myStr = myStr & " And Arsectorcode=" & mParamName & " "
@@ -126,14 +126,14 @@ Partial Public Class Frm_showanalysis
                         .CommandType = CommandType.Text
                         .CommandText = myStr  'Set   CommandText
                         .Connection = myConn   'Set   Connection
-                        AddSectorParam(mDocno1)
+                        AddSectorParam(mArsectorcode1)
                         mySqldr = .ExecuteReader
                     End With
                     mySqldr.Read()
                     If mySqldr.HasRows = True Then
                         If mySqldr.Item("Docnos") > 0 Then
                             myDr = myDt.NewRow()
-                            myDr("Arsectorcodes") = mDocno1
+                            myDr("Arsectorcodes") = mArsectorcode1
                             myDr("Arsectordess") = myDescrip
                             myDr("Totalcount") = mySqldr.Item("Docnos")
                             If Docnos <> 0 Then
