@@ -199,17 +199,19 @@ Public Class Frm_arhistory
                 HobbyText = ComboHobby.Text
             End If
 
-            myFormParameterStrA = TxtHistorylinkID.Value & "," & "" & Mid(ComboSex.Text, 1, 1) & "," & _
-                                  "" & Mid(ComboMarrystatus.Text, 1, 1) & "," & _
-                                  "" & TxtChildNo.Value & "," & _
-                                  "" & Mid(ComboEducation.Text, 1, 1) & "," & _
-                                  "" & TxtIncomepermonth.Value & "," & _
-                                  "" & NationalityText & "," & _
-                                  "" & OriginText & "," & _
-                                  "" & RelegationText & "," & _
-                                  "" & OccupationText & "," & _
-                                  "" & TxtIDCardNo.Text & "," & _
-                                  "" & TxtVisaNo.Text & "," & HobbyText
+            ' Fields are joined by a line feed, which cannot be typed in these boxes (Enter moves to
+            ' the next box), so a comma typed in a text field stays in that field.
+            myFormParameterStrA = TxtHistorylinkID.Value & vbLf & "" & Mid(ComboSex.Text, 1, 1) & vbLf & _
+                                  "" & Mid(ComboMarrystatus.Text, 1, 1) & vbLf & _
+                                  "" & TxtChildNo.Value & vbLf & _
+                                  "" & Mid(ComboEducation.Text, 1, 1) & vbLf & _
+                                  "" & TxtIncomepermonth.Value & vbLf & _
+                                  "" & NationalityText & vbLf & _
+                                  "" & OriginText & vbLf & _
+                                  "" & RelegationText & vbLf & _
+                                  "" & OccupationText & vbLf & _
+                                  "" & TxtIDCardNo.Text & vbLf & _
+                                  "" & TxtVisaNo.Text & vbLf & HobbyText
 
 
             Me.Close()

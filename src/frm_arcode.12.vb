@@ -98,8 +98,8 @@ Partial Public Class Frm_arcode
         End If
 
         ' Fields are read by position 0 to 12, so the string must hold exactly these 13 values in
-        ' this order, none of them containing a comma.
-        myRowArray = Split(myFormParameterStrA, ",", )
+        ' this order, separated by line feeds.
+        myRowArray = Split(myFormParameterStrA, vbLf, )
 
         HistorylinkID = myRowArray(0)
         Sex = myRowArray(1)

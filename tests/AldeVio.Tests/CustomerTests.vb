@@ -37,6 +37,11 @@ Public Class CustomerTests
                        f.TxtArcontactname.Text = xName
                        f.BtnAddContactitem.PerformClick()
                    Next
+                   OnForm(Of Frm_arhistory)(Sub(h)
+                                                h.ComboOccupation.Text = "Sales, retail"
+                                                Press(h, Keys.F2)
+                                            End Sub)
+                   f.BtnAddHistory.PerformClick()
                    f.GridViewLike.SetFocusedRowCellValue(f.GridViewLike.Columns("Likecode"), "L1")
                    f.GridViewComments.SetFocusedRowCellValue(f.GridViewComments.Columns("Arcomments"), "Pays on time")
                    f.GridViewDoclink.SetFocusedRowCellValue(f.GridViewDoclink.Columns("Doclinkfilepath"), "C:\Docs\contract.pdf")
@@ -46,6 +51,7 @@ Public Class CustomerTests
                    Assert.Equal({"00001", "Acme Ltd", "2"}, Rows("Select Arcode,Arname,Policylevel From Arcode").Rows(0).ItemArray)
                    Assert.Equal({"1 Somchai", "2 Suda"}, Rows("Select Concat(Arcontactitem,' ',Arcontactname) From Arcontact Order By 1").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
                    Assert.Equal({"L1", "Golf"}, Rows("Select Likecode,Likedes From Arlike").Rows(0).ItemArray)
+                   Assert.Equal({"Sales, retail", ""}, Rows("Select Occupation,Hobby From Arhistory").Rows(0).ItemArray)
                    Assert.Equal({1, "Pays on time"}, Rows("Select Arcommentsitem,Arcomments From Arcomments").Rows(0).ItemArray)
                    Assert.Equal("C:\Docs\contract.pdf", Rows("Select Doclinkfilepath From Ardoclink").Rows(0)(0))
                    Assert.Equal("Administrator", Rows("Select Personname From Arpolicy Where Arcode='00001'").Rows(0)(0))
@@ -82,11 +88,12 @@ Public Class CustomerTests
                                                 h.ComboMarrystatus.SelectedIndex = 1
                                                 h.ComboHobby.SelectedIndex = 0
                                                 h.TxtIDCardNo.Text = "3100"
+                                                h.ComboOccupation.Text = "Sales, retail"
                                                 Press(h, Keys.F2)
                                             End Sub)
                    f.BtnHistory.PerformClick()
                    Press(f, Keys.F2)
-                   Assert.Equal({"P01", "F", "2", "Golf", "3100"}, Rows("Select Arcode,Sex,Marrystatus,Hobby,IDCardNo From Arhistory").Rows(0).ItemArray)
+                   Assert.Equal({"P01", "F", "2", "Golf", "3100", "Sales, retail"}, Rows("Select Arcode,Sex,Marrystatus,Hobby,IDCardNo,Occupation From Arhistory").Rows(0).ItemArray)
                    Assert.Equal(1, Rows("Select HistorylinkID From Arcode").Rows(0)(0))
                Finally
                    xMain.Close()
