@@ -22,6 +22,7 @@ Public Class CustomerTests
         Ui(Sub()
                Fresh()
                Exec("Insert Into Likecode Values ('L1','Golf')")
+               Exec("Insert Into Unlikecode Values ('U1','Noise')")
                Dim xMain As Frm_main = StartMain()
                Try
                    xMain.ToolsBtnArcode.PerformClick()
@@ -43,6 +44,10 @@ Public Class CustomerTests
                                             End Sub)
                    f.BtnAddHistory.PerformClick()
                    f.GridViewLike.SetFocusedRowCellValue(f.GridViewLike.Columns("Likecode"), "L1")
+                   For Each xCode As String In {"U9", "U1"}
+                       f.GridViewUnlike.SetFocusedRowCellValue(f.GridViewUnlike.Columns("Unlikecode"), xCode)
+                   Next
+                   Assert.Equal("Noise", f.GridViewUnlike.GetFocusedRowCellValue("Unlikedes"))
                    f.GridViewComments.SetFocusedRowCellValue(f.GridViewComments.Columns("Arcomments"), "Pays on time")
                    f.GridViewDoclink.SetFocusedRowCellValue(f.GridViewDoclink.Columns("Doclinkfilepath"), "C:\Docs\contract.pdf")
                    f.ComboPolicylevel.SelectedIndex = 1
