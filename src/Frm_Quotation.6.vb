@@ -172,6 +172,17 @@ Partial Public Class Frm_quotation
         Cmd.Parameters.Add(Prm)
     End Sub
 
+    ' Adds the value to myCmd as its next parameter and returns the marker to write in the
+    ' statement. OLE DB binds by position, so values are added in the order they appear.
+    Private Function AddSqlParameter(ByVal Value As Object) As String
+        Dim Cmd As IDbCommand = CType(myCmd, IDbCommand)
+        Dim Prm As IDbDataParameter = Cmd.CreateParameter()
+        Prm.ParameterName = "@p" & Cmd.Parameters.Count
+        Prm.Value = Value
+        Cmd.Parameters.Add(Prm)
+        Return SqlParam(Mid(Prm.ParameterName, 2))
+    End Function
+
     Private Sub BtnSeek_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSeek.Click
         Dim Frm_seekquotation As New Frm_seekquotation
         Frm_seekquotation.Location = New Point(129, 101)

@@ -38,12 +38,13 @@ Partial Public Class Frm_quotation
                 .Open()
             End With
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
-            mySQL = "Select * From  Quotationhead Where Docno='" & TxtDocno.Text & "'"
+            mySQL = "Select * From  Quotationhead Where Docno=" & SqlParam("Docno")
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = mySQL
                 .Connection = myConn
                 .Transaction = myTr
+                AddDocnoParameter()
                 mySqldr = .ExecuteReader
             End With
             mySqldr.Read()
@@ -54,43 +55,44 @@ Partial Public Class Frm_quotation
                 Exit Sub
             End If
             mySqldr.Close()
+            myCmd.Parameters.Clear()
             mySQL = "Update Quotationhead Set "
-            mySQL = mySQL & "Days='" & CheckDate(TxtDays.DateTime) & "',"
-            mySQL = mySQL & "Times='" & TxtTimes.Text & "',"
-            mySQL = mySQL & "Arsectorcode='" & TxtArsectorcode.Text & "',"
-            mySQL = mySQL & "Arsectordes='" & TxtArsectordes.Text & "',"
-            mySQL = mySQL & "Arcode='" & TxtArcode.Text & "',"
-            mySQL = mySQL & "Artitle='" & TxtArtitle.Text & "',"
-            mySQL = mySQL & "Arname='" & TxtArname.Text & "',"
-            mySQL = mySQL & "Araddr1='" & TxtAraddr1.Text & "',"
-            mySQL = mySQL & "Araddr2='" & TxtAraddr2.Text & "',"
-            mySQL = mySQL & "Artel='" & TxtArtel.Text & "',"
-            mySQL = mySQL & "Arfax='" & TxtArfax.Text & "',"
-            mySQL = mySQL & "Armail='" & TxtArmail.Text & "',"
-            mySQL = mySQL & " Saletype='" & Mid(ComboSaletype.Text, 1, 1) & "',"
-            mySQL = mySQL & "Dateline='" & CheckDate(TxtDateline.DateTime) & "',"
-            mySQL = mySQL & "Sendday='" & CheckDate(TxtSendday.DateTime) & "',"
-            mySQL = mySQL & " Taxtype='" & Mid(ComboTaxtype.Text, 1, 1) & "',"
-            mySQL = mySQL & "Taxrate=" & CStr(TxtTaxrate.Value) & ","
-            mySQL = mySQL & "Totalamount=" & CStr(TxtTotalamount.Value) & ","
-            mySQL = mySQL & "Reducepercent=" & CStr(TxtReducepercent.Value) & ","
-            mySQL = mySQL & "Totalreduce=" & CStr(TxtTotalreduce.Value) & ","
-            mySQL = mySQL & "Totalall=" & CStr(TxtTotalall.Value) & ","
-            mySQL = mySQL & "Totaltrade=" & CStr(TxtTotaltrade.Value) & ","
-            mySQL = mySQL & "Totaltax=" & CStr(TxtTotaltax.Value) & ","
-            mySQL = mySQL & "Comments='" & TxtComments.Text & "',"
-            mySQL = mySQL & "Condition1='" & TxtCondition1.Text & "',"
-            mySQL = mySQL & "Condition2='" & TxtCondition2.Text & "',"
-            mySQL = mySQL & "Condition3='" & TxtCondition3.Text & "',"
-            mySQL = mySQL & "Salecode='" & TxtSalecode.Text & "',"
-            mySQL = mySQL & "Salename='" & TxtSalename.Text & "',"
-            mySQL = mySQL & "Saleteam='" & TxtSaleteam.Text & "',"
-            mySQL = mySQL & " Presalestatus='" & Mid(ComboPresalestatus.Text, 1, 1) & "',"
-            mySQL = mySQL & " Paystatus='" & Mid(ComboPaystatus.Text, 1, 1) & "',"
-            mySQL = mySQL & "Remain=" & CStr(TxtRemain.Value) & ","
-            mySQL = mySQL & " Usercode='" & myUserCode & "',"
-            mySQL = mySQL & " Policylevel='" & Mid(ComboPolicylevel.Text, 1, 1) & "' "
-            mySQL = mySQL & " Where Docno='" & TxtDocno.Text & "'"
+            mySQL = mySQL & "Days=" & AddSqlParameter(CheckDate(TxtDays.DateTime)) & ","
+            mySQL = mySQL & "Times=" & AddSqlParameter(TxtTimes.Text) & ","
+            mySQL = mySQL & "Arsectorcode=" & AddSqlParameter(TxtArsectorcode.Text) & ","
+            mySQL = mySQL & "Arsectordes=" & AddSqlParameter(TxtArsectordes.Text) & ","
+            mySQL = mySQL & "Arcode=" & AddSqlParameter(TxtArcode.Text) & ","
+            mySQL = mySQL & "Artitle=" & AddSqlParameter(TxtArtitle.Text) & ","
+            mySQL = mySQL & "Arname=" & AddSqlParameter(TxtArname.Text) & ","
+            mySQL = mySQL & "Araddr1=" & AddSqlParameter(TxtAraddr1.Text) & ","
+            mySQL = mySQL & "Araddr2=" & AddSqlParameter(TxtAraddr2.Text) & ","
+            mySQL = mySQL & "Artel=" & AddSqlParameter(TxtArtel.Text) & ","
+            mySQL = mySQL & "Arfax=" & AddSqlParameter(TxtArfax.Text) & ","
+            mySQL = mySQL & "Armail=" & AddSqlParameter(TxtArmail.Text) & ","
+            mySQL = mySQL & " Saletype=" & AddSqlParameter(Mid(ComboSaletype.Text, 1, 1)) & ","
+            mySQL = mySQL & "Dateline=" & AddSqlParameter(CheckDate(TxtDateline.DateTime)) & ","
+            mySQL = mySQL & "Sendday=" & AddSqlParameter(CheckDate(TxtSendday.DateTime)) & ","
+            mySQL = mySQL & " Taxtype=" & AddSqlParameter(Mid(ComboTaxtype.Text, 1, 1)) & ","
+            mySQL = mySQL & "Taxrate=" & AddSqlParameter(TxtTaxrate.Value) & ","
+            mySQL = mySQL & "Totalamount=" & AddSqlParameter(TxtTotalamount.Value) & ","
+            mySQL = mySQL & "Reducepercent=" & AddSqlParameter(TxtReducepercent.Value) & ","
+            mySQL = mySQL & "Totalreduce=" & AddSqlParameter(TxtTotalreduce.Value) & ","
+            mySQL = mySQL & "Totalall=" & AddSqlParameter(TxtTotalall.Value) & ","
+            mySQL = mySQL & "Totaltrade=" & AddSqlParameter(TxtTotaltrade.Value) & ","
+            mySQL = mySQL & "Totaltax=" & AddSqlParameter(TxtTotaltax.Value) & ","
+            mySQL = mySQL & "Comments=" & AddSqlParameter(TxtComments.Text) & ","
+            mySQL = mySQL & "Condition1=" & AddSqlParameter(TxtCondition1.Text) & ","
+            mySQL = mySQL & "Condition2=" & AddSqlParameter(TxtCondition2.Text) & ","
+            mySQL = mySQL & "Condition3=" & AddSqlParameter(TxtCondition3.Text) & ","
+            mySQL = mySQL & "Salecode=" & AddSqlParameter(TxtSalecode.Text) & ","
+            mySQL = mySQL & "Salename=" & AddSqlParameter(TxtSalename.Text) & ","
+            mySQL = mySQL & "Saleteam=" & AddSqlParameter(TxtSaleteam.Text) & ","
+            mySQL = mySQL & " Presalestatus=" & AddSqlParameter(Mid(ComboPresalestatus.Text, 1, 1)) & ","
+            mySQL = mySQL & " Paystatus=" & AddSqlParameter(Mid(ComboPaystatus.Text, 1, 1)) & ","
+            mySQL = mySQL & "Remain=" & AddSqlParameter(TxtRemain.Value) & ","
+            mySQL = mySQL & " Usercode=" & AddSqlParameter(myUserCode) & ","
+            mySQL = mySQL & " Policylevel=" & AddSqlParameter(Mid(ComboPolicylevel.Text, 1, 1)) & " "
+            mySQL = mySQL & " Where Docno=" & AddSqlParameter(TxtDocno.Text)
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = mySQL
@@ -100,12 +102,13 @@ Partial Public Class Frm_quotation
             End With
 
             mySQL = "Delete From Quotationdetail "
-            mySQL = mySQL & "Where Docno='" & TxtDocno.Text & "'"
+            mySQL = mySQL & "Where Docno=" & SqlParam("Docno")
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = mySQL
                 .Connection = myConn
                 .Transaction = myTr
+                AddDocnoParameter()
                 .ExecuteNonQuery()
             End With
 
@@ -115,21 +118,22 @@ Partial Public Class Frm_quotation
             For i = 0 To GridViewDetail.RowCount - 1
                 If GridViewDetail.GetFocusedRowCellValue("Stcode") <> "" Then
                     mi = mi + 1
+                    myCmd.Parameters.Clear()
                     mySQL = "Insert Into Quotationdetail(Docno,Item,Stcode,Stdes,Commission,"
                     mySQL = mySQL & " Stcount,SN,Quan,Price,Sumprice,Reduceitempercent,ReduceItem,Amount)"
-                    mySQL = mySQL & " Values ('" & TxtDocno.Text & "',"
-                    mySQL = mySQL & "" & CStr(mi) & ","
-                    mySQL = mySQL & "'" & GridViewDetail.GetFocusedRowCellValue("Stcode") & "',"
-                    mySQL = mySQL & "'" & GridViewDetail.GetFocusedRowCellValue("Stdes") & "',"
-                    mySQL = mySQL & "'" & Mid(CStr(GridViewDetail.GetFocusedRowCellValue("Commission")), 1, 1) & "',"
-                    mySQL = mySQL & "'" & GridViewDetail.GetFocusedRowCellValue("Stcount") & "',"
-                    mySQL = mySQL & "'" & GridViewDetail.GetFocusedRowCellValue("SN") & "',"
-                    mySQL = mySQL & "" & GridViewDetail.GetFocusedRowCellValue("Quan") & ","
-                    mySQL = mySQL & "" & GridViewDetail.GetFocusedRowCellValue("Price") & ","
-                    mySQL = mySQL & "" & GridViewDetail.GetFocusedRowCellValue("Sumprice") & ","
-                    mySQL = mySQL & "" & GridViewDetail.GetFocusedRowCellValue("Reduceitempercent") & ","
-                    mySQL = mySQL & "" & GridViewDetail.GetFocusedRowCellValue("ReduceItem") & ","
-                    mySQL = mySQL & "" & GridViewDetail.GetFocusedRowCellValue("Amount") & ")"
+                    mySQL = mySQL & " Values (" & AddSqlParameter(TxtDocno.Text) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(mi) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("Stcode") & "") & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("Stdes") & "") & ","
+                    mySQL = mySQL & "" & AddSqlParameter(Mid(CStr(GridViewDetail.GetFocusedRowCellValue("Commission")), 1, 1)) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("Stcount") & "") & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("SN") & "") & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("Quan")) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("Price")) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("Sumprice")) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("Reduceitempercent")) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("ReduceItem")) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewDetail.GetFocusedRowCellValue("Amount")) & ")"
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = mySQL
@@ -143,38 +147,37 @@ Partial Public Class Frm_quotation
             GridViewDetail.MoveFirst()
 
             mySQL = "Delete From Quotationpolicy "
-            mySQL = mySQL & "Where Docno='" & TxtDocno.Text & "'"
+            mySQL = mySQL & "Where Docno=" & SqlParam("Docno")
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = mySQL
                 .Connection = myConn
                 .Transaction = myTr
+                AddDocnoParameter()
                 .ExecuteNonQuery()
             End With
 
             mySQL = "Delete From Quotationfile "
-            mySQL = mySQL & "Where Docno='" & TxtDocno.Text & "'"
+            mySQL = mySQL & "Where Docno=" & SqlParam("Docno")
             With myCmd
                 .CommandType = CommandType.Text
                 .CommandText = mySQL
                 .Connection = myConn
                 .Transaction = myTr
+                AddDocnoParameter()
                 .ExecuteNonQuery()
             End With
 
             GridViewFile.MoveFirst()
             For i = 0 To GridViewFile.RowCount - 1
                 If GridViewFile.GetFocusedRowCellValue("Qfiledes") <> "" Or GridViewFile.GetFocusedRowCellValue("Qfilepath") <> "" Then
+                    myCmd.Parameters.Clear()
                     mySQL = "Insert Into Quotationfile(Docno,Qfileitem,Qfiledes,Qfilepath)"
-                    mySQL = mySQL & " Values ('" & TxtDocno.Text & "',"
-                    mySQL = mySQL & "" & GridViewFile.GetFocusedRowCellValue("Qfileitem") & ","
-                    mySQL = mySQL & "'" & GridViewFile.GetFocusedRowCellValue("Qfiledes") & "',"
-                    If myDatabasetype = 2 Then
-                        Dim mpath As String = Replace(CStr(GridViewFile.GetFocusedRowCellValue("Qfilepath")), "\", "\\")
-                        mySQL = mySQL & "'" & mpath & "')"
-                    Else
-                        mySQL = mySQL & "'" & GridViewFile.GetFocusedRowCellValue("Qfilepath") & "')"
-                    End If
+                    mySQL = mySQL & " Values (" & AddSqlParameter(TxtDocno.Text) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewFile.GetFocusedRowCellValue("Qfileitem")) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewFile.GetFocusedRowCellValue("Qfiledes") & "") & ","
+                    ' The path goes in as it is: a parameter needs no backslash doubling for MySQL.
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewFile.GetFocusedRowCellValue("Qfilepath") & "") & ")"
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = mySQL
@@ -190,10 +193,11 @@ Partial Public Class Frm_quotation
             GridViewPolicy.MoveFirst()
             For i = 0 To GridViewPolicy.RowCount - 1
                 If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
+                    myCmd.Parameters.Clear()
                     mySQL = "Insert Into Quotationpolicy(Docno,Personcode,Personname)"
-                    mySQL = mySQL & " Values ('" & TxtDocno.Text & "',"
-                    mySQL = mySQL & "'" & GridViewPolicy.GetFocusedRowCellValue("Personcode") & "',"
-                    mySQL = mySQL & "'" & GridViewPolicy.GetFocusedRowCellValue("Personname") & "')"
+                    mySQL = mySQL & " Values (" & AddSqlParameter(TxtDocno.Text) & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewPolicy.GetFocusedRowCellValue("Personcode") & "") & ","
+                    mySQL = mySQL & "" & AddSqlParameter(GridViewPolicy.GetFocusedRowCellValue("Personname") & "") & ")"
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = mySQL
@@ -206,6 +210,8 @@ Partial Public Class Frm_quotation
             Next i
             GridViewPolicy.MoveFirst()
 
+            ' The log helpers reuse myCmd, so the last statement's parameters are removed first.
+            myCmd.Parameters.Clear()
             Select Case myDatabasetype
                 Case 0
                     SaveLogAccess(Me.Text, Me.Name,

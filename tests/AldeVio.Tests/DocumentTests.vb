@@ -75,6 +75,11 @@ Public Class DocumentTests
                    Assert.EndsWith("Rep_quotationtax.mrt", xReport.ReportFile)
                    Assert.Equal("สองร้อยหกสิบเจ็ดบาทห้าสิบสตางค์", xReport("Thaibaht"))
                    Assert.Equal({1, 2}, {TableRows(xReport, "Quotationhead"), TableRows(xReport, "Quotationdetail")})
+                   f.TxtComments.Text = "Bob's offer"
+                   f.GridViewDetail.FocusedRowHandle = 0
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Stdes"), "Desk's top")
+                   Press(f, Keys.F2)
+                   Assert.Equal("Bob's offer|Desk's top", Row("Select Comments,Stdes From Quotationhead h Join Quotationdetail d On d.Docno=h.Docno And d.Item=1"))
                Finally
                    xMain.Close()
                End Try
