@@ -74,25 +74,25 @@ Partial Public Class Frm_callcenter
 
                 mySqlDr.Read()
                 If mySqlDr.HasRows = True Then
-                    ' A NULL column cannot convert to String and throws. Control then jumps to the
-                    ' Catch, and only the fields assigned before it stay filled.
+                    ' Convert.ToString turns a NULL column into an empty field, so the fill goes on
+                    ' to the last field.
                     TxtArcode.Text = mySqlDr("Arcode")
-                    TxtArtitle.Text = mySqlDr("Artitle")
-                    TxtArname.Text = mySqlDr("Arname")
-                    TxtAraddr1.Text = mySqlDr("Araddr1")
-                    TxtAraddr2.Text = mySqlDr("Araddr2")
-                    ComboArprovince.Text = mySqlDr("Arprovince")
-                    TxtArpostcode.Text = mySqlDr("Arpostcode")
-                    TxtArtel.Text = mySqlDr("Artel")
-                    TxtArmobile.Text = mySqlDr("Armobile")
-                    TxtArfax.Text = mySqlDr("Arfax")
-                    TxtArmail.Text = mySqlDr("Armail")
-                    TxtArweb.Text = mySqlDr("Arweb")
+                    TxtArtitle.Text = Convert.ToString(mySqlDr("Artitle"))
+                    TxtArname.Text = Convert.ToString(mySqlDr("Arname"))
+                    TxtAraddr1.Text = Convert.ToString(mySqlDr("Araddr1"))
+                    TxtAraddr2.Text = Convert.ToString(mySqlDr("Araddr2"))
+                    ComboArprovince.Text = Convert.ToString(mySqlDr("Arprovince"))
+                    TxtArpostcode.Text = Convert.ToString(mySqlDr("Arpostcode"))
+                    TxtArtel.Text = Convert.ToString(mySqlDr("Artel"))
+                    TxtArmobile.Text = Convert.ToString(mySqlDr("Armobile"))
+                    TxtArfax.Text = Convert.ToString(mySqlDr("Arfax"))
+                    TxtArmail.Text = Convert.ToString(mySqlDr("Armail"))
+                    TxtArweb.Text = Convert.ToString(mySqlDr("Arweb"))
 
-                    TxtArsectorcode.Text = mySqlDr("Arsectorcode")
-                    TxtArsectordes.Text = mySqlDr("Arsectordes")
-                    TxtArlevelcode.Text = mySqlDr("Arlevelcode")
-                    TxtArleveldes.Text = mySqlDr("Arleveldes")
+                    TxtArsectorcode.Text = Convert.ToString(mySqlDr("Arsectorcode"))
+                    TxtArsectordes.Text = Convert.ToString(mySqlDr("Arsectordes"))
+                    TxtArlevelcode.Text = Convert.ToString(mySqlDr("Arlevelcode"))
+                    TxtArleveldes.Text = Convert.ToString(mySqlDr("Arleveldes"))
 
                     ' The contact is looked up only while the contact name is blank, so a contact
                     ' the user has already picked is not overwritten.
@@ -112,8 +112,8 @@ Partial Public Class Frm_callcenter
 
                         mySqlDr.Read()
                         If mySqlDr.HasRows = True Then
-                            TxtArcontacttitle.Text = mySqlDr("Arcontacttitle")
-                            TxtArcontactname.Text = mySqlDr("Arcontactname")
+                            TxtArcontacttitle.Text = Convert.ToString(mySqlDr("Arcontacttitle"))
+                            TxtArcontactname.Text = Convert.ToString(mySqlDr("Arcontactname"))
                         End If
                     End If
                 End If
@@ -138,22 +138,22 @@ Partial Public Class Frm_callcenter
                 mySqlDr.Read()
                 If mySqlDr.HasRows = True Then
                     TxtArcode.Text = mySqlDr("Arcode")
-                    TxtArtitle.Text = mySqlDr("Artitle")
-                    TxtArname.Text = mySqlDr("Arname")
-                    TxtAraddr1.Text = mySqlDr("Araddr1")
-                    TxtAraddr2.Text = mySqlDr("Araddr2")
-                    ComboArprovince.Text = mySqlDr("Arprovince")
-                    TxtArpostcode.Text = mySqlDr("Arpostcode")
-                    TxtArtel.Text = mySqlDr("Artel")
-                    TxtArmobile.Text = mySqlDr("Armobile")
-                    TxtArfax.Text = mySqlDr("Arfax")
-                    TxtArmail.Text = mySqlDr("Armail")
-                    TxtArweb.Text = mySqlDr("Arweb")
+                    TxtArtitle.Text = Convert.ToString(mySqlDr("Artitle"))
+                    TxtArname.Text = Convert.ToString(mySqlDr("Arname"))
+                    TxtAraddr1.Text = Convert.ToString(mySqlDr("Araddr1"))
+                    TxtAraddr2.Text = Convert.ToString(mySqlDr("Araddr2"))
+                    ComboArprovince.Text = Convert.ToString(mySqlDr("Arprovince"))
+                    TxtArpostcode.Text = Convert.ToString(mySqlDr("Arpostcode"))
+                    TxtArtel.Text = Convert.ToString(mySqlDr("Artel"))
+                    TxtArmobile.Text = Convert.ToString(mySqlDr("Armobile"))
+                    TxtArfax.Text = Convert.ToString(mySqlDr("Arfax"))
+                    TxtArmail.Text = Convert.ToString(mySqlDr("Armail"))
+                    TxtArweb.Text = Convert.ToString(mySqlDr("Arweb"))
 
-                    TxtArsectorcode.Text = mySqlDr("Arsectorcode")
-                    TxtArsectordes.Text = mySqlDr("Arsectordes")
-                    TxtArlevelcode.Text = mySqlDr("Arlevelcode")
-                    TxtArleveldes.Text = mySqlDr("Arleveldes")
+                    TxtArsectorcode.Text = Convert.ToString(mySqlDr("Arsectorcode"))
+                    TxtArsectordes.Text = Convert.ToString(mySqlDr("Arsectordes"))
+                    TxtArlevelcode.Text = Convert.ToString(mySqlDr("Arlevelcode"))
+                    TxtArleveldes.Text = Convert.ToString(mySqlDr("Arleveldes"))
 
                     If Trim(TxtArcontactname.Text).Length = 0 Then
                         mySqlDr.Close()
@@ -169,8 +169,8 @@ Partial Public Class Frm_callcenter
 
                         mySqlDr.Read()
                         If mySqlDr.HasRows = True Then
-                            TxtArcontacttitle.Text = mySqlDr("Arcontacttitle")
-                            TxtArcontactname.Text = mySqlDr("Arcontactname")
+                            TxtArcontacttitle.Text = Convert.ToString(mySqlDr("Arcontacttitle"))
+                            TxtArcontactname.Text = Convert.ToString(mySqlDr("Arcontactname"))
                         End If
                     End If
                 End If

@@ -92,6 +92,11 @@ Public Class CallCenterTests
                    WaitFor(Function() xMain.MdiChildren.OfType(Of Frm_quotation)().Any())
                    Dim q As Frm_quotation = xMain.MdiChildren.OfType(Of Frm_quotation)().Single()
                    Assert.Equal({"Acme Ltd", "02-123456"}, {q.TxtArname.Text, q.TxtArtel.Text})
+                   Exec("Insert Into Arcode(Arcode,Arfax,Arsectorcode,Policylevel) Values ('A1',NULL,'S1','1'),('A2',NULL,'S2','1'); Insert Into Arcontact(Arcode,Arcontacttitle,Arcontactname) Values ('A1',NULL,'Ann'),('A2',NULL,'Bob')")
+                   f.TxtArcontactname.Text = "" : f.TxtArcode.Text = "A1" : Raise(f.TxtArcode, "OnLeave", EventArgs.Empty)
+                   Assert.Equal({"S1", "Ann"}, {f.TxtArsectorcode.Text, f.TxtArcontactname.Text})
+                   myUserLevel = "N" : f.TxtArcontactname.Text = "" : f.TxtArcode.Text = "A2" : Raise(f.TxtArcode, "OnLeave", EventArgs.Empty)
+                   Assert.Equal({"S2", "Bob"}, {f.TxtArsectorcode.Text, f.TxtArcontactname.Text})
                Finally
                    xMain.Close()
                End Try
