@@ -353,21 +353,20 @@ Public Class Frm_showphonelist
                     ' The delete runs inside this transaction. It is committed on success and
                     ' rolled back on error, and the connection is closed in either case.
                     myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
+                    ' Deletes exactly what SeekData shows: the date range and the chosen column.
+                    mySQL = "Delete From Phonelist Where Days Between " & SeekDate(TxtBeginday.DateTime) & " "
+                    mySQL = mySQL & " And " & SeekDate(TxtEndday.DateTime) & " "
                     If RadioButton1.Checked = True Then
-                        mySQL = "Delete From Phonelist Where Days Between " & SeekDate(TxtBeginday.DateTime) & " "
-                        mySQL = mySQL & " And " & SeekDate(TxtEndday.DateTime) & " "
-                    End If
-                    If RadioButton1.Checked = True Then
-                        mySQL = "Delete From Phonelist Where " & " Arname Like " & mySeekParam & " "
+                        mySQL = mySQL & " And Arname Like " & mySeekParam & " "
                     End If
                     If RadioButton2.Checked = True Then
-                        mySQL = "Delete From Phonelist Where " & " Arcode Like " & mySeekParam & " "
+                        mySQL = mySQL & " And Arcode Like " & mySeekParam & " "
                     End If
                     If RadioButton3.Checked = True Then
-                        mySQL = "Delete From Phonelist Where " & " Arprovince Like " & mySeekParam & " "
+                        mySQL = mySQL & " And Arprovince Like " & mySeekParam & " "
                     End If
                     If RadioButton4.Checked = True Then
-                        mySQL = "Delete From Phonelist Where " & " Phoneno Like " & mySeekParam & " "
+                        mySQL = mySQL & " And Phoneno Like " & mySeekParam & " "
                     End If
 
                     With myCmd

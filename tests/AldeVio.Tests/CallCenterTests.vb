@@ -126,9 +126,10 @@ Public Class CallCenterTests
                    Assert.Equal("C001", p.GridView.GetRowCellValue(0, "Refdoc"))
                    Press(p, Keys.F5)
                    Assert.Equal(1, Printed("Phonelist"))
+                   Exec("Insert Into Phonelist(Days,Times,Phoneno,Arname) Values (CURDATE() - Interval 3 Day,'09:00','02-123456','Old call')")
                    Press(p, Keys.F3)
                    Assert.Equal(0, p.GridView.RowCount)
-                   Assert.Empty(Rows("Select * From Phonelist").Rows)
+                   Assert.Equal("Old call", Cell("Select Group_concat(Arname) From Phonelist"))
                Finally
                    xMain.Close()
                End Try
