@@ -59,7 +59,8 @@ Partial Public Class Frm_callcenter
 
             myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
 
-            StrAuto = "Select * From  Callcenterhead Where Docno='" & TxtDocno.Text & "'"
+            StrAuto = "Select * From  Callcenterhead Where Docno=@Docno"
+            myCmd.Parameters.Clear() : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
 
             With myCmd
                 .CommandType = CommandType.Text
@@ -83,6 +84,7 @@ Partial Public Class Frm_callcenter
             If myRunDoc = "Y" Then
                 If mChkrundoc = "Y" Then
                     StrAuto = "Select * From Docno"
+                    myCmd.Parameters.Clear()
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = StrAuto
@@ -109,45 +111,46 @@ Partial Public Class Frm_callcenter
                 End If
             End If
 
+            myCmd.Parameters.Clear()
             StrAuto = "Insert Into Callcenterhead (Docno,Days,Times,Arsectorcode,Arsectordes,Arcode,Artitle,Arname,"
             StrAuto = StrAuto & " Araddr1,Araddr2,Arprovince,Arpostcode,Artel,Armobile,Arfax,Armail,Arweb,Arcontacttitle,Arcontactname,"
             StrAuto = StrAuto & " Arlevelcode,Arleveldes,Mediacode,Mediades,Contactcode,Contactdes,Contactdepartment,Problemcode,"
             StrAuto = StrAuto & " Problemdes,Personcodecontact,Personnamecontact,Urgent,Usercode,Policylevel,Callstatus,Remoteservice )"
-            StrAuto = StrAuto & " Values ('" & TxtDocno.Text & "',"
-            StrAuto = StrAuto & "'" & CheckDate(TxtDays.DateTime) & "',"
-            StrAuto = StrAuto & "'" & TxtTimes.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArsectorcode.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArsectordes.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArcode.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArtitle.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArname.Text & "',"
-            StrAuto = StrAuto & "'" & TxtAraddr1.Text & "',"
-            StrAuto = StrAuto & "'" & TxtAraddr2.Text & "',"
-            StrAuto = StrAuto & "'" & ComboArprovince.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArpostcode.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArtel.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArmobile.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArfax.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArmail.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArweb.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArcontacttitle.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArcontactname.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArlevelcode.Text & "',"
-            StrAuto = StrAuto & "'" & TxtArleveldes.Text & "',"
-            StrAuto = StrAuto & "'" & TxtMediacode.Text & "',"
-            StrAuto = StrAuto & "'" & TxtMediades.Text & "',"
-            StrAuto = StrAuto & "'" & TxtContactcode.Text & "',"
-            StrAuto = StrAuto & "'" & TxtContactdes.Text & "',"
-            StrAuto = StrAuto & "'" & ComboContactdepartment.Text & "',"
-            StrAuto = StrAuto & "'" & TxtProblemcode.Text & "',"
-            StrAuto = StrAuto & "'" & TxtProblemdes.Text & "',"
-            StrAuto = StrAuto & "'" & TxtPersoncodecontact.Text & "',"
-            StrAuto = StrAuto & "'" & TxtPersonnamecontact.Text & "',"
-            StrAuto = StrAuto & "'" & Mid(ComboUrgent.Text, 1, 1) & "',"
-            StrAuto = StrAuto & "'" & myUserCode & "',"
-            StrAuto = StrAuto & "'" & Mid(ComboPolicylevel.Text, 1, 1) & "',"
-            StrAuto = StrAuto & "'" & Mid(ComboCallstatus.Text, 1, 1) & "',"
-            StrAuto = StrAuto & "'" & Mid(ComboRemote.Text, 1, 1) & "')"
+            StrAuto = StrAuto & " Values (@Docno," : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
+            StrAuto = StrAuto & "@Days," : AddSqlParameter(myCmd, "@Days", CheckDate(TxtDays.DateTime))
+            StrAuto = StrAuto & "@Times," : AddSqlParameter(myCmd, "@Times", TxtTimes.Text)
+            StrAuto = StrAuto & "@Arsectorcode," : AddSqlParameter(myCmd, "@Arsectorcode", TxtArsectorcode.Text)
+            StrAuto = StrAuto & "@Arsectordes," : AddSqlParameter(myCmd, "@Arsectordes", TxtArsectordes.Text)
+            StrAuto = StrAuto & "@Arcode," : AddSqlParameter(myCmd, "@Arcode", TxtArcode.Text)
+            StrAuto = StrAuto & "@Artitle," : AddSqlParameter(myCmd, "@Artitle", TxtArtitle.Text)
+            StrAuto = StrAuto & "@Arname," : AddSqlParameter(myCmd, "@Arname", TxtArname.Text)
+            StrAuto = StrAuto & "@Araddr1," : AddSqlParameter(myCmd, "@Araddr1", TxtAraddr1.Text)
+            StrAuto = StrAuto & "@Araddr2," : AddSqlParameter(myCmd, "@Araddr2", TxtAraddr2.Text)
+            StrAuto = StrAuto & "@Arprovince," : AddSqlParameter(myCmd, "@Arprovince", ComboArprovince.Text)
+            StrAuto = StrAuto & "@Arpostcode," : AddSqlParameter(myCmd, "@Arpostcode", TxtArpostcode.Text)
+            StrAuto = StrAuto & "@Artel," : AddSqlParameter(myCmd, "@Artel", TxtArtel.Text)
+            StrAuto = StrAuto & "@Armobile," : AddSqlParameter(myCmd, "@Armobile", TxtArmobile.Text)
+            StrAuto = StrAuto & "@Arfax," : AddSqlParameter(myCmd, "@Arfax", TxtArfax.Text)
+            StrAuto = StrAuto & "@Armail," : AddSqlParameter(myCmd, "@Armail", TxtArmail.Text)
+            StrAuto = StrAuto & "@Arweb," : AddSqlParameter(myCmd, "@Arweb", TxtArweb.Text)
+            StrAuto = StrAuto & "@Arcontacttitle," : AddSqlParameter(myCmd, "@Arcontacttitle", TxtArcontacttitle.Text)
+            StrAuto = StrAuto & "@Arcontactname," : AddSqlParameter(myCmd, "@Arcontactname", TxtArcontactname.Text)
+            StrAuto = StrAuto & "@Arlevelcode," : AddSqlParameter(myCmd, "@Arlevelcode", TxtArlevelcode.Text)
+            StrAuto = StrAuto & "@Arleveldes," : AddSqlParameter(myCmd, "@Arleveldes", TxtArleveldes.Text)
+            StrAuto = StrAuto & "@Mediacode," : AddSqlParameter(myCmd, "@Mediacode", TxtMediacode.Text)
+            StrAuto = StrAuto & "@Mediades," : AddSqlParameter(myCmd, "@Mediades", TxtMediades.Text)
+            StrAuto = StrAuto & "@Contactcode," : AddSqlParameter(myCmd, "@Contactcode", TxtContactcode.Text)
+            StrAuto = StrAuto & "@Contactdes," : AddSqlParameter(myCmd, "@Contactdes", TxtContactdes.Text)
+            StrAuto = StrAuto & "@Contactdepartment," : AddSqlParameter(myCmd, "@Contactdepartment", ComboContactdepartment.Text)
+            StrAuto = StrAuto & "@Problemcode," : AddSqlParameter(myCmd, "@Problemcode", TxtProblemcode.Text)
+            StrAuto = StrAuto & "@Problemdes," : AddSqlParameter(myCmd, "@Problemdes", TxtProblemdes.Text)
+            StrAuto = StrAuto & "@Personcodecontact," : AddSqlParameter(myCmd, "@Personcodecontact", TxtPersoncodecontact.Text)
+            StrAuto = StrAuto & "@Personnamecontact," : AddSqlParameter(myCmd, "@Personnamecontact", TxtPersonnamecontact.Text)
+            StrAuto = StrAuto & "@Urgent," : AddSqlParameter(myCmd, "@Urgent", Mid(ComboUrgent.Text, 1, 1))
+            StrAuto = StrAuto & "@Usercode," : AddSqlParameter(myCmd, "@Usercode", myUserCode)
+            StrAuto = StrAuto & "@Policylevel," : AddSqlParameter(myCmd, "@Policylevel", Mid(ComboPolicylevel.Text, 1, 1))
+            StrAuto = StrAuto & "@Callstatus," : AddSqlParameter(myCmd, "@Callstatus", Mid(ComboCallstatus.Text, 1, 1))
+            StrAuto = StrAuto & "@Remoteservice)" : AddSqlParameter(myCmd, "@Remoteservice", Mid(ComboRemote.Text, 1, 1))
 
             With myCmd
                 .CommandType = CommandType.Text
@@ -163,10 +166,11 @@ Partial Public Class Frm_callcenter
 
                 If GridViewDetail.GetFocusedRowCellValue("Calldes") <> "" Then
 
+                    myCmd.Parameters.Clear()
                     StrAuto = "Insert Into Callcenterdetail(Docno,CallItem,Calldes)"
-                    StrAuto = StrAuto & " Values ('" & TxtDocno.Text & "',"
-                    StrAuto = StrAuto & "" & GridViewDetail.GetFocusedRowCellValue("CallItem") & ","
-                    StrAuto = StrAuto & "'" & GridViewDetail.GetFocusedRowCellValue("Calldes") & "')"
+                    StrAuto = StrAuto & " Values (@Docno," : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
+                    StrAuto = StrAuto & "@CallItem," : AddSqlParameter(myCmd, "@CallItem", GridViewDetail.GetFocusedRowCellValue("CallItem"))
+                    StrAuto = StrAuto & "@Calldes)" : AddSqlParameter(myCmd, "@Calldes", "" & GridViewDetail.GetFocusedRowCellValue("Calldes"))
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = StrAuto
@@ -186,10 +190,11 @@ Partial Public Class Frm_callcenter
 
                 If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
 
+                    myCmd.Parameters.Clear()
                     StrAuto = "Insert Into Callcenterpolicy(Docno,Personcode,Personname)"
-                    StrAuto = StrAuto & " Values ('" & TxtDocno.Text & "',"
-                    StrAuto = StrAuto & "'" & GridViewPolicy.GetFocusedRowCellValue("Personcode") & "',"
-                    StrAuto = StrAuto & "'" & GridViewPolicy.GetFocusedRowCellValue("Personname") & "')"
+                    StrAuto = StrAuto & " Values (@Docno," : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
+                    StrAuto = StrAuto & "@Personcode," : AddSqlParameter(myCmd, "@Personcode", "" & GridViewPolicy.GetFocusedRowCellValue("Personcode"))
+                    StrAuto = StrAuto & "@Personname)" : AddSqlParameter(myCmd, "@Personname", "" & GridViewPolicy.GetFocusedRowCellValue("Personname"))
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = StrAuto
@@ -207,17 +212,16 @@ Partial Public Class Frm_callcenter
 
             For i = 0 To GridViewFile.RowCount - 1
                 If GridViewFile.GetFocusedRowCellValue("Attnfiledes") <> "" Or GridViewFile.GetFocusedRowCellValue("Attnfilepath") <> "" Then
+                    myCmd.Parameters.Clear()
                     StrAuto = "Insert Into Callcenterfile(Docno,Attnfileitem,Attnfiledes,Attnfilepath)"
-                    StrAuto = StrAuto & " Values ('" & TxtDocno.Text & "',"
-                    StrAuto = StrAuto & "" & GridViewFile.GetFocusedRowCellValue("Attnfileitem") & ","
-                    StrAuto = StrAuto & "'" & GridViewFile.GetFocusedRowCellValue("Attnfiledes") & "',"
+                    StrAuto = StrAuto & " Values (@Docno," : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
+                    StrAuto = StrAuto & "@Attnfileitem," : AddSqlParameter(myCmd, "@Attnfileitem", GridViewFile.GetFocusedRowCellValue("Attnfileitem"))
+                    StrAuto = StrAuto & "@Attnfiledes," : AddSqlParameter(myCmd, "@Attnfiledes", "" & GridViewFile.GetFocusedRowCellValue("Attnfiledes"))
 
-                    If myDatabasetype = 2 Then
-                        davg = Replace(GridViewFile.GetFocusedRowCellValue("Attnfilepath"), "\", "\\")
-                        StrAuto = StrAuto & "'" & davg & "')"
-                    Else
-                        StrAuto = StrAuto & "'" & GridViewFile.GetFocusedRowCellValue("Attnfilepath") & "')"
-                    End If
+                    ' The path goes in raw as a parameter on every database: doubling its
+                    ' backslashes for MySQL would store them doubled.
+                    davg = "" & GridViewFile.GetFocusedRowCellValue("Attnfilepath")
+                    StrAuto = StrAuto & "@Attnfilepath)" : AddSqlParameter(myCmd, "@Attnfilepath", davg)
                     With myCmd
                         .CommandType = CommandType.Text
                         .CommandText = StrAuto
@@ -231,11 +235,12 @@ Partial Public Class Frm_callcenter
             GridViewFile.MoveFirst()
 
             If mIDs > 0 Then
-                StrAuto = "Update Phonelist Set Refdoc='" & TxtDocno.Text & "',"
-                StrAuto = StrAuto & "Arcode='" & TxtArcode.Text & "',Arname='" & TxtArname.Text & "',"
-                StrAuto = StrAuto & "Arprovince='" & ComboArprovince.Text & "',"
-                StrAuto = StrAuto & "Callcenteradd='Y',Arsectorcode='" & TxtArsectorcode.Text & "',"
-                StrAuto = StrAuto & "Arsectordes='" & TxtArsectordes.Text & "' "
+                myCmd.Parameters.Clear()
+                StrAuto = "Update Phonelist Set Refdoc=@Refdoc," : AddSqlParameter(myCmd, "@Refdoc", TxtDocno.Text)
+                StrAuto = StrAuto & "Arcode=@Arcode,Arname=@Arname," : AddSqlParameter(myCmd, "@Arcode", TxtArcode.Text) : AddSqlParameter(myCmd, "@Arname", TxtArname.Text)
+                StrAuto = StrAuto & "Arprovince=@Arprovince," : AddSqlParameter(myCmd, "@Arprovince", ComboArprovince.Text)
+                StrAuto = StrAuto & "Callcenteradd='Y',Arsectorcode=@Arsectorcode," : AddSqlParameter(myCmd, "@Arsectorcode", TxtArsectorcode.Text)
+                StrAuto = StrAuto & "Arsectordes=@Arsectordes " : AddSqlParameter(myCmd, "@Arsectordes", TxtArsectordes.Text)
                 StrAuto = StrAuto & "Where ID=" & mIDs & ""
                 With myCmd
                     .CommandType = CommandType.Text
@@ -248,6 +253,7 @@ Partial Public Class Frm_callcenter
             End If
 
 
+            myCmd.Parameters.Clear()
             Select Case myDatabasetype
                 Case 0
                     Call SaveLogAccess(Me.Text, Me.Name, TxtDocno.Text, "A", "", myConn, myCmd, myTr)

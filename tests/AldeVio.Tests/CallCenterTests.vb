@@ -46,8 +46,8 @@ Public Class CallCenterTests
                    Assert.Equal("1|Item 0|2|Item 1", Cell("Select Group_concat(CallItem,'|',Calldes Order By CallItem Separator '|') From Callcenterdetail Where Docno='CC00042'"))
                    Assert.Equal("admin", Cell("Select Personcode From Callcenterpolicy Where Docno='CC00042'"))
                    Assert.Equal("", f.TxtDocno.Text)
-                   f.TxtDocno.Text = "CALL-900" : f.TxtArname.Text = "Beta" : f.ComboCallstatus.Text = "N" : f.ComboRemote.Text = "Y" : Press(f, Keys.F2)
-                   Assert.Equal("CALL-900", Cell("Select Docno From Callcenterhead Where Arname='Beta'"))
+                   f.TxtDocno.Text = "CALL-900" : f.TxtArname.Text = "O'Neil" : f.TxtProblemdes.Text = "can't print" : f.ComboCallstatus.Text = "N" : f.ComboRemote.Text = "Y" : Press(f, Keys.F2)
+                   Assert.Equal("CALL-900|can't print", Cell("Select Concat(Docno,'|',Problemdes) From Callcenterhead Where Arname='O''Neil'"))
 
                    OnForm(Of Frm_seekcallcenter)(Sub(s)
                                                       s.TxtSeek.Text = "Acme"
@@ -107,7 +107,7 @@ Public Class CallCenterTests
     Public Sub PhoneListShowsTheCallsAndOpensATicketForOne()
         Ui(Sub()
                Fresh()
-               Rows("Insert Into Phonelist(Days,Times,Phoneno,Arname) Values (CURDATE(),'09:00','02-123456','Acme Ltd')")
+               Rows("Insert Into Phonelist(Days,Times,Phoneno,Arname) Values (CURDATE(),'09:00','02-123456','O''Neil')")
                Dim xMain As Frm_main = StartMain()
                Try
                    xMain.BtnQ5.PerformClick()
@@ -116,11 +116,11 @@ Public Class CallCenterTests
                    Pick(p.GridView)
                    WaitFor(Function() xMain.MdiChildren.OfType(Of Frm_callcenter)().Any())
                    Dim f As Frm_callcenter = xMain.MdiChildren.OfType(Of Frm_callcenter)().Single()
-                   Assert.Equal({"Acme Ltd", "02-123456", "Y"}, {f.TxtArname.Text, f.TxtArtel.Text, f.ComboCallstatus.Text})
+                   Assert.Equal({"O'Neil", "02-123456", "Y"}, {f.TxtArname.Text, f.TxtArtel.Text, f.ComboCallstatus.Text})
                    f.TxtDocno.Text = "C001"
                    f.ComboRemote.Text = "N"
                    Press(f, Keys.F2)
-                   Assert.Equal("C001|Y", Cell("Select Concat(Refdoc,'|',Callcenteradd) From Phonelist"))
+                   Assert.Equal("C001|Y|O'Neil", Cell("Select Concat(Refdoc,'|',Callcenteradd,'|',Arname) From Phonelist"))
 
                    Press(p, Keys.F4)
                    Assert.Equal("C001", p.GridView.GetRowCellValue(0, "Refdoc"))
