@@ -45,7 +45,8 @@ Partial Public Class Frm_callcenter
                                         .Open()
                                     End With
                                     myTr = myConn.BeginTransaction(IsolationLevel.ReadCommitted)
-                                    sql = "Select * From  Callcenterhead Where Docno='" & TxtDocno.Text & "'"
+                                    sql = "Select * From  Callcenterhead Where Docno=@Docno"
+                                    myCmd.Parameters.Clear() : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
                                     With myCmd
                                         .CommandType = CommandType.Text
                                         .CommandText = sql
@@ -61,42 +62,43 @@ Partial Public Class Frm_callcenter
                                     Else
                                         mySqldr.Close()
                                     End If
+                                    myCmd.Parameters.Clear()
                                     sql = "Update Callcenterhead Set "
-                                    sql = sql & "Days='" & CheckDate(TxtDays.DateTime) & "',"
-                                    sql = sql & "Times='" & TxtTimes.Text & "',"
-                                    sql = sql & "Arsectorcode='" & TxtArsectorcode.Text & "',"
-                                    sql = sql & "Arsectordes='" & TxtArsectordes.Text & "',"
-                                    sql = sql & "Arcode='" & TxtArcode.Text & "',"
-                                    sql = sql & "Artitle='" & TxtArtitle.Text & "',"
-                                    sql = sql & "Arname='" & TxtArname.Text & "',"
-                                    sql = sql & "Araddr1='" & TxtAraddr1.Text & "',"
-                                    sql = sql & "Araddr2='" & TxtAraddr2.Text & "',"
-                                    sql = sql & "Arprovince='" & ComboArprovince.Text & "',"
-                                    sql = sql & "Arpostcode='" & TxtArpostcode.Text & "',"
-                                    sql = sql & "Artel='" & TxtArtel.Text & "',"
-                                    sql = sql & "Armobile='" & TxtArmobile.Text & "',"
-                                    sql = sql & "Arfax='" & TxtArfax.Text & "',"
-                                    sql = sql & "Armail='" & TxtArmail.Text & "',"
-                                    sql = sql & "Arweb='" & TxtArweb.Text & "',"
-                                    sql = sql & "Arcontacttitle='" & TxtArcontacttitle.Text & "',"
-                                    sql = sql & "Arcontactname='" & TxtArcontactname.Text & "',"
-                                    sql = sql & "Arlevelcode='" & TxtArlevelcode.Text & "',"
-                                    sql = sql & "Arleveldes='" & TxtArleveldes.Text & "',"
-                                    sql = sql & "Mediacode='" & TxtMediacode.Text & "',"
-                                    sql = sql & "Mediades='" & TxtMediades.Text & "',"
-                                    sql = sql & "Contactcode='" & TxtContactcode.Text & "',"
-                                    sql = sql & "Contactdes='" & TxtContactdes.Text & "',"
-                                    sql = sql & "Contactdepartment='" & ComboContactdepartment.Text & "',"
-                                    sql = sql & "Problemcode='" & TxtProblemcode.Text & "',"
-                                    sql = sql & "Problemdes='" & TxtProblemdes.Text & "',"
-                                    sql = sql & "Personcodecontact='" & TxtPersoncodecontact.Text & "',"
-                                    sql = sql & "Personnamecontact='" & TxtPersonnamecontact.Text & "',"
-                                    sql = sql & "Urgent='" & Mid(ComboUrgent.Text, 1, 1) & "',"
-                                    sql = sql & "UserCode='" & myUserCode & "',"
-                                    sql = sql & "Policylevel='" & Mid(ComboPolicylevel.Text, 1, 1) & "',"
-                                    sql = sql & "Callstatus='" & Mid(ComboCallstatus.Text, 1, 1) & "',"
-                                    sql = sql & "Remoteservice='" & Mid(ComboRemote.Text, 1, 1) & "' "
-                                    sql = sql & " Where Docno='" & TxtDocno.Text & "' "
+                                    sql = sql & "Days=@Days," : AddSqlParameter(myCmd, "@Days", CheckDate(TxtDays.DateTime))
+                                    sql = sql & "Times=@Times," : AddSqlParameter(myCmd, "@Times", TxtTimes.Text)
+                                    sql = sql & "Arsectorcode=@Arsectorcode," : AddSqlParameter(myCmd, "@Arsectorcode", TxtArsectorcode.Text)
+                                    sql = sql & "Arsectordes=@Arsectordes," : AddSqlParameter(myCmd, "@Arsectordes", TxtArsectordes.Text)
+                                    sql = sql & "Arcode=@Arcode," : AddSqlParameter(myCmd, "@Arcode", TxtArcode.Text)
+                                    sql = sql & "Artitle=@Artitle," : AddSqlParameter(myCmd, "@Artitle", TxtArtitle.Text)
+                                    sql = sql & "Arname=@Arname," : AddSqlParameter(myCmd, "@Arname", TxtArname.Text)
+                                    sql = sql & "Araddr1=@Araddr1," : AddSqlParameter(myCmd, "@Araddr1", TxtAraddr1.Text)
+                                    sql = sql & "Araddr2=@Araddr2," : AddSqlParameter(myCmd, "@Araddr2", TxtAraddr2.Text)
+                                    sql = sql & "Arprovince=@Arprovince," : AddSqlParameter(myCmd, "@Arprovince", ComboArprovince.Text)
+                                    sql = sql & "Arpostcode=@Arpostcode," : AddSqlParameter(myCmd, "@Arpostcode", TxtArpostcode.Text)
+                                    sql = sql & "Artel=@Artel," : AddSqlParameter(myCmd, "@Artel", TxtArtel.Text)
+                                    sql = sql & "Armobile=@Armobile," : AddSqlParameter(myCmd, "@Armobile", TxtArmobile.Text)
+                                    sql = sql & "Arfax=@Arfax," : AddSqlParameter(myCmd, "@Arfax", TxtArfax.Text)
+                                    sql = sql & "Armail=@Armail," : AddSqlParameter(myCmd, "@Armail", TxtArmail.Text)
+                                    sql = sql & "Arweb=@Arweb," : AddSqlParameter(myCmd, "@Arweb", TxtArweb.Text)
+                                    sql = sql & "Arcontacttitle=@Arcontacttitle," : AddSqlParameter(myCmd, "@Arcontacttitle", TxtArcontacttitle.Text)
+                                    sql = sql & "Arcontactname=@Arcontactname," : AddSqlParameter(myCmd, "@Arcontactname", TxtArcontactname.Text)
+                                    sql = sql & "Arlevelcode=@Arlevelcode," : AddSqlParameter(myCmd, "@Arlevelcode", TxtArlevelcode.Text)
+                                    sql = sql & "Arleveldes=@Arleveldes," : AddSqlParameter(myCmd, "@Arleveldes", TxtArleveldes.Text)
+                                    sql = sql & "Mediacode=@Mediacode," : AddSqlParameter(myCmd, "@Mediacode", TxtMediacode.Text)
+                                    sql = sql & "Mediades=@Mediades," : AddSqlParameter(myCmd, "@Mediades", TxtMediades.Text)
+                                    sql = sql & "Contactcode=@Contactcode," : AddSqlParameter(myCmd, "@Contactcode", TxtContactcode.Text)
+                                    sql = sql & "Contactdes=@Contactdes," : AddSqlParameter(myCmd, "@Contactdes", TxtContactdes.Text)
+                                    sql = sql & "Contactdepartment=@Contactdepartment," : AddSqlParameter(myCmd, "@Contactdepartment", ComboContactdepartment.Text)
+                                    sql = sql & "Problemcode=@Problemcode," : AddSqlParameter(myCmd, "@Problemcode", TxtProblemcode.Text)
+                                    sql = sql & "Problemdes=@Problemdes," : AddSqlParameter(myCmd, "@Problemdes", TxtProblemdes.Text)
+                                    sql = sql & "Personcodecontact=@Personcodecontact," : AddSqlParameter(myCmd, "@Personcodecontact", TxtPersoncodecontact.Text)
+                                    sql = sql & "Personnamecontact=@Personnamecontact," : AddSqlParameter(myCmd, "@Personnamecontact", TxtPersonnamecontact.Text)
+                                    sql = sql & "Urgent=@Urgent," : AddSqlParameter(myCmd, "@Urgent", Mid(ComboUrgent.Text, 1, 1))
+                                    sql = sql & "UserCode=@UserCode," : AddSqlParameter(myCmd, "@UserCode", myUserCode)
+                                    sql = sql & "Policylevel=@Policylevel," : AddSqlParameter(myCmd, "@Policylevel", Mid(ComboPolicylevel.Text, 1, 1))
+                                    sql = sql & "Callstatus=@Callstatus," : AddSqlParameter(myCmd, "@Callstatus", Mid(ComboCallstatus.Text, 1, 1))
+                                    sql = sql & "Remoteservice=@Remoteservice " : AddSqlParameter(myCmd, "@Remoteservice", Mid(ComboRemote.Text, 1, 1))
+                                    sql = sql & " Where Docno=@Docno " : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
                                     With myCmd
                                         .CommandType = CommandType.Text
                                         .CommandText = sql
@@ -105,8 +107,9 @@ Partial Public Class Frm_callcenter
                                         .ExecuteNonQuery()
                                     End With
 
+                                    myCmd.Parameters.Clear()
                                     sql = "Delete From Callcenterdetail "
-                                    sql = sql & "Where Docno='" & TxtDocno.Text & "'"
+                                    sql = sql & "Where Docno=@Docno" : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
                                     With myCmd
                                         .CommandType = CommandType.Text
                                         .CommandText = sql
@@ -117,10 +120,11 @@ Partial Public Class Frm_callcenter
                                     GridViewDetail.MoveFirst()
                                     For i = 0 To GridViewDetail.RowCount - 1
                                         If GridViewDetail.GetFocusedRowCellValue("Calldes") <> "" Then
+                                            myCmd.Parameters.Clear()
                                             sql = "Insert Into Callcenterdetail(Docno,CallItem,Calldes)"
-                                            sql = sql & " Values ('" & TxtDocno.Text & "',"
-                                            sql = sql & "" & GridViewDetail.GetFocusedRowCellValue("CallItem") & ","
-                                            sql = sql & "'" & GridViewDetail.GetFocusedRowCellValue("Calldes") & "')"
+                                            sql = sql & " Values (@Docno," : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
+                                            sql = sql & "@CallItem," : AddSqlParameter(myCmd, "@CallItem", GridViewDetail.GetFocusedRowCellValue("CallItem"))
+                                            sql = sql & "@Calldes)" : AddSqlParameter(myCmd, "@Calldes", "" & GridViewDetail.GetFocusedRowCellValue("Calldes"))
                                             With myCmd
                                                 .CommandType = CommandType.Text
                                                 .CommandText = sql
@@ -134,8 +138,9 @@ Partial Public Class Frm_callcenter
                                     GridViewDetail.MoveFirst()
 
                                     'หัวข้อนโยบาย
+                                    myCmd.Parameters.Clear()
                                     sql = "Delete From Callcenterpolicy "
-                                    sql = sql & "Where Docno='" & TxtDocno.Text & "'"
+                                    sql = sql & "Where Docno=@Docno" : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
                                     With myCmd
                                         .CommandType = CommandType.Text
                                         .CommandText = sql
@@ -146,10 +151,11 @@ Partial Public Class Frm_callcenter
                                     GridViewPolicy.MoveFirst()
                                     For i = 0 To GridViewPolicy.RowCount - 1
                                         If GridViewPolicy.GetFocusedRowCellValue("Personcode") <> "" Then
+                                            myCmd.Parameters.Clear()
                                             sql = "Insert Into Callcenterpolicy(Docno,Personcode,Personname)"
-                                            sql = sql & " Values ('" & TxtDocno.Text & "',"
-                                            sql = sql & "'" & GridViewPolicy.GetFocusedRowCellValue("Personcode") & "',"
-                                            sql = sql & "'" & GridViewPolicy.GetFocusedRowCellValue("Personname") & "')"
+                                            sql = sql & " Values (@Docno," : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
+                                            sql = sql & "@Personcode," : AddSqlParameter(myCmd, "@Personcode", "" & GridViewPolicy.GetFocusedRowCellValue("Personcode"))
+                                            sql = sql & "@Personname)" : AddSqlParameter(myCmd, "@Personname", "" & GridViewPolicy.GetFocusedRowCellValue("Personname"))
                                             With myCmd
                                                 .CommandType = CommandType.Text
                                                 .CommandText = sql
@@ -163,8 +169,9 @@ Partial Public Class Frm_callcenter
                                     GridViewPolicy.MoveFirst()
 
                                     'ไฟล์แนบ
+                                    myCmd.Parameters.Clear()
                                     sql = "Delete From Callcenterfile "
-                                    sql = sql & "Where Docno='" & TxtDocno.Text & "'"
+                                    sql = sql & "Where Docno=@Docno" : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
                                     With myCmd
                                         .CommandType = CommandType.Text
                                         .CommandText = sql
@@ -177,16 +184,15 @@ Partial Public Class Frm_callcenter
                                     For i = 0 To GridViewFile.RowCount - 1
                                         If GridViewFile.GetFocusedRowCellValue("Attnfiledes") <> "" _
                                            Or GridViewFile.GetFocusedRowCellValue("Attnfilepath") <> "" Then
+                                            myCmd.Parameters.Clear()
                                             sql = "Insert Into Callcenterfile(Docno,Attnfileitem,Attnfiledes,Attnfilepath)"
-                                            sql = sql & " Values ('" & TxtDocno.Text & "',"
-                                            sql = sql & "" & GridViewFile.GetFocusedRowCellValue("Attnfileitem") & ","
-                                            sql = sql & "'" & GridViewFile.GetFocusedRowCellValue("Attnfiledes") & "',"
-                                            If myDatabasetype = 2 Then
-                                                chrsequest = Replace(GridViewFile.GetFocusedRowCellValue("Attnfilepath"), "\", "\\")
-                                                sql = sql & "'" & chrsequest & "')"
-                                            Else
-                                                sql = sql & "'" & GridViewFile.GetFocusedRowCellValue("Attnfilepath") & "')"
-                                            End If
+                                            sql = sql & " Values (@Docno," : AddSqlParameter(myCmd, "@Docno", TxtDocno.Text)
+                                            sql = sql & "@Attnfileitem," : AddSqlParameter(myCmd, "@Attnfileitem", GridViewFile.GetFocusedRowCellValue("Attnfileitem"))
+                                            sql = sql & "@Attnfiledes," : AddSqlParameter(myCmd, "@Attnfiledes", "" & GridViewFile.GetFocusedRowCellValue("Attnfiledes"))
+                                            ' The path goes in raw as a parameter on every database: doubling its
+                                            ' backslashes for MySQL would store them doubled.
+                                            chrsequest = "" & GridViewFile.GetFocusedRowCellValue("Attnfilepath")
+                                            sql = sql & "@Attnfilepath)" : AddSqlParameter(myCmd, "@Attnfilepath", chrsequest)
                                             With myCmd
                                                 .CommandType = CommandType.Text
                                                 .CommandText = sql
@@ -201,11 +207,12 @@ Partial Public Class Frm_callcenter
 
                                     'write to phonelist
                                     If mIDs > 0 Then
-                                        sql = "Update Phonelist Set Refdoc='" & TxtDocno.Text & "',"
-                                        sql = sql & "Arcode='" & TxtArcode.Text & "',Arname='" & TxtArname.Text & "',"
-                                        sql = sql & "Arprovince='" & ComboArprovince.Text & "',"
-                                        sql = sql & "Callcenteradd='Y',Arsectorcode='" & TxtArsectorcode.Text & "',"
-                                        sql = sql & "Arsectordes='" & TxtArsectordes.Text & "' "
+                                        myCmd.Parameters.Clear()
+                                        sql = "Update Phonelist Set Refdoc=@Refdoc," : AddSqlParameter(myCmd, "@Refdoc", TxtDocno.Text)
+                                        sql = sql & "Arcode=@Arcode,Arname=@Arname," : AddSqlParameter(myCmd, "@Arcode", TxtArcode.Text) : AddSqlParameter(myCmd, "@Arname", TxtArname.Text)
+                                        sql = sql & "Arprovince=@Arprovince," : AddSqlParameter(myCmd, "@Arprovince", ComboArprovince.Text)
+                                        sql = sql & "Callcenteradd='Y',Arsectorcode=@Arsectorcode," : AddSqlParameter(myCmd, "@Arsectorcode", TxtArsectorcode.Text)
+                                        sql = sql & "Arsectordes=@Arsectordes " : AddSqlParameter(myCmd, "@Arsectordes", TxtArsectordes.Text)
                                         sql = sql & "Where ID=" & mIDs & ""
                                         With myCmd
                                             .CommandType = CommandType.Text
@@ -215,6 +222,7 @@ Partial Public Class Frm_callcenter
                                             .ExecuteNonQuery()
                                         End With
                                     End If
+                                    myCmd.Parameters.Clear()
                                     Select Case myDatabasetype
                                         Case 0
                                             SaveLogAccess(Me.Text, Me.Name, TxtDocno.Text, "E", "", myConn, myCmd, myTr)

@@ -59,6 +59,12 @@ Public Class CallCenterTests
                    Assert.Equal(2, f.GridViewDetail.RowCount)
                    Press(f, Keys.F5)
                    Assert.Equal(2, Printed("View_callcenter"))
+                   f.TxtArname.Text = "Acme's" : f.GridViewDetail.FocusedRowHandle = 0
+                   f.GridViewDetail.SetFocusedRowCellValue(f.GridViewDetail.Columns("Calldes"), "Don't ring")
+                   Raise(f.BtnAdditemfile, "OnClick", EventArgs.Empty)
+                   f.GridViewFile.SetFocusedRowCellValue(f.GridViewFile.Columns("Attnfilepath"), "C:\Bob's\a.pdf")
+                   Press(f, Keys.F2)
+                   Assert.Equal("Acme's|Don't ring|C:\Bob's\a.pdf", Cell("Select Concat_ws('|',Arname,Calldes,Attnfilepath) From Callcenterhead h Join Callcenterdetail d On d.Docno=h.Docno And CallItem=1 Join Callcenterfile a On a.Docno=h.Docno Where h.Docno='CC00042'"))
                Finally
                    xMain.Close()
                End Try
